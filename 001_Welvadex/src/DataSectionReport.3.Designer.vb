@@ -1,0 +1,4 @@
+Partial Public Class DataSectionReport
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+End Class

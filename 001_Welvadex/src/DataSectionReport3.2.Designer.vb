@@ -1,0 +1,4 @@
+Partial Public Class DataSectionReport3
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+End Class

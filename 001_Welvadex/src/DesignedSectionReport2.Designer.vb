@@ -1,0 +1,59 @@
+<Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class DesignedSectionReport2
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Friend WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Friend WithEvents DataTextBox2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox5 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox6 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox7 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox8 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox9 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox10 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox11 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents ReportHeader As GrapeCity.ActiveReports.SectionReportModel.ReportHeader
+    Friend WithEvents Label6 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label7 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label8 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label12 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label13 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label10 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label11 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label16 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label17 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label18 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label19 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label20 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label21 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label22 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label23 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label24 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents ReportFooter As GrapeCity.ActiveReports.SectionReportModel.ReportFooter
+    Friend WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Friend WithEvents Label26 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label27 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label28 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label29 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label30 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label31 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label32 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label33 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+    Friend WithEvents DataTextBox3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Label385 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label386 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label387 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label390 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label389 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label391 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label392 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Line2 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Friend WithEvents Label1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents TextBox2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Label2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents TextBox1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Line3 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Friend WithEvents Line4 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Friend WithEvents Line5 As GrapeCity.ActiveReports.SectionReportModel.Line
+End Class

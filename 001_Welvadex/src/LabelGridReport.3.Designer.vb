@@ -1,0 +1,4 @@
+Partial Public Class LabelGridReport
+  Inherits GrapeCity.ActiveReports.SectionReport
+
+End Class

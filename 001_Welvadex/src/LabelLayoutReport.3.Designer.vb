@@ -1,0 +1,5 @@
+Partial Public Class LabelLayoutReport
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+
+End Class

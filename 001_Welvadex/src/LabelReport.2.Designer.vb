@@ -1,0 +1,4 @@
+Partial Public Class LabelReport
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class LabelReport2
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+End Class

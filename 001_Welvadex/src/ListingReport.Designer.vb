@@ -1,0 +1,48 @@
+Imports System.Drawing.Printing
+Imports TenTec.Windows.iGridLib
+Imports GrapeCity.ActiveReports.SectionReportModel
+Imports GrapeCity.ActiveReports.Document.Section
+Imports GrapeCity.ActiveReports
+Imports GrapeCity.ActiveReports.Document
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class ListingReport
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Friend WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Friend WithEvents DataTextBox2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox5 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox6 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox7 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox8 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox9 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox10 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox11 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Friend WithEvents Label26 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label27 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label28 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label29 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label30 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label31 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label32 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label33 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+    Friend WithEvents DataTextBox3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents DataTextBox4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents ReportHeader As GrapeCity.ActiveReports.SectionReportModel.ReportHeader
+    Friend WithEvents Label8 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label12 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label13 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label10 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label11 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label16 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label17 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label18 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label19 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label20 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label21 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label22 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label23 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label24 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents ReportFooter As GrapeCity.ActiveReports.SectionReportModel.ReportFooter
+End Class

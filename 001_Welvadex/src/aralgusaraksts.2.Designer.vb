@@ -1,0 +1,4 @@
+Partial Public Class aralgusaraksts
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class ardarbatabele
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+End Class

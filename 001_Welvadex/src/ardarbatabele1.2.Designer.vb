@@ -1,0 +1,4 @@
+Partial Public Class ardarbatabele1
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+End Class

@@ -1,0 +1,86 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class ardarbatabele1
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Private WithEvents Line88 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line89 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line90 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line91 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line92 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line93 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line94 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line95 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents TextBox68 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Line96 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line97 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line98 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line99 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line100 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line101 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents TextBox69 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Line102 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line103 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line104 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents TextBox70 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox71 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox72 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox73 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox74 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox75 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox76 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox77 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox78 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox79 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox80 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox81 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox82 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox83 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox84 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox85 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox86 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox87 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox88 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox89 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox90 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox91 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox92 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox93 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox94 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox95 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox96 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox97 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox98 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox99 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox100 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Line105 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line106 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line107 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line108 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents TextBox101 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Line109 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line110 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line111 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line112 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line113 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line115 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line116 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line117 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line118 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line119 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line120 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line121 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line122 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line123 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line124 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line125 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line126 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line127 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line128 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents TextBox102 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Line129 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line130 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line131 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line132 As GrapeCity.ActiveReports.SectionReportModel.Line
+End Class
