@@ -2,6 +2,11 @@ Imports System
 Imports System.Windows
 Imports System.Windows.Forms
 Module Main
+    <STAThread>
+    Public Sub Main()
+        StartApplication()
+    End Sub
+
     ''' <summary>
     ''' Windows Forms needs a single-threaded apartment on the UI thread.
     ''' </summary>
