@@ -26,6 +26,9 @@ Module Main
         ' Add the event handler for handling UI thread exceptions to the event.
         AddHandler Application.ThreadException, AddressOf MYThreadhandler
 
+        ' Without a valid licence Derigalicence shows frmlicencesparbaude and ends the program.
+        Derigalicence()
+
         ' Runs the application.
         Application.Run(My.Forms.frmMain)
         Application.Exit()

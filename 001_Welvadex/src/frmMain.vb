@@ -19,8 +19,71 @@ Public Class frmMain
         Me.ClientSize = New Size(logaPlatums, LogaAugstums)
         Me.StartPosition = FormStartPosition.CenterScreen
         MenuStrip1.Items.AddRange({mnuDatubaze, mnuDokumenti, mnuAlgas, mnuPVN, mnuPamatlidzekli, mnuUzstadijumi})
+        mnuDatubaze.DropDownItems.Add("Atvērt citu datubāzi", Nothing, Sub() If Not Sakt() Then Close())
+        mnuDatubaze.DropDownItems.Add("Pārbaudīt datubāzi", Nothing, Sub() DBkontrole(Sistēmdati.DBFails))
+        mnuDatubaze.DropDownItems.Add("Pakot datubāzi", Nothing, Sub() Pakot())
+        mnuDatubaze.DropDownItems.Add("Eksportēt vaicājumu uz XLS", Nothing, Sub() EksportsXLS())
+        mnuDatubaze.DropDownItems.Add(New ToolStripSeparator)
         mnuDatubaze.DropDownItems.Add("Iziet", Nothing, Sub() Close())
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)
+    End Sub
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If Not Sakt() Then Close()
+    End Sub
+
+    Private Sub frmMain_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Login.AddUserLogOUT()
+    End Sub
+
+    ''' <summary>Closes the open database, then opens one through frmSplash and logs the user in.</summary>
+    Friend Function Sakt() As Boolean
+        For Each frm As Form In MdiChildren
+            frm.Close()
+        Next
+        Login.AddUserLogOUT()
+        Me.Text = WelvadexVersija()
+        If frmSplash.ShowDialog() <> DialogResult.OK OrElse Not Pieslegties() Then Return False
+        Me.Text = WelvadexVersija() & " - " & Sistēmdati.DBFirma
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Makes the first administrator of a database that has none, then logs a user in with the
+    ''' password; three wrong passwords end the attempt.
+    ''' </summary>
+    Friend Function Pieslegties() As Boolean
+        Dim Email As String = "", Vards As String = "", Uzvards As String = "", Parole As String = ""
+        If CInt(Zalktis_DAL.DAL.SelectScalar("frmMain", "SELECT Count(*) from Lietotajs WHERE LomaID = 1")) = 0 Then
+            If InputBoxx("Pirmais administrators", "E-pasta adrese:", Email) <> DialogResult.OK OrElse Not Login.DerigaEAdrese(Email) Then Return False
+            If InputBoxx("Pirmais administrators", "Vārds:", Vards) <> DialogResult.OK Then Return False
+            If InputBoxx("Pirmais administrators", "Uzvārds:", Uzvards) <> DialogResult.OK Then Return False
+            If InputBoxx("Pirmais administrators", "Parole (5 līdz 20 simboli, bez atstarpēm):", Parole) <> DialogResult.OK OrElse Not Login.CheckPassword(Parole) Then Return False
+            If Login.AddFirstAdminLietotajs(Email, Vards, Uzvards, SHA.GenerateSHA256String(Parole)) = -1 Then Return False
+        End If
+
+        Dim Lietotaji As DataTable = Zalktis_DAL.DAL.GetDataTable("frmMain", "SELECT LietotajsID, Email FROM Lietotajs WHERE LomaID <> 0 ORDER BY Email")
+        Dim Nr As Integer = 0
+        If ComboInputBox("Pieslēgšanās", "Lietotājs:", Nr, Lietotaji.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Email"))).ToArray()) <> DialogResult.OK Then Return False
+        Dim LietotajsID As Integer = Lietotaji.Rows(Nr)("LietotajsID")
+        For Meginajums As Integer = 1 To 3
+            Parole = ""
+            If InputBoxx("Pieslēgšanās", "Parole:", Parole) <> DialogResult.OK Then Return False
+            If Login.CheckPSW(LietotajsID, Parole) Then Return Login.AddUserLogIN(LietotajsID) <> -1
+            Msg.DMsg.ShowMessage(WelvadexVersija, "Jūsu ievadītā parole nav derīga!", Msg.DMsg.MsgButtons.OK, Msg.DMsg.MsgIcons.Warning, "")
+        Next
+        Return False
+    End Function
+
+    Private Sub Pakot()
+        For Each frm As Form In MdiChildren
+            frm.Close()
+        Next
+        If DB_Pakot(Sistēmdati.DBFails, "frmMain") Then MessageBox.Show("Datubāze sapakota.", WelvadexVersija(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub EksportsXLS()
+        Dim Vaicajums As String = "SELECT * FROM Klients"
+        If InputBoxx("Eksports uz XLS", "SQL vaicājums:", Vaicajums) = DialogResult.OK Then Eksports_sql_uz_xls(Vaicajums, "frmMain")
     End Sub
 End Class

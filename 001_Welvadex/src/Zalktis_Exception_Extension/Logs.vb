@@ -177,7 +177,7 @@ Public Class Logs
     ''' Fire-and-forget post. Exceptions and non-success status codes are dropped without retry.
     ''' </summary>
     Private Shared Async Sub WritetoLogdb(ByVal Record As ExceptionData)
-        Dim Endpoint = "https://logs.example/api/v1/Zalktis/"
+        Dim Endpoint = My.Settings.LogsAdrese
         Endpoint &= "ErrMsg"
         Try
             ' Newtonsoft default settings use the ExceptionData property names as JSON keys, so
@@ -214,7 +214,7 @@ Public Class Logs
 
         Registration.MachineID = Dazadi.GetMachineGuid()
         Registration.IPAdrese = "ip"
-        Dim Endpoint = "https://logs.example/api/v1/Zalktis/"
+        Dim Endpoint = My.Settings.LogsAdrese
         Endpoint &= "LicRegMsg"
         Try
             Dim JsonPayload = JsonConvert.SerializeObject(Registration)
