@@ -28,6 +28,7 @@ Public Class frmMain
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)
     End Sub
+
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Not Sakt() Then Close()
     End Sub
