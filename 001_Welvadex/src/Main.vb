@@ -2,6 +2,11 @@ Imports System
 Imports System.Windows
 Imports System.Windows.Forms
 Module Main
+    <STAThread>
+    Public Sub Main()
+        StartApplication()
+    End Sub
+
     ''' <summary>
     ''' Windows Forms needs a single-threaded apartment on the UI thread.
     ''' </summary>
@@ -20,6 +25,9 @@ Module Main
 
         ' Add the event handler for handling UI thread exceptions to the event.
         AddHandler Application.ThreadException, AddressOf MYThreadhandler
+
+        ' Without a valid licence Derigalicence shows frmlicencesparbaude and ends the program.
+        Derigalicence()
 
         ' Runs the application.
         Application.Run(My.Forms.frmMain)
