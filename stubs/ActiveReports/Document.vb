@@ -3,6 +3,7 @@
 ' types that the report designers name (fonts, orientation, paper kinds, style sheet rules).
 Imports System.Drawing
 Imports GrapeCity.ActiveReports.Document.Section
+Imports GrapeCity.ActiveReports.SectionReportModel
 
 Namespace GrapeCity.ActiveReports.Document
 
@@ -60,17 +61,111 @@ Namespace GrapeCity.ActiveReports.Document.Section
         Public ReadOnly Property PageIdentifier As Integer Implements Document.Filters.IFilteredPage.PageIdentifier
         Public ReadOnly Property Orientation As PageOrientation Implements Document.Filters.IFilteredPage.Orientation
         Public ReadOnly Property Size As SizeF Implements Document.Filters.IFilteredPage.Size
+        Friend ReadOnly Items As New List(Of PageItem)
+        Friend Watermark As Image
 
         Friend Sub New(identifier As Integer, size As SizeF, orientation As PageOrientation)
             PageIdentifier = identifier : Me.Size = size : Me.Orientation = orientation
         End Sub
 
+        ''' <summary>The page's texts as lines, top to bottom; a line's texts are left to right.</summary>
+        Friend Function Lines() As List(Of String())
+            Return Items.Where(Function(i) Not String.IsNullOrEmpty(i.Text)).GroupBy(Function(i) Math.Round(i.Bounds.Top, 2)).OrderBy(Function(g) g.Key).
+                Select(Function(g) g.OrderBy(Function(i) i.Bounds.Left).Select(Function(i) i.Text).ToArray()).ToList()
+        End Function
+
         Public Sub Draw(g As Graphics, bounds As RectangleF)
-            Draw(g, bounds, Text.TextRenderingHint.AntiAlias, 1, 1, DrawOptions.All)
+            Draw(g, bounds, System.Drawing.Text.TextRenderingHint.AntiAlias, 1, 1, DrawOptions.All)
         End Sub
 
-        Public Sub Draw(g As Graphics, bounds As RectangleF, hint As Text.TextRenderingHint, scaleX As Single, scaleY As Single, options As DrawOptions)
-            Throw New NotImplementedException()
+        ''' <summary>Draws the page into bounds, given in inches, scaled once more by scaleX and scaleY.</summary>
+        Public Sub Draw(g As Graphics, bounds As RectangleF, hint As System.Drawing.Text.TextRenderingHint, scaleX As Single, scaleY As Single, options As DrawOptions)
+            If options = DrawOptions.None Then Return
+            Dim state = g.Save()
+            g.PageUnit = GraphicsUnit.Inch
+            g.TextRenderingHint = hint
+            g.TranslateTransform(bounds.X, bounds.Y)
+            g.ScaleTransform(bounds.Width / Size.Width * scaleX, bounds.Height / Size.Height * scaleY)
+            If Watermark IsNot Nothing Then
+                Dim w = Watermark.Width / Watermark.HorizontalResolution, h = Watermark.Height / Watermark.VerticalResolution
+                g.DrawImage(Watermark, (Size.Width - w) / 2, (Size.Height - h) / 2, w, h)
+            End If
+            For Each item In Items
+                item.Draw(g)
+            Next
+            g.Restore(state)
+        End Sub
+    End Class
+
+    ''' <summary>A printed control: its text and its place on the page in inches (for a line, the
+    ''' start and the offset to the end).</summary>
+    Friend Class PageItem
+        Friend ReadOnly Control As ARControl
+        Friend Text As String
+        Friend ReadOnly Bounds As RectangleF
+
+        Friend Sub New(control As ARControl, text As String, bounds As RectangleF)
+            Me.Control = control : Me.Text = text : Me.Bounds = bounds
+        End Sub
+
+        ''' <summary>The value of one property of the control's CSS-like style, or "".</summary>
+        Private Function StyleOf(name As String) As String
+            Dim m = System.Text.RegularExpressions.Regex.Match(If(TryCast(Control, TextControl)?.Style, ""), "(^|;)\s*" & name & "\s*:\s*([^;]*)")
+            Return m.Groups(2).Value.Trim().Trim("'"c)
+        End Function
+
+        ''' <summary>The text's size in points: the Font's, else the style's, else 10.</summary>
+        Friend Function FontSize() As Single
+            Dim size As Single = 10
+            Single.TryParse(StyleOf("font-size").Replace("pt", ""), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, size)
+            Return Math.Max(If(TryCast(Control, TextControl)?.Font?.Size, size), 1)
+        End Function
+
+        Friend Sub Draw(g As Graphics)
+            Dim line = TryCast(Control, SectionReportModel.Line)
+            If line IsNot Nothing Then
+                Using pen As New Pen(line.LineColor, line.LineWeight / 72)
+                    g.DrawLine(pen, Bounds.Location, New PointF(Bounds.Right, Bounds.Bottom))
+                End Using
+                Return
+            End If
+            Dim shape = TryCast(Control, Shape)
+            If shape IsNot Nothing Then
+                Using brush As New SolidBrush(shape.BackColor), pen As New Pen(shape.LineColor, 1 / 72)
+                    g.FillRectangle(brush, Bounds) : g.DrawRectangle(pen, Bounds.X, Bounds.Y, Bounds.Width, Bounds.Height)
+                End Using
+                Return
+            End If
+            Dim c = TryCast(Control, TextControl)
+            If c Is Nothing Then Return
+            If StyleOf("background-color") <> "" Then
+                Using brush As New SolidBrush(ColorTranslator.FromHtml(StyleOf("background-color")))
+                    g.FillRectangle(brush, Bounds)
+                End Using
+            End If
+            With c.Border
+                DrawSide(g, .TopStyle, .TopColor, Bounds.Left, Bounds.Top, Bounds.Right, Bounds.Top)
+                DrawSide(g, .BottomStyle, .BottomColor, Bounds.Left, Bounds.Bottom, Bounds.Right, Bounds.Bottom)
+                DrawSide(g, .LeftStyle, .LeftColor, Bounds.Left, Bounds.Top, Bounds.Left, Bounds.Bottom)
+                DrawSide(g, .RightStyle, .RightColor, Bounds.Right, Bounds.Top, Bounds.Right, Bounds.Bottom)
+            End With
+            If String.IsNullOrEmpty(Text) Then Return
+            Dim family = "Arial", bold = StyleOf("font-weight") = "bold"
+            If StyleOf("font-family") <> "" Then family = StyleOf("font-family")
+            If c.Font IsNot Nothing Then family = c.Font.Name : bold = c.Font.Style = Global.GrapeCity.ActiveReports.Document.Drawing.FontStyle.Bold
+            Dim align = If(c.Alignment <> TextAlignment.Left, c.Alignment.ToString().ToLowerInvariant(), StyleOf("text-align"))
+            Using font As New Font(family, FontSize(), If(bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point),
+                  brush As New SolidBrush(c.ForeColor),
+                  format As New StringFormat With {.Alignment = If(align = "center", StringAlignment.Center, If(align = "right", StringAlignment.Far, StringAlignment.Near))}
+                g.DrawString(Text, font, brush, Bounds, format)
+            End Using
+        End Sub
+
+        Private Shared Sub DrawSide(g As Graphics, style As BorderLineStyle, color As Color, x1 As Single, y1 As Single, x2 As Single, y2 As Single)
+            If style = BorderLineStyle.None Then Return
+            Using pen As New Pen(color, 1 / 72) With {.DashStyle = If(style = BorderLineStyle.Dot, Drawing2D.DashStyle.Dot, Drawing2D.DashStyle.Solid)}
+                g.DrawLine(pen, x1, y1, x2, y2)
+            End Using
         End Sub
     End Class
 

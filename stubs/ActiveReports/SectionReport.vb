@@ -95,7 +95,7 @@ Namespace GrapeCity.ActiveReports
         Public ReadOnly Property StyleSheet As New List(Of DDCssLib.StyleSheetRule)
         Public ReadOnly Property PageSettings As New PageSettings
         Public Property PrintWidth As Single = 6.5
-        Public Property MaxPages As Integer
+        Public Property MaxPages As Long
         Public Property MasterReport As Boolean
         Public Property ScriptLanguage As String
         Public Property Watermark As Image
@@ -118,16 +118,196 @@ Namespace GrapeCity.ActiveReports
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
+        ' The run's state: the page being filled, the top of the next section on it, the values that
+        ' the summarised TextBoxes have gathered, and the items that show the page count.
+        Private _page As Page
+        Private _y As Single
+        Private _full As Boolean
+        Private ReadOnly _totals As New Dictionary(Of SectionReportModel.TextBox, List(Of Object))
+        Private ReadOnly _pageCounts As New List(Of PageItem)
+
+        ''' <summary>
+        ''' Runs the report: ReportStart, DataInitialize, then FetchData until it sets EOF (a report with
+        ''' no FetchData handler prints its Detail once), laying out the report header, the detail rows
+        ''' and the report footer between page headers and footers; ReportEnd last.
+        ''' </summary>
         Public Sub Run()
-            Throw New NotImplementedException()
+            Document.Pages.Clear()
+            _totals.Clear() : _pageCounts.Clear() : _full = False
+            RaiseEvent ReportStart(Me, EventArgs.Empty)
+            RaiseEvent DataInitialize(Me, EventArgs.Empty)
+            NewPage()
+            PrintAll(Of ReportHeader)()
+            PrintAll(Of GroupHeader)()
+            If FetchDataEvent Is Nothing Then
+                PrintAll(Of Detail)()
+            Else
+                Do Until _full
+                    Dim e As New FetchEventArgs
+                    RaiseEvent FetchData(Me, e)
+                    If e.EOF Then Exit Do
+                    Accumulate()
+                    PrintAll(Of Detail)()
+                Loop
+            End If
+            PrintAll(Of GroupFooter)()
+            PrintAll(Of ReportFooter)()
+            EndPage()
+            For Each item In _pageCounts
+                item.Text = item.Text.Replace("{PageCount}", CStr(Document.Pages.Count))
+            Next
+            RaiseEvent ReportEnd(Me, EventArgs.Empty)
         End Sub
+
+        Private Function PaperSize() As SizeF
+            With PageSettings
+                Return If(.Orientation = PageOrientation.Landscape, New SizeF(.PaperHeight, .PaperWidth), New SizeF(.PaperWidth, .PaperHeight))
+            End With
+        End Function
+
+        Private Sub NewPage()
+            If MaxPages > 0 AndAlso Document.Pages.Count >= MaxPages Then _full = True : Return
+            _page = New Page(Document.Pages.Count + 1, PaperSize(), If(PageSettings.Orientation = PageOrientation.Landscape, PageOrientation.Landscape, PageOrientation.Portrait)) With {.Watermark = Watermark}
+            Document.Pages.Add(_page)
+            For Each t In _totals.Where(Function(kv) kv.Key.SummaryType = SummaryType.PageTotal)
+                t.Value.Clear()
+            Next
+            _y = PageSettings.Margins.Top
+            For Each s In Sections.OfType(Of PageHeader)().Where(Function(h) h.Visible)
+                Place(s, 0, Single.MaxValue) : _y += s.Height
+            Next
+        End Sub
+
+        Private Sub EndPage()
+            If _page Is Nothing Then Return
+            _y = PaperSize().Height - PageSettings.Margins.Bottom - FooterHeight()
+            For Each s In Sections.OfType(Of PageFooter)().Where(Function(f) f.Visible)
+                Place(s, 0, Single.MaxValue) : _y += s.Height
+            Next
+            _page = Nothing
+        End Sub
+
+        Private Function FooterHeight() As Single
+            Return Sections.OfType(Of PageFooter)().Where(Function(s) s.Visible).Sum(Function(s) s.Height)
+        End Function
+
+        Private Sub PrintAll(Of T As SectionReportModel.Section)()
+            For Each s In Sections.OfType(Of T)()
+                PrintSection(s)
+            Next
+        End Sub
+
+        ''' <summary>Prints a section on the page if it fits, else on a new page; a PageBreak control
+        ''' moves the controls below it to the top of a new page.</summary>
+        Private Sub PrintSection(s As SectionReportModel.Section)
+            If _full OrElse Not s.Visible Then Return
+            If _y + s.Height > PaperSize().Height - PageSettings.Margins.Bottom - FooterHeight() AndAlso _page.Items.Count > 0 Then
+                EndPage() : NewPage()
+                If _full Then Return
+            End If
+            Dim breaks = s.Controls.OfType(Of PageBreak)().Where(Function(b) b.Visible).Select(Function(b) b.Top).OrderBy(Function(v) v).ToList()
+            Dim top = 0!
+            For i = 0 To breaks.Count
+                Dim bottom = If(i < breaks.Count, breaks(i), Single.MaxValue)
+                Place(s, top, bottom)
+                If i < breaks.Count Then
+                    EndPage() : NewPage()
+                    If _full Then Return
+                    _y -= bottom : top = bottom
+                End If
+            Next
+            _y += s.Height
+        End Sub
+
+        ''' <summary>Puts the section's visible controls whose top lies in [top, bottom) on the page,
+        ''' the section starting at _y.</summary>
+        Private Sub Place(s As SectionReportModel.Section, top As Single, bottom As Single)
+            Dim x = PageSettings.Margins.Left
+            For Each c In s.Controls.Where(Function(k) k.Visible AndAlso k.Top >= top AndAlso k.Top < bottom AndAlso TypeOf k IsNot PageBreak)
+                Dim l = TryCast(c, SectionReportModel.Line)
+                If l IsNot Nothing Then
+                    _page.Items.Add(New PageItem(c, Nothing, New RectangleF(x + l.X1, _y + l.Y1, l.X2 - l.X1, l.Y2 - l.Y1)))
+                    Continue For
+                End If
+                Dim item As New PageItem(c, TextOf(c), New RectangleF(x + c.Left, _y + c.Top, c.Width, c.Height))
+                If item.Text IsNot Nothing AndAlso item.Text.Contains("{PageCount}") Then _pageCounts.Add(item)
+                _page.Items.Add(item)
+            Next
+        End Sub
+
+        Private Function TextOf(c As ARControl) As String
+            Dim info = TryCast(c, ReportInfo)
+            If info IsNot Nothing Then Return info.FormatString.Replace("{PageNumber}", CStr(_page.PageIdentifier))
+            Dim box = TryCast(c, SectionReportModel.TextBox)
+            If box Is Nothing Then Return TryCast(c, TextControl)?.Text
+            Select Case box.SummaryType
+                Case SummaryType.PageCount
+                    Return If(box.SummaryRunning = SummaryRunning.None, "{PageCount}", CStr(_page.PageIdentifier))
+                Case SummaryType.None
+                    If box.DataField <> "" AndAlso Fields.Contains(box.DataField) Then Return Format(Fields(box.DataField).Value, box.OutputFormat)
+                    Return box.Text
+                Case Else
+                    Return Format(Summary(box), box.OutputFormat)
+            End Select
+        End Function
+
+        ''' <summary>Adds the fetched row's field values to every summarised TextBox.</summary>
+        Private Sub Accumulate()
+            For Each box In Sections.SelectMany(Function(s) s.Controls.OfType(Of SectionReportModel.TextBox)())
+                If box.SummaryType = SummaryType.None OrElse box.SummaryType = SummaryType.PageCount OrElse Not Fields.Contains(box.DataField) Then Continue For
+                If Not _totals.ContainsKey(box) Then _totals(box) = New List(Of Object)
+                _totals(box).Add(Fields(box.DataField).Value)
+            Next
+        End Sub
+
+        Private Function Summary(box As SectionReportModel.TextBox) As Object
+            Dim values = If(_totals.ContainsKey(box), _totals(box), New List(Of Object)).Where(Function(v) v IsNot Nothing AndAlso Not IsDBNull(v)).ToList()
+            Dim numbers = values.Where(Function(v) IsNumeric(v)).Select(Function(v) CDec(v)).ToList()
+            Select Case box.SummaryFunc
+                Case SummaryFunc.Count : Return values.Count
+                Case SummaryFunc.Avg : Return If(numbers.Count = 0, Nothing, CObj(numbers.Average()))
+                Case SummaryFunc.Min : Return If(numbers.Count = 0, Nothing, CObj(numbers.Min()))
+                Case SummaryFunc.Max : Return If(numbers.Count = 0, Nothing, CObj(numbers.Max()))
+                Case Else : Return numbers.Sum()
+            End Select
+        End Function
+
+        Private Shared Function Format(value As Object, outputFormat As String) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            If Not String.IsNullOrEmpty(outputFormat) AndAlso TypeOf value Is IFormattable Then Return DirectCast(value, IFormattable).ToString(outputFormat, Nothing)
+            Return value.ToString()
+        End Function
     End Class
 
     ''' <summary>Prints a document's pages.</summary>
     Public Module PrintExtension
         Public Function Print(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, showPrintDialog As Boolean, showPrintProgressDialog As Boolean, usePrintingThread As Boolean) As Boolean
-            Throw New NotImplementedException()
+            Using pd As New Drawing.Printing.PrintDocument
+                If document.Printer.PrinterName <> "" Then pd.PrinterSettings.PrinterName = document.Printer.PrinterName
+                If showPrintDialog Then
+                    Using dialog As New Windows.Forms.PrintDialog With {.Document = pd}
+                        If dialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Return False
+                    End Using
+                End If
+                If Not showPrintProgressDialog Then pd.PrintController = New Drawing.Printing.StandardPrintController
+                Print(document, pd)
+            End Using
+            Return True
         End Function
+
+        ''' <summary>Sends the pages to the PrintDocument, one printed page each.</summary>
+        Friend Sub Print(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, pd As Drawing.Printing.PrintDocument)
+            Dim index = 0
+            AddHandler pd.QueryPageSettings, Sub(s, e) e.PageSettings.Landscape = document.Pages(index).Orientation = PageOrientation.Landscape
+            AddHandler pd.PrintPage,
+                Sub(s, e)
+                    Dim page = document.Pages(index)
+                    page.Draw(e.Graphics, New RectangleF(PointF.Empty, page.Size))
+                    index += 1
+                    e.HasMorePages = index < document.Pages.Count
+                End Sub
+            If document.Pages.Count > 0 Then pd.Print()
+        End Sub
     End Module
 
 End Namespace
