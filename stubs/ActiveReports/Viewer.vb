@@ -113,8 +113,8 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
         Friend Function ActualZoom() As Single
             Dim page = _document?.Pages.FirstOrDefault()
             If _zoom > 0 OrElse page Is Nothing Then Return Math.Max(_zoom, 0.1F)
-            Dim fitWidth = (_pane.ClientSize.Width - 20) / (page.Size.Width * _pane.DeviceDpi)
-            If _zoom = -2 Then Return Math.Max(Math.Min(fitWidth, (_pane.ClientSize.Height - 20) / (page.Size.Height * _pane.DeviceDpi)), 0.1F)
+            Dim fitWidth = (_pane.ClientSize.Width - 20) / (page.Size.Width * _pane.ScreenDpi)
+            If _zoom = -2 Then Return Math.Max(Math.Min(fitWidth, (_pane.ClientSize.Height - 20) / (page.Size.Height * _pane.ScreenDpi)), 0.1F)
             Return Math.Max(fitWidth, 0.1F)
         End Function
 
@@ -129,7 +129,7 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
                 DoubleBuffered = True : AutoScroll = True : ResizeRedraw = True : BackColor = Color.Gray
             End Sub
 
-            Friend ReadOnly Property DeviceDpi As Single
+            Friend ReadOnly Property ScreenDpi As Single
                 Get
                     Using g = CreateGraphics()
                         Return g.DpiX
@@ -141,7 +141,7 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             Private Function PageRects() As List(Of RectangleF)
                 Dim rects As New List(Of RectangleF)
                 If Viewer?.Document Is Nothing Then Return rects
-                Dim z = Viewer.ActualZoom() * DeviceDpi, y = 10.0F
+                Dim z = Viewer.ActualZoom() * ScreenDpi, y = 10.0F
                 For Each p In Viewer.Document.Pages
                     rects.Add(New RectangleF(10, y, p.Size.Width * z, p.Size.Height * z))
                     y += p.Size.Height * z + 10
