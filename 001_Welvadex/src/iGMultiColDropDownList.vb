@@ -6,7 +6,7 @@ Imports TenTec.Windows.iGridLib
 ''' </summary>
 Public Class iGMultiColDropDownList
 	Implements IiGDropDownControl
-	Public Sub SetTextRenderingHint(ByVal textRenderingHint As System.Drawing.Text.TextRenderingHint)
+	Public Sub SetTextRenderingHint(ByVal textRenderingHint As System.Drawing.Text.TextRenderingHint) Implements IiGDropDownControl.SetTextRenderingHint
 
 	End Sub
 
@@ -88,7 +88,7 @@ Public Class iGMultiColDropDownList
 	''' </summary>
 	''' <param name="values">Array of the values to be added. The values in the array correspond to the columns in the control.</param>
 	''' <exception cref="ArgumentNullException">When values is a null reference.</exception>
-	Public Sub AddRow(ByVal values() As Object)
+	Public Sub AddRow(ByVal ParamArray values() As Object)
 		If values Is Nothing Then
 			Throw New ArgumentNullException()
 		End If

@@ -1,0 +1,334 @@
+' Stand-in for the grid library's iGrid control (TenTec.Windows.iGridLib): rows, columns and cell values
+' are kept here; drawing and in-cell text editing are handed to a DataGridView inside (virtual mode),
+' and a column's drop-down control is shown in a pop-up under the cell.
+Namespace TenTec.Windows.iGridLib
+
+    Public Class iGrid
+        Inherits Control
+        Implements ISupportInitialize
+
+        Friend ReadOnly View As New DataGridView With {.VirtualMode = True, .Dock = DockStyle.Fill, .RowHeadersVisible = False,
+            .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .AllowUserToResizeRows = False,
+            .ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing,
+            .BackgroundColor = SystemColors.Window}
+        Private fUpdating As Integer
+        Private fSyncing As Boolean
+        Private fCurRow As Integer = -1
+        Private fCurCol As Integer = -1
+        Private fReadOnly As Boolean
+        Private fRowMode As Boolean
+        ' The open drop-down, its pop-up, and the cell it edits.
+        Private fDropDown As IiGDropDownControl
+        Private ReadOnly fPopup As New ToolStripDropDown With {.Padding = Padding.Empty}
+        Private fEditRow, fEditCol As Integer
+
+        Public Event AfterCommitEdit As EventHandler(Of iGAfterCommitEditEventArgs)
+        Public Event BeforeCommitEdit As EventHandler(Of iGBeforeCommitEditEventArgs)
+        Public Event RequestEdit As EventHandler(Of iGRequestEditEventArgs)
+        Public Event CellMouseDown As EventHandler(Of iGCellMouseDownEventArgs)
+        Public Event CellMouseEnter As EventHandler(Of iGCellMouseEnterLeaveEventArgs)
+
+        Public Sub New()
+            Cols = New iGColCollection(Me)
+            Rows = New iGRowCollection(Me, True)
+            Cells = New iGCellCollection(Rows)
+            Header = New iGHeader(Me)
+            Footer = New iGFooter(Me)
+            DefaultRow = New iGRowPattern(Me)
+            GridLines = New iGGridLines(Me)
+            VScrollBar = New iGScrollBar(Me, True)
+            HScrollBar = New iGScrollBar(Me, False)
+            Controls.Add(View)
+            Controls.Add(Footer.Panel)
+            AddHandler View.CellValueNeeded, Sub(s, e) e.Value = Cells(e.RowIndex, e.ColumnIndex).Text
+            AddHandler View.CellFormatting, AddressOf View_CellFormatting
+            AddHandler View.CellBeginEdit, AddressOf View_CellBeginEdit
+            AddHandler View.CellValuePushed, Sub(s, e) Commit(e.RowIndex, e.ColumnIndex, Convert.ToString(e.Value), Nothing, False)
+            AddHandler View.CurrentCellChanged, AddressOf View_CurrentCellChanged
+            AddHandler View.CellClick, AddressOf View_CellClick
+            AddHandler View.CellMouseDown, Sub(s, e) If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then RaiseEvent CellMouseDown(Me, New iGCellMouseDownEventArgs(e.RowIndex, e.ColumnIndex))
+            AddHandler View.CellMouseEnter, Sub(s, e) If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then RaiseEvent CellMouseEnter(Me, New iGCellMouseEnterLeaveEventArgs(e.RowIndex, e.ColumnIndex))
+            AddHandler View.DoubleClick, Sub(s, e) OnDoubleClick(e)
+            AddHandler View.KeyDown, Sub(s, e) OnKeyDown(e)
+            AddHandler View.Paint, Sub(s, e) Footer.Panel.Invalidate()
+            AddHandler fPopup.Closed, AddressOf Popup_Closed
+        End Sub
+
+        Public ReadOnly Property Cols As iGColCollection
+        Public ReadOnly Property Rows As iGRowCollection
+        Public ReadOnly Property Cells As iGCellCollection
+        Public ReadOnly Property Header As iGHeader
+        Public ReadOnly Property Footer As iGFooter
+        Public ReadOnly Property DefaultRow As iGRowPattern
+        Public ReadOnly Property DefaultCol As New iGColPattern
+        Public ReadOnly Property RowTextCol As New iGColPattern
+        Public ReadOnly Property GridLines As iGGridLines
+        Public ReadOnly Property TreeLines As New iGPenStyle
+        Public ReadOnly Property ScrollBarSettings As New iGScrollBarSettings
+        Public ReadOnly Property VScrollBar As iGScrollBar
+        Public ReadOnly Property HScrollBar As iGScrollBar
+        Public Property TreeCol As iGCol
+        Public Property Appearance As iGControlPaintAppearance
+        Public Property DrawAsFocused As Boolean
+        Public Property MarginAfterLastRow As Integer
+        Public Property SelRowsBackColor As Color
+        Public Property SelRowsBackColorNoFocus As Color
+        Public Property SelRowsForeColor As Color
+        Public Property SelRowsForeColorNoFocus As Color
+
+        Public Property BorderStyle As iGBorderStyle
+            Get
+                Return If(View.BorderStyle = Global.System.Windows.Forms.BorderStyle.None, iGBorderStyle.None, CType(1, iGBorderStyle))
+            End Get
+            Set(ByVal value As iGBorderStyle)
+                View.BorderStyle = If(value = iGBorderStyle.None, Global.System.Windows.Forms.BorderStyle.None, Global.System.Windows.Forms.BorderStyle.FixedSingle)
+            End Set
+        End Property
+
+        Public Property [ReadOnly] As Boolean
+            Get
+                Return fReadOnly
+            End Get
+            Set(ByVal value As Boolean)
+                fReadOnly = value
+            End Set
+        End Property
+
+        ''' <summary>True: a click selects the whole row.</summary>
+        Public Property RowMode As Boolean
+            Get
+                Return fRowMode
+            End Get
+            Set(ByVal value As Boolean)
+                fRowMode = value
+                View.SelectionMode = If(value, DataGridViewSelectionMode.FullRowSelect, DataGridViewSelectionMode.CellSelect)
+            End Set
+        End Property
+
+        Public Property SelectionMode As iGSelectionMode
+            Get
+                Return If(View.MultiSelect, iGSelectionMode.MultiExtended, iGSelectionMode.One)
+            End Get
+            Set(ByVal value As iGSelectionMode)
+                View.MultiSelect = value <> iGSelectionMode.One
+            End Set
+        End Property
+
+        ''' <summary>The current row, or Nothing.</summary>
+        Public Property CurRow As iGRow
+            Get
+                Return If(fCurRow >= 0 AndAlso fCurRow < Rows.Count, Rows(fCurRow), Nothing)
+            End Get
+            Set(ByVal value As iGRow)
+                fCurRow = If(value Is Nothing, -1, value.Index)
+                ShowCurCell()
+            End Set
+        End Property
+
+        Public Sub SetCurCell(ByVal row As Object, ByVal col As Object)
+            fCurRow = Rows(row).Index
+            fCurCol = Cols.IndexOf(col)
+            ShowCurCell()
+        End Sub
+
+        Public Function GetPreferredRowHeight(ByVal includeCells As Boolean, ByVal includeRowText As Boolean) As Integer
+            Return Font.Height + 6
+        End Function
+
+        Public Sub BeginUpdate()
+            fUpdating += 1
+        End Sub
+
+        Public Sub EndUpdate()
+            fUpdating = Math.Max(0, fUpdating - 1)
+            Sync(True)
+        End Sub
+
+        ''' <summary>Makes one column for each field of the reader (keyed by the field's name) and one row for each record.</summary>
+        Public Sub FillWithData(ByVal reader As IDataReader, ByVal keepColumns As Boolean)
+            BeginUpdate()
+            Rows.Clear()
+            Cols.Clear()
+            For i = 0 To reader.FieldCount - 1
+                Cols.Add(reader.GetName(i))
+            Next
+            Do While reader.Read()
+                Dim row = Rows.Add()
+                For i = 0 To reader.FieldCount - 1
+                    row.Cells(i).Value = If(reader.IsDBNull(i), Nothing, reader.GetValue(i))
+                Next
+            Loop
+            EndUpdate()
+        End Sub
+
+        ''' <summary>Ends the open edit, storing the drop-down's chosen item or the typed text.</summary>
+        Public Sub CommitEditCurCell()
+            If fDropDown Is Nothing Then
+                View.EndEdit()
+                Return
+            End If
+            Dim dd = fDropDown
+            Dim item = dd.SelectedItem
+            CloseDropDown()
+            Commit(fEditRow, fEditCol, If(item Is Nothing, "", item.ToString()), If(item Is Nothing, Nothing, dd.GetItemValue(item)), True)
+        End Sub
+
+        Public Sub CancelEditCurCell()
+            If fDropDown Is Nothing Then
+                View.CancelEdit()
+                View.EndEdit()
+            Else
+                CloseDropDown()
+            End If
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+
+        ''' <summary>Raises BeforeCommitEdit (whose handlers may change the value), stores the value and raises AfterCommitEdit.</summary>
+        Private Sub Commit(ByVal row As Integer, ByVal col As Integer, ByVal text As String, ByVal value As Object, ByVal hasValue As Boolean)
+            If Not hasValue AndAlso text <> "" Then
+                value = text
+                Dim type = Cols(col).CellStyle?.ValueType
+                If type IsNot Nothing Then
+                    Try
+                        value = Convert.ChangeType(text, type)
+                    Catch ex As Exception
+                    End Try
+                End If
+            End If
+            Dim before As New iGBeforeCommitEditEventArgs(row, col, text, value)
+            RaiseEvent BeforeCommitEdit(Me, before)
+            Cells(row, col).Value = before.NewValue
+            RaiseEvent AfterCommitEdit(Me, New iGAfterCommitEditEventArgs(row, col))
+        End Sub
+
+        ''' <summary>Brings the view in line with the columns and rows (rows too when rowsChanged).</summary>
+        Friend Sub Sync(ByVal rowsChanged As Boolean)
+            If fUpdating > 0 Then Return
+            fSyncing = True
+            Try
+                Do While View.Columns.Count < Cols.Count
+                    View.Columns.Add(New DataGridViewTextBoxColumn With {.SortMode = DataGridViewColumnSortMode.NotSortable})
+                Loop
+                Do While View.Columns.Count > Cols.Count
+                    View.Columns.RemoveAt(View.Columns.Count - 1)
+                Loop
+                For Each col In Cols
+                    With View.Columns(col.Index)
+                        .HeaderText = col.Text
+                        .Width = Math.Max(2, col.Width)
+                        .Visible = col.Visible
+                    End With
+                Next
+                If rowsChanged Then
+                    View.RowCount = If(Cols.Count = 0, 0, Rows.Count)
+                    For Each r As DataGridViewRow In View.Rows
+                        r.Height = DefaultRow.Height
+                    Next
+                End If
+            Finally
+                fSyncing = False
+            End Try
+            ShowCurCell()
+            View.Invalidate()
+        End Sub
+
+        Friend Sub RowRemoved(ByVal index As Integer)
+            If index < 0 OrElse index = fCurRow Then
+                fCurRow = -1
+            ElseIf index < fCurRow Then
+                fCurRow -= 1
+            End If
+            Sync(True)
+        End Sub
+
+        Private Sub ShowCurCell()
+            If fUpdating > 0 OrElse fCurRow >= View.RowCount Then Return
+            fSyncing = True
+            Try
+                If fCurRow < 0 Then
+                    View.CurrentCell = Nothing
+                    View.ClearSelection()
+                Else
+                    Dim col = fCurCol
+                    If col < 0 OrElse Not View.Columns(col).Visible Then col = View.Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index
+                    View.CurrentCell = View(col, fCurRow)
+                End If
+            Catch ex As Exception
+            Finally
+                fSyncing = False
+            End Try
+        End Sub
+
+        Private Sub View_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)
+            If fSyncing OrElse View.CurrentCell Is Nothing Then Return
+            fCurRow = View.CurrentCell.RowIndex
+            fCurCol = View.CurrentCell.ColumnIndex
+        End Sub
+
+        Private Sub View_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            Dim cell = Cells(e.RowIndex, e.ColumnIndex)
+            Dim align = Cols(e.ColumnIndex).CellStyle?.TextAlign
+            If align.HasValue AndAlso align <> iGContentAlignment.NotSet Then e.CellStyle.Alignment = CType(align.Value, DataGridViewContentAlignment)
+            Dim back = If(cell.BackColor.IsEmpty, Cols(e.ColumnIndex).CellStyle?.BackColor, cell.BackColor)
+            If back.HasValue AndAlso Not back.Value.IsEmpty Then e.CellStyle.BackColor = back.Value
+            If cell.Font IsNot Nothing Then e.CellStyle.Font = cell.Font
+        End Sub
+
+        Private Sub View_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso Cols(e.ColumnIndex).CellStyle?.SingleClickEdit = iGBool.True Then View.BeginEdit(True)
+        End Sub
+
+        ''' <summary>Editing starts when RequestEdit lets it; a column with a drop-down control opens it instead of a text box.</summary>
+        Private Sub View_CellBeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
+            Dim style = Cols(e.ColumnIndex).CellStyle
+            If fReadOnly OrElse style?.ReadOnly = iGBool.True Then
+                e.Cancel = True
+                Return
+            End If
+            Dim request As New iGRequestEditEventArgs(e.RowIndex, e.ColumnIndex)
+            RaiseEvent RequestEdit(Me, request)
+            If Not request.DoDefault Then
+                e.Cancel = True
+            ElseIf style?.DropDownControl IsNot Nothing Then
+                e.Cancel = True
+                ShowDropDown(style.DropDownControl, e.RowIndex, e.ColumnIndex)
+            End If
+        End Sub
+
+        Private Sub ShowDropDown(ByVal dd As IiGDropDownControl, ByVal row As Integer, ByVal col As Integer)
+            Dim ctl = dd.GetDropDownControl(Me, Font, GetType(IiGDropDownControl))
+            dd.SelectedItem = dd.GetItemByValue(Cells(row, col).Value, True)
+            dd.OnShowing()
+            fDropDown = dd
+            fEditRow = row
+            fEditCol = col
+            ctl.Size = New Size(Math.Max(dd.Width, 20), Math.Max(dd.Height, 20))
+            fPopup.Items.Clear()
+            fPopup.Items.Add(New ToolStripControlHost(ctl) With {.AutoSize = False, .Size = ctl.Size, .Margin = Padding.Empty, .Padding = Padding.Empty})
+            Dim r = View.GetCellDisplayRectangle(col, row, False)
+            fPopup.Show(View, New Point(r.Left, r.Bottom))
+            dd.OnShow()
+        End Sub
+
+        Private Sub CloseDropDown()
+            Dim dd = fDropDown
+            fDropDown = Nothing
+            fPopup.Close()
+            dd.OnHide()
+        End Sub
+
+        ''' <summary>The pop-up closed by a click elsewhere: the choice is kept only where CommitOnHide says so.</summary>
+        Private Sub Popup_Closed(ByVal sender As Object, ByVal e As ToolStripDropDownClosedEventArgs)
+            If fDropDown Is Nothing Then Return
+            If fDropDown.CommitOnHide Then CommitEditCurCell() Else CloseDropDown()
+        End Sub
+
+    End Class
+
+End Namespace
