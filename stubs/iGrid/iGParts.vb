@@ -141,7 +141,9 @@ Namespace TenTec.Windows.iGridLib
             End Get
             Set(ByVal value As Integer)
                 fGrid.View.RowTemplate.Height = value
-                fGrid.Sync(True)
+                For Each r As DataGridViewRow In fGrid.View.Rows
+                    r.Height = value
+                Next
             End Set
         End Property
     End Class

@@ -7,7 +7,7 @@ Namespace TenTec.Windows.iGridLib
         Inherits Control
         Implements ISupportInitialize
 
-        Friend ReadOnly View As New DataGridView With {.VirtualMode = True, .Dock = DockStyle.Fill, .RowHeadersVisible = False,
+        Friend ReadOnly View As New iGView With {.VirtualMode = True, .Dock = DockStyle.Fill, .RowHeadersVisible = False,
             .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .AllowUserToResizeRows = False,
             .ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing,
             .BackgroundColor = SystemColors.Window}
@@ -52,6 +52,7 @@ Namespace TenTec.Windows.iGridLib
             AddHandler View.KeyDown, Sub(s, e) OnKeyDown(e)
             AddHandler View.Paint, Sub(s, e) Footer.Panel.Invalidate()
             AddHandler fPopup.Closed, AddressOf Popup_Closed
+            AddHandler View.Rebound, AddressOf ShowCurCell
         End Sub
 
         Public ReadOnly Property Cols As iGColCollection
@@ -226,9 +227,6 @@ Namespace TenTec.Windows.iGridLib
                 Next
                 If rowsChanged Then
                     View.RowCount = If(Cols.Count = 0, 0, Rows.Count)
-                    For Each r As DataGridViewRow In View.Rows
-                        r.Height = DefaultRow.Height
-                    Next
                 End If
             Finally
                 fSyncing = False
@@ -255,7 +253,7 @@ Namespace TenTec.Windows.iGridLib
                     View.ClearSelection()
                 Else
                     Dim col = fCurCol
-                    If col < 0 OrElse Not View.Columns(col).Visible Then col = View.Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index
+                    If col < 0 OrElse Not Cols(col).Visible Then col = Cols.TakeWhile(Function(c) Not c.Visible).Count()
                     View.CurrentCell = View(col, fCurRow)
                 End If
             Catch ex As Exception
@@ -265,7 +263,7 @@ Namespace TenTec.Windows.iGridLib
         End Sub
 
         Private Sub View_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If fSyncing OrElse View.CurrentCell Is Nothing Then Return
+            If fSyncing OrElse View.Rebinding OrElse View.CurrentCell Is Nothing Then Return
             fCurRow = View.CurrentCell.RowIndex
             fCurCol = View.CurrentCell.ColumnIndex
         End Sub
@@ -329,6 +327,28 @@ Namespace TenTec.Windows.iGridLib
             If fDropDown.CommitOnHide Then CommitEditCurCell() Else CloseDropDown()
         End Sub
 
+    End Class
+
+    ''' <summary>
+    ''' The view makes its first cell current when its handle or binding context comes; Rebinding marks
+    ''' that, so the grid keeps its own current row (Nothing until set or clicked) and shows it again.
+    ''' </summary>
+    Friend Class iGView
+        Inherits DataGridView
+        Friend Rebinding As Boolean
+        Friend Event Rebound()
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            Rebinding = True
+            MyBase.OnHandleCreated(e)
+            Rebinding = False
+            RaiseEvent Rebound()
+        End Sub
+        Protected Overrides Sub OnBindingContextChanged(ByVal e As EventArgs)
+            Rebinding = True
+            MyBase.OnBindingContextChanged(e)
+            Rebinding = False
+            RaiseEvent Rebound()
+        End Sub
     End Class
 
 End Namespace
