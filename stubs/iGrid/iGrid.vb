@@ -19,7 +19,7 @@ Namespace TenTec.Windows.iGridLib
         Private fRowMode As Boolean
         ' The open drop-down, its pop-up, and the cell it edits.
         Private fDropDown As IiGDropDownControl
-        Private ReadOnly fPopup As New ToolStripDropDown With {.Padding = Padding.Empty}
+        Private fDropDownCtl As Control
         Private fEditRow, fEditCol As Integer
 
         Public Event AfterCommitEdit As EventHandler(Of iGAfterCommitEditEventArgs)
@@ -49,9 +49,10 @@ Namespace TenTec.Windows.iGridLib
             AddHandler View.CellMouseDown, Sub(s, e) If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then RaiseEvent CellMouseDown(Me, New iGCellMouseDownEventArgs(e.RowIndex, e.ColumnIndex))
             AddHandler View.CellMouseEnter, Sub(s, e) If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then RaiseEvent CellMouseEnter(Me, New iGCellMouseEnterLeaveEventArgs(e.RowIndex, e.ColumnIndex))
             AddHandler View.DoubleClick, Sub(s, e) OnDoubleClick(e)
-            AddHandler View.KeyDown, Sub(s, e) OnKeyDown(e)
+            AddHandler View.KeyDown, AddressOf View_KeyDown
+            ' Leaving the grid or closing its form commits the open text edit.
+            AddHandler View.Validating, Sub(s, e) If View.IsCurrentCellInEditMode Then View.EndEdit()
             AddHandler View.Paint, Sub(s, e) Footer.Panel.Invalidate()
-            AddHandler fPopup.Closed, AddressOf Popup_Closed
             AddHandler View.Rebound, AddressOf ShowCurCell
         End Sub
 
@@ -183,6 +184,12 @@ Namespace TenTec.Windows.iGridLib
             End If
         End Sub
 
+        ''' <summary>Keys go to the view, which raises the grid's KeyDown.</summary>
+        Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
+            MyBase.OnGotFocus(e)
+            View.Focus()
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
@@ -278,6 +285,14 @@ Namespace TenTec.Windows.iGridLib
             If cell.Font IsNot Nothing Then e.CellStyle.Font = cell.Font
         End Sub
 
+        ''' <summary>An arrow key with no current row (which the view leaves alone) makes the first row current.</summary>
+        Private Sub View_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+            If View.CurrentCell Is Nothing AndAlso Rows.Count > 0 AndAlso (e.KeyCode = Keys.Down OrElse e.KeyCode = Keys.Up) Then
+                View.BeginInvoke(Sub() If View.CurrentCell Is Nothing Then CurRow = Rows(0))
+            End If
+            OnKeyDown(e)
+        End Sub
+
         Private Sub View_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
             If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso Cols(e.ColumnIndex).CellStyle?.SingleClickEdit = iGBool.True Then View.BeginEdit(True)
         End Sub
@@ -299,30 +314,41 @@ Namespace TenTec.Windows.iGridLib
             End If
         End Sub
 
+        ''' <summary>
+        ''' Shows the drop-down control under the cell, over the form (kept inside it), with the focus;
+        ''' the cell's value picks its item.
+        ''' </summary>
         Private Sub ShowDropDown(ByVal dd As IiGDropDownControl, ByVal row As Integer, ByVal col As Integer)
+            Dim host As Control = If(FindForm(), Parent)
             Dim ctl = dd.GetDropDownControl(Me, Font, GetType(IiGDropDownControl))
             dd.SelectedItem = dd.GetItemByValue(Cells(row, col).Value, True)
             dd.OnShowing()
             fDropDown = dd
+            fDropDownCtl = ctl
             fEditRow = row
             fEditCol = col
-            ctl.Size = New Size(Math.Max(dd.Width, 20), Math.Max(dd.Height, 20))
-            fPopup.Items.Clear()
-            fPopup.Items.Add(New ToolStripControlHost(ctl) With {.AutoSize = False, .Size = ctl.Size, .Margin = Padding.Empty, .Padding = Padding.Empty})
             Dim r = View.GetCellDisplayRectangle(col, row, False)
-            fPopup.Show(View, New Point(r.Left, r.Bottom))
+            Dim p = host.PointToClient(View.PointToScreen(New Point(r.Left, r.Bottom)))
+            Dim w = Math.Max(dd.Width, 20), h = Math.Max(dd.Height, 20)
+            ctl.Bounds = New Rectangle(Math.Max(0, Math.Min(p.X, host.ClientSize.Width - w)), Math.Max(0, Math.Min(p.Y, host.ClientSize.Height - h)), w, h)
+            host.Controls.Add(ctl)
+            ctl.BringToFront()
+            ctl.Focus()
+            AddHandler ctl.Leave, AddressOf DropDown_Leave
             dd.OnShow()
         End Sub
 
         Private Sub CloseDropDown()
             Dim dd = fDropDown
             fDropDown = Nothing
-            fPopup.Close()
+            RemoveHandler fDropDownCtl.Leave, AddressOf DropDown_Leave
+            fDropDownCtl.Parent.Controls.Remove(fDropDownCtl)
+            View.Focus()
             dd.OnHide()
         End Sub
 
-        ''' <summary>The pop-up closed by a click elsewhere: the choice is kept only where CommitOnHide says so.</summary>
-        Private Sub Popup_Closed(ByVal sender As Object, ByVal e As ToolStripDropDownClosedEventArgs)
+        ''' <summary>The focus went elsewhere: the choice is kept only where CommitOnHide says so.</summary>
+        Private Sub DropDown_Leave(ByVal sender As Object, ByVal e As EventArgs)
             If fDropDown Is Nothing Then Return
             If fDropDown.CommitOnHide Then CommitEditCurCell() Else CloseDropDown()
         End Sub
