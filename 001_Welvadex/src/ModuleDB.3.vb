@@ -381,9 +381,9 @@ ErrorHandler:
                 ' Strips the time and sets it to 15:00. TimeSerial(15, 0, 0).ToOADate is 0.625 of
                 ' a day, so a whole-day OADate plus 0.625 gives 15:00 on that day. The parameter
                 ' is ByRef, so the caller's variable changes as well.
-                KlientaNotikumaDatums = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatums), Month(KlientaNotikumaDatums), Day(KlientaNotikumaDatums)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
+                KlientaNotikumaDatums = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatums), Month(KlientaNotikumaDatums), DateAndTime.Day(KlientaNotikumaDatums)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
 520:
-                KlientaNotikumaDatumsBeigas = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatumsBeigas), Month(KlientaNotikumaDatumsBeigas), Day(KlientaNotikumaDatumsBeigas)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
+                KlientaNotikumaDatumsBeigas = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatumsBeigas), Month(KlientaNotikumaDatumsBeigas), DateAndTime.Day(KlientaNotikumaDatumsBeigas)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
 
 1000:
 
@@ -525,9 +525,9 @@ ErrorHandler:
                 ' Same 15:00 normalization as above, and it changes the caller's variable. Here
                 ' the result is sent as a DateTime parameter, so the stored time comes from this
                 ' line.
-                KlientaNotikumaDatums = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatums), Month(KlientaNotikumaDatums), Day(KlientaNotikumaDatums)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
+                KlientaNotikumaDatums = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatums), Month(KlientaNotikumaDatums), DateAndTime.Day(KlientaNotikumaDatums)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
 520:
-                KlientaNotikumaDatumsBeigas = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatumsBeigas), Month(KlientaNotikumaDatumsBeigas), Day(KlientaNotikumaDatumsBeigas)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
+                KlientaNotikumaDatumsBeigas = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatumsBeigas), Month(KlientaNotikumaDatumsBeigas), DateAndTime.Day(KlientaNotikumaDatumsBeigas)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
 
 1000:
 
