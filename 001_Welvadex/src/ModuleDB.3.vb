@@ -661,4 +661,12 @@ ErrorHandler:
         cmd.Parameters.Add(name, VistaDBType.NVarChar).Value = If(value, String.Empty)
     End Sub
 
+    ''' <summary>
+    ''' The KlientsID of the company's own client record (Tips 0), whose structural units are the
+    ''' clients of Tips 10 with Tips1 set to it; 0 while there is none.
+    ''' </summary>
+    Public Function PasuPersonasKlientsID() As Integer
+        Return Val(Zalktis_DAL.DAL.SelectScalar("ModuleDB.PasuPersonasKlientsID", "SELECT TOP 1 KlientsID FROM Klients WHERE Tips = 0 ORDER BY KlientsID") & "")
+    End Function
+
 End Module
