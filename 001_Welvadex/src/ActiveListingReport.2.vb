@@ -25,7 +25,7 @@ Partial Public Class ActiveListingReport
     ''' Field names "1" to "9" must match the grid column keys read in FetchData, and must exist
     ''' before FetchData assigns them.
     ''' </summary>
-    Private Sub ActiveListingReport_DataInitialize(sender As Object, eArgs As EventArgs)
+    Private Sub ActiveListingReport_DataInitialize(sender As Object, eArgs As EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo Err_
 20:
 100:    Me.Fields.Add("1")
@@ -111,27 +111,27 @@ Err_:
     ''' Static keeps nRec between calls for this report instance, so each call reads the next grid
     ''' row; a new instance starts at row 0.
     ''' </summary>
-    Private Sub ActiveListingReport_FetchData(sender As Object, eArgs As FetchEventArgs)
+    Private Sub ActiveListingReport_FetchData(sender As Object, eArgs As FetchEventArgs) Handles Me.FetchData
 10:     On Error GoTo Err_
 
 20:     Static nRec As Integer
 30:     eArgs.EOF = False
 
-50:     If nRec > Frmpvn09.IGridPVN1II.Rows.Count - 1 Then
+50:     If nRec > Frmpvn09.SummaryGrid.Rows.Count - 1 Then
 60:         eArgs.EOF = True
 70:         Exit Sub
         End If
 
 100:    '.Value vai.FormattedValue, ja gridam TextBox bez formata
-110:    Me.Fields("1").Value = Frmpvn09.IGridPVN1II.Cells(nRec, "1").Value
-120:    Me.Fields("2").Value = Frmpvn09.IGridPVN1II.Cells(nRec, "2").Value
-130:    Me.Fields("3").Value = Frmpvn09.IGridPVN1II.Cells(nRec, "3").Value
-140:    Me.Fields("4").Value = Frmpvn09.IGridPVN1II.Cells(nRec, "4").Value
-150:    Me.Fields("5").Value = Frmpvn09.IGridPVN1II.Cells(nRec, "5").Value
-160:    Me.Fields("6").Value = Frmpvn09.IGridPVN1II.Cells(nRec, "6").Value
-170:    Me.Fields("7").Value = Frmpvn09.IGridPVN1II.Cells(nRec, "7").Value
-180:    Me.Fields("8").Value = Frmpvn09.IGridPVN1II.Cells(nRec, "8").Value
-181:    Me.Fields("9").Value = Frmpvn09.IGridPVN1II.Cells(nRec, "9").Value
+110:    Me.Fields("1").Value = Frmpvn09.SummaryGrid.Cells(nRec, "1").Value
+120:    Me.Fields("2").Value = Frmpvn09.SummaryGrid.Cells(nRec, "2").Value
+130:    Me.Fields("3").Value = Frmpvn09.SummaryGrid.Cells(nRec, "3").Value
+140:    Me.Fields("4").Value = Frmpvn09.SummaryGrid.Cells(nRec, "4").Value
+150:    Me.Fields("5").Value = Frmpvn09.SummaryGrid.Cells(nRec, "5").Value
+160:    Me.Fields("6").Value = Frmpvn09.SummaryGrid.Cells(nRec, "6").Value
+170:    Me.Fields("7").Value = Frmpvn09.SummaryGrid.Cells(nRec, "7").Value
+180:    Me.Fields("8").Value = Frmpvn09.SummaryGrid.Cells(nRec, "8").Value
+181:    Me.Fields("9").Value = Frmpvn09.SummaryGrid.Cells(nRec, "9").Value
 
 190:    nRec += 1
 
@@ -144,7 +144,7 @@ Err_:
 9060:   eArgs.EOF = True
     End Sub
 
-    Private Sub ActiveListingReport_ReportStart(sender As Object, eArgs As EventArgs)
+    Private Sub ActiveListingReport_ReportStart(sender As Object, eArgs As EventArgs) Handles Me.ReportStart
 10:     On Error GoTo Err_
 
 100:    arSetAinava(Me)

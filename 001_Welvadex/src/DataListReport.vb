@@ -118,20 +118,20 @@ Err_Renamed:
 
 30:     eArgs.EOF = False
 
-50:     If RecNr1 > VatEntryForm.IGridPVN1III.Rows.Count - 1 Then
+50:     If RecNr1 > VatEntryForm.PersonalLinesGrid.Rows.Count - 1 Then
 60:         eArgs.EOF = True
 70:         Exit Sub
         End If
 
 100:
-110:    Fields("1").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "1").Value
-120:    Fields("2").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "2").Value
-130:    Fields("3").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "3").Value
-140:    Fields("4").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "Summa").Value
-150:    Fields("5").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "PVN").Value
-160:    Fields("6").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "6").Value
-170:    Fields("7").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "7").Value
-180:    Fields("8").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "8").Value
+110:    Fields("1").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "1").Value
+120:    Fields("2").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "2").Value
+130:    Fields("3").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "3").Value
+140:    Fields("4").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "Summa").Value
+150:    Fields("5").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "PVN").Value
+160:    Fields("6").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "6").Value
+170:    Fields("7").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "7").Value
+180:    Fields("8").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "8").Value
 
 190:    RecNr1 = RecNr1 + 1
 

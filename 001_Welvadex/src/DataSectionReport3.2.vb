@@ -24,7 +24,7 @@ Partial Public Class DataSectionReport3
     ''' and 6. With no Handles clause, this runs only when attached to the report event with
     ''' AddHandler.
     ''' </summary>
-    Private Sub arpvn08pvn_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub arpvn08pvn_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo Err_
 20:
         ' cn is used only by the error handler to name the report in the log.
@@ -186,7 +186,7 @@ Err_:
     ''' Runs arSetPortrets on this report before any data is filled. Like DataInitialize, it has no
     ''' Handles clause.
     ''' </summary>
-    Private Sub arpvn08_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub arpvn08_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 10:     On Error GoTo Err_
 100:    arSetPortrets(Me)
 9000:   Exit Sub

@@ -1,6 +1,8 @@
 Partial Public Class DesignedSectionReport
   Inherits GrapeCity.ActiveReports.SectionReport
 
+  ' The designer part declares these labels; this second declaration stays out of the build.
+#If False Then
   ''' <summary>
   ''' Label152 down to Label142 hold the tax number one character each, with Label152 first.
   ''' </summary>
@@ -27,6 +29,7 @@ Partial Public Class DesignedSectionReport
   Private Property Label135 As GrapeCity.ActiveReports.SectionReportModel.Label
   Private Property Label137 As GrapeCity.ActiveReports.SectionReportModel.Label
   Private Property Label139 As GrapeCity.ActiveReports.SectionReportModel.Label
+#End If
   Private WithEvents Label385 As GrapeCity.ActiveReports.SectionReportModel.Label
   Private WithEvents Label386 As GrapeCity.ActiveReports.SectionReportModel.Label
   Private WithEvents Label387 As GrapeCity.ActiveReports.SectionReportModel.Label
@@ -46,7 +49,7 @@ Partial Public Class DesignedSectionReport
   ''' <summary>
   ''' The fields must exist before FetchData assigns them by the names "1" to "8".
   ''' </summary>
-  Private Sub arpvn08pvnli_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub arpvn08pvnli_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize
 10: On Error GoTo ErrorHandler
 20:
 100: Me.Fields.Add("1")
@@ -124,7 +127,7 @@ ErrorHandler:
   ''' Each call copies one row of IGridPVN1I into the eight fields and advances. An empty grid sets
   ''' EOF on the first call, so the report has no detail rows.
   ''' </summary>
-  Private Sub ar_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+  Private Sub ar_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 10: On Error GoTo ErrorHandler
 20:
     ' Static keeps the row index between FetchData calls for this report instance. Nothing here
@@ -156,7 +159,7 @@ ErrorHandler:
 9060: eArgs.EOF = True
   End Sub
 
-  Private Sub ar_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub ar_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 10: On Error GoTo ErrorHandler
 100: arSetAinava(Me)
 9000: Exit Sub

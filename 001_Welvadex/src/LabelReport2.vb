@@ -27,7 +27,7 @@ Partial Public Class LabelReport2
     ''' There is no Handles clause, so this runs only once it is attached to the report's
     ''' DataInitialize event.
     ''' </summary>
-    Private Sub arpvn09pvn_DataInitialize(sender As Object, e As EventArgs)
+    Private Sub arpvn09pvn_DataInitialize(sender As Object, e As EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo ErrorExit
 20:
 200:    Label122.Text = Mid(Frmpvn09.ComboBox1.Text.Trim, 1, 1)
@@ -186,7 +186,7 @@ ErrorExit:
     ''' before any label is filled. Like the data handler, it has no Handles clause and runs only
     ''' once it is attached.
     ''' </summary>
-    Private Sub arpvn09_ReportStart(sender As Object, e As EventArgs)
+    Private Sub arpvn09_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
 10:     On Error GoTo ErrorExit
 100:    arSetPortrets(Me)
 9000:   Exit Sub

@@ -117,21 +117,21 @@ ErrorHandler:
 20:     Static _initStage As Integer = 0
 30:     eArgs.EOF = False
 
-50:     If _initStage > VatEntryForm.IGridPVN1II.Rows.Count - 1 Then
+50:     If _initStage > VatEntryForm.ServicesGrid.Rows.Count - 1 Then
 60:         eArgs.EOF = True
 70:         Exit Sub
         End If
 
 
-110:    Me.Fields("1").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "1").Value
-120:    Me.Fields("2").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "2").Value
-130:    Me.Fields("3").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "3").Value
-140:    Me.Fields("4").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "4").Value
-150:    Me.Fields("5").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "5").Value
-160:    Me.Fields("6").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "6").Value
-170:    Me.Fields("7").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "7").Value
-180:    Me.Fields("8").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "8").Value
-181:    Me.Fields("9").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "9").Value
+110:    Me.Fields("1").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "1").Value
+120:    Me.Fields("2").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "2").Value
+130:    Me.Fields("3").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "3").Value
+140:    Me.Fields("4").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "4").Value
+150:    Me.Fields("5").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "5").Value
+160:    Me.Fields("6").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "6").Value
+170:    Me.Fields("7").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "7").Value
+180:    Me.Fields("8").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "8").Value
+181:    Me.Fields("9").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "9").Value
 
 
 190:    _initStage = _initStage + 1

@@ -14,6 +14,8 @@ Partial Public Class VatDeclarationReport
     Private WithEvents Line3 As GrapeCity.ActiveReports.SectionReportModel.Line
     Private WithEvents Line4 As GrapeCity.ActiveReports.SectionReportModel.Line
     Private WithEvents Line5 As GrapeCity.ActiveReports.SectionReportModel.Line
+    ' The designer part declares these labels; this second declaration stays out of the build.
+#If False Then
     Private Property Label142 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private Property Label143 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private Property Label144 As GrapeCity.ActiveReports.SectionReportModel.Label
@@ -37,6 +39,7 @@ Partial Public Class VatDeclarationReport
     Private Property Label135 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private Property Label137 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private Property Label139 As GrapeCity.ActiveReports.SectionReportModel.Label
+#End If
 
     ''' <summary>
     ''' The eight field names added here are the keys FetchData fills, so a renamed field must be
@@ -120,18 +123,18 @@ ErrorHandler:
 10:     On Error GoTo ErrorHandler
 20:     Static r As Integer
 30:     eArgs.EOF = False
-50:     If r > VatInputForm.IGridPVN1III.Rows.Count - 1 Then
+50:     If r > VatInputForm.VatGrid.Rows.Count - 1 Then
 60:         eArgs.EOF = True
 70:         Exit Sub
         End If
-110:    Me.Fields.Item("1").Value = VatInputForm.IGridPVN1III.Cells(r, "1").Value
-120:    Me.Fields.Item("2").Value = VatInputForm.IGridPVN1III.Cells(r, "2").Value
-130:    Me.Fields.Item("3").Value = VatInputForm.IGridPVN1III.Cells(r, "3").Value
-140:    Me.Fields.Item("4").Value = VatInputForm.IGridPVN1III.Cells(r, "Summa").Value
-150:    Me.Fields.Item("5").Value = VatInputForm.IGridPVN1III.Cells(r, "PVN").Value
-160:    Me.Fields.Item("6").Value = VatInputForm.IGridPVN1III.Cells(r, "6").Value
-170:    Me.Fields.Item("7").Value = VatInputForm.IGridPVN1III.Cells(r, "7").Value
-180:    Me.Fields.Item("8").Value = VatInputForm.IGridPVN1III.Cells(r, "8").Value
+110:    Me.Fields.Item("1").Value = VatInputForm.VatGrid.Cells(r, "1").Value
+120:    Me.Fields.Item("2").Value = VatInputForm.VatGrid.Cells(r, "2").Value
+130:    Me.Fields.Item("3").Value = VatInputForm.VatGrid.Cells(r, "3").Value
+140:    Me.Fields.Item("4").Value = VatInputForm.VatGrid.Cells(r, "Summa").Value
+150:    Me.Fields.Item("5").Value = VatInputForm.VatGrid.Cells(r, "PVN").Value
+160:    Me.Fields.Item("6").Value = VatInputForm.VatGrid.Cells(r, "6").Value
+170:    Me.Fields.Item("7").Value = VatInputForm.VatGrid.Cells(r, "7").Value
+180:    Me.Fields.Item("8").Value = VatInputForm.VatGrid.Cells(r, "8").Value
 190:    r = r + 1
 9000:   Exit Sub
 ' If a row fails before r is advanced, the next call would fail on the same row again, so EOF is

@@ -4,6 +4,8 @@ Imports GrapeCity.ActiveReports.SectionReportModel
 Partial Public Class VatDeclarationReport2
     Inherits GrapeCity.ActiveReports.SectionReport
 
+    ' The designer part declares these labels; this second declaration stays out of the build.
+#If False Then
     ''' <summary>
     ''' Val of an empty or non-numeric "atbildigapersona" is 0, so the director signs unless the key
     ''' holds a non-zero number.
@@ -31,6 +33,7 @@ Partial Public Class VatDeclarationReport2
     Private Property Label135 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private Property Label137 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private Property Label139 As GrapeCity.ActiveReports.SectionReportModel.Label
+#End If
     Private WithEvents Label384 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private WithEvents Label385 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private WithEvents Label386 As GrapeCity.ActiveReports.SectionReportModel.Label
@@ -50,7 +53,7 @@ Partial Public Class VatDeclarationReport2
     ''' fill eleven boxes in descending label order, Label152 getting character 3. Mid gives an
     ''' empty string past the end, so a short number leaves trailing boxes blank.
     ''' </summary>
-    Private Sub arpvn09pvn1iii_DataInitialize(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub arpvn09pvn1iii_DataInitialize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo ErrorHandler
 20:
 50:
@@ -137,26 +140,26 @@ ErrorHandler:
     ''' so one instance walks the grid once from row 0. Rows are read from the form's grid at fetch
     ''' time by position; fields 4 and 5 come from the "Summa" and "PVN" columns.
     ''' </summary>
-    Private Sub arpvn08pvn1iii_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub arpvn08pvn1iii_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 10:     On Error GoTo ErrorHandler
 
 20:     Static i As Integer = 0
 
 30:     eArgs.EOF = False
 
-50:     If i > Frmpvn09.IGridPVN1III.Rows.Count - 1 Then
+50:     If i > Frmpvn09.PersonalGrid.Rows.Count - 1 Then
 60:         eArgs.EOF = True
 70:         Exit Sub
         End If
 100:
-110:    Me.Fields("1").Value = Frmpvn09.IGridPVN1III.Cells(i, "1").Value
-120:    Me.Fields("2").Value = Frmpvn09.IGridPVN1III.Cells(i, "2").Value
-130:    Me.Fields("3").Value = Frmpvn09.IGridPVN1III.Cells(i, "3").Value
-140:    Me.Fields("4").Value = Frmpvn09.IGridPVN1III.Cells(i, "Summa").Value
-150:    Me.Fields("5").Value = Frmpvn09.IGridPVN1III.Cells(i, "PVN").Value
-160:    Me.Fields("6").Value = Frmpvn09.IGridPVN1III.Cells(i, "6").Value
-170:    Me.Fields("7").Value = Frmpvn09.IGridPVN1III.Cells(i, "7").Value
-180:    Me.Fields("8").Value = Frmpvn09.IGridPVN1III.Cells(i, "8").Value
+110:    Me.Fields("1").Value = Frmpvn09.PersonalGrid.Cells(i, "1").Value
+120:    Me.Fields("2").Value = Frmpvn09.PersonalGrid.Cells(i, "2").Value
+130:    Me.Fields("3").Value = Frmpvn09.PersonalGrid.Cells(i, "3").Value
+140:    Me.Fields("4").Value = Frmpvn09.PersonalGrid.Cells(i, "Summa").Value
+150:    Me.Fields("5").Value = Frmpvn09.PersonalGrid.Cells(i, "PVN").Value
+160:    Me.Fields("6").Value = Frmpvn09.PersonalGrid.Cells(i, "6").Value
+170:    Me.Fields("7").Value = Frmpvn09.PersonalGrid.Cells(i, "7").Value
+180:    Me.Fields("8").Value = Frmpvn09.PersonalGrid.Cells(i, "8").Value
 
 190:    i = i + 1
 9000:   Exit Sub
@@ -170,7 +173,7 @@ ErrorHandler:
 9060:   eArgs.EOF = True
     End Sub
 
-    Private Sub arpvn8pvn1iii_ReportStart(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub arpvn8pvn1iii_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
 10:     On Error GoTo ErrorHandler
 
 100:    arSetAinava(Me)

@@ -1,5 +1,5 @@
 Imports VistaDB.Provider
-Partial Class VatReportForm
+Partial Class VatInputForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents Label3 As System.Windows.Forms.Label

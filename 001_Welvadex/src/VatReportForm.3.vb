@@ -6,7 +6,7 @@ Imports VistaDB
 Imports VistaDB.Provider
 Imports System
 
-Partial Friend Class VatReportForm
+Partial Friend Class VatInputForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents VatGrid As TenTec.Windows.iGridLib.iGrid

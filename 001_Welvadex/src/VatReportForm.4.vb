@@ -1,6 +1,6 @@
 Imports VB = Microsoft.VisualBasic
 
-Partial Class VatReportForm
+Partial Class VatInputForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

@@ -1,7 +1,7 @@
-Partial Friend Class VatReportForm
+Partial Friend Class VatInputForm
 	Inherits System.Windows.Forms.Form
 
-    Private Sub Frmpvn08_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Frmpvn08_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
 10:     On Error GoTo Label1
 

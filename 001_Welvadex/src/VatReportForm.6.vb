@@ -1,6 +1,6 @@
 Imports TenTec.Windows.iGridLib
 Imports System.Data.OleDb
-Partial Friend Class VatReportForm
+Partial Friend Class VatInputForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
@@ -10,7 +10,7 @@ Partial Friend Class VatReportForm
     ''' Totals are recalculated after every committed edit. Errors go to Kluda with Erl, which
     ''' reports the numeric line label, so keep the labels.
     ''' </summary>
-    Private Sub IGridPVN_AfterCommitEdit(sender As Object, e As iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN_AfterCommitEdit(sender As Object, e As iGAfterCommitEditEventArgs) Handles IGridPVN.AfterCommitEdit
 
 10:     On Error GoTo ERRORS
 20:     AprekinatPVNkopsummas()
@@ -25,7 +25,7 @@ ERRORS:
     ''' Cells in columns 0, 1, 3 and 6, and cells whose back colour matches the horizontal grid line
     ''' colour, are committed unchanged.
     ''' </summary>
-    Private Sub IGrid1_BeforeCommitEdit1(sender As Object, e As iGBeforeCommitEditEventArgs)
+    Private Sub IGrid1_BeforeCommitEdit1(sender As Object, e As iGBeforeCommitEditEventArgs) Handles IGridPVN.BeforeCommitEdit
 
 10:     On Error GoTo errs
 
@@ -52,7 +52,7 @@ errs:
     ''' <summary>
     ''' This refuses editing for columns 0, 1, 3 and 5 and for greyed cells.
     ''' </summary>
-    Private Sub IGrid1_RequestEdit(sender As Object, e As iGRequestEditEventArgs)
+    Private Sub IGrid1_RequestEdit(sender As Object, e As iGRequestEditEventArgs) Handles IGridPVN.RequestEdit
 10:     On Error GoTo ERRORS
 
 20:     If e.ColIndex = 0 Or e.ColIndex = 1 Or e.ColIndex = 3 Or e.ColIndex = 5 Or IGridPVN.Cells(e.RowIndex, e.ColIndex).BackColor.Equals(IGridPVN.GridLines.Horizontal.Color) Then
@@ -67,7 +67,7 @@ ERRORS:
 9040:   Err.Clear()
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripButton1_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton1.Click
         Me.Close()
     End Sub
 
@@ -75,7 +75,7 @@ ERRORS:
     ''' Tabs 0 to 4 each map to one report, which is run before its document goes to the viewer. Any
     ''' other tab exits without a preview.
     ''' </summary>
-    Private Sub ToolStripButton2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripButton2_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton2.Click
 10:     On Error GoTo ERRORS
 
 100:    Dim frmv As New PrePrintForm

@@ -1,4 +1,4 @@
-Partial Class VatReportForm
+Partial Class VatInputForm
     Inherits System.Windows.Forms.Form
 #Region "Funkcijas"
 
@@ -10,7 +10,7 @@ Partial Class VatReportForm
     ''' overwritten, even though CheckFileExists is False. Only then is the writer created, so a
     ''' failed check leaves no file behind.
     ''' </summary>
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
 10:     On Error GoTo InError
 11:     If CInt(ComboBox1.Text) < 2013 Then
 12:         MessageBox.Show("Šis eksporta variants ir spēkā sākot ar 2018.gada 1.janvāri! Eksports netiks veikts!", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Error)

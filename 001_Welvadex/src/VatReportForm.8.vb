@@ -1,7 +1,7 @@
 Imports TenTec.Windows.iGridLib
 Imports System.Data.SqlTypes
 Imports System.Data.OleDb
-Partial Class VatReportForm
+Partial Class VatInputForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
@@ -15,7 +15,7 @@ Partial Class VatReportForm
     ''' must be set right after Rows.Add, before anything else adds or sorts rows. Summa and PVN
     ''' start as Decimal 0 to match the rounded values the edit handler stores.
     ''' </summary>
-    Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
 10:     On Error GoTo ErrorHandler
 20:     Me.IGridPVN1I.Rows.Add()
 21:     Me.IGridPVN1I.Cells(Me.IGridPVN1I.Rows.Count - 1, "1").Value = ""
@@ -40,7 +40,7 @@ ErrorHandler:
     ''' The two label and text box pairs follow the checkbox both ways, so they are hidden whenever
     ''' it is cleared.
     ''' </summary>
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
 10:     On Error GoTo ErrorHandler
 
 100:    If Me.CheckBox2.Checked = False Then
@@ -63,7 +63,7 @@ ErrorHandler:
     ''' RemoveAt takes the current row's index. With no current row the user is told and nothing is
     ''' removed.
     ''' </summary>
-    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
 10:     On Error GoTo ErrorHandler
 20:     If IsNothing(Me.IGridPVN1I.CurRow) Then
 30:         MessageBox.Show("Nav izvēlēta rinda nodzēšanai !", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -79,7 +79,7 @@ ErrorHandler:
     ''' Column "1" is left out of auto-sizing and keeps its width. Every other edited column is
     ''' resized to fit its content.
     ''' </summary>
-    Private Sub IGridPVN1I_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN1I_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGridPVN1I.AfterCommitEdit
 10:     On Error GoTo ErrorHandler
 
 100:    If Me.IGridPVN1I.Cols(e.ColIndex).Key <> "1" Then
@@ -94,7 +94,7 @@ ErrorHandler:
     ''' Columns are matched by index here, not by key. Indexes 3 and 4 get rounded amounts and index
     ''' 7 gets a date, so reordering the grid's columns changes which cells are converted.
     ''' </summary>
-    Private Sub IGridPVN1I_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs)
+    Private Sub IGridPVN1I_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs) Handles IGridPVN1I.BeforeCommitEdit
 10:     On Error GoTo ErrorHandler
 100:    If e.ColIndex = 3 Or e.ColIndex = 4 Then
 110:        If IsNumeric(e.NewText) = True Then
@@ -117,7 +117,7 @@ ErrorHandler:
 9580:   Me.Cursor = Cursors.Default
 9590:   Call Module1.Kluda("frmpvn08", "IGridPVN1I_BeforeCommitEdit", CStr(Erl()), CStr(Err.Number), Err.Source, Err.Description)
     End Sub
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 10:     On Error GoTo ErrorHandler
 100:    MessageBox.Show("Aprēķināt komanda aprēķina visu informāciju uzreiz visos pielikumos." & Chr(13) & Chr(10) & "Tad varat pārbaudīt visus pielikumus un ja nepieciešams, pielabot." & Chr(13) & Chr(10) & "Tikai tad var izdrukāt katru no pielikumiem vai sagatavot visu uzreiz uz 1 VID EDS failu.", "Īsā informācija", MessageBoxButtons.OK, MessageBoxIcon.Information)
 9560:   Exit Sub
@@ -129,7 +129,7 @@ ErrorHandler:
     ''' PersonalID starts at -1 for rows added by hand. The date starts at the current time, the
     ''' same as the edit fallback.
     ''' </summary>
-    Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button2.Click
 10:     On Error GoTo ErrorHandler
 20:     Me.VatGrid.Rows.Add()
 21:     Me.VatGrid.Cells(Me.VatGrid.Rows.Count - 1, "1").Value = ""
@@ -148,7 +148,7 @@ ErrorHandler:
 9580:   Me.Cursor = Cursors.Default
 9590:   Call Module1.Kluda("frmpvn08", "Button2_Click", CStr(Erl()), CStr(Err.Number), Err.Source, Err.Description)
     End Sub
-    Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
 10:     On Error GoTo ErrorHandler
 20:     If IsNothing(Me.VatGrid.CurRow) Then
 30:         MessageBox.Show("Nav izvēlēta rinda nodzēšanai !", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -160,7 +160,7 @@ ErrorHandler:
 9580:   Me.Cursor = Cursors.Default
 9590:   Call Module1.Kluda("frmpvn08", "Button1_Click", CStr(Erl()), CStr(Err.Number), Err.Source, Err.Description)
     End Sub
-    Private Sub IGridPVN1III_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN1III_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles VatGrid.AfterCommitEdit
 10:     On Error GoTo ErrorHandler
 100:    Me.VatGrid.Cols(e.ColIndex).AutoWidth()
 9560:   Exit Sub
@@ -172,7 +172,7 @@ ErrorHandler:
     ''' This handler has no error trap, so a failure in CDate or CDec reaches the grid instead of
     ''' Kluda. The date and amount checks touch different columns, so their order does not matter.
     ''' </summary>
-    Private Sub IGridPVN1III_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs)
+    Private Sub IGridPVN1III_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs) Handles VatGrid.BeforeCommitEdit
         If e.ColIndex = 7 Then
             If IsDate(e.NewText) = True Then
                 e.NewValue = CDate(e.NewText)
@@ -191,7 +191,7 @@ ErrorHandler:
     End Sub
 
 
-    Private Sub IGridPVN1II_AfterCommitEdit1(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN1II_AfterCommitEdit1(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles PvnSummaryGrid.AfterCommitEdit
         ' Column key "3" keeps its width. This handler has no error trap, unlike the other
         ' AfterCommitEdit handlers.
         If Me.PvnSummaryGrid.Cols(e.ColIndex).Key <> "3" Then Me.PvnSummaryGrid.Cols(e.ColIndex).AutoWidth()
@@ -200,7 +200,7 @@ ErrorHandler:
     ''' In this grid the date is at index 8, not 7. Button4 puts its date under key "9", and index 8
     ''' is where it is checked here.
     ''' </summary>
-    Private Sub IGridPVN1II_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs)
+    Private Sub IGridPVN1II_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs) Handles PvnSummaryGrid.BeforeCommitEdit
 10:     On Error GoTo ErrorHandler
 100:    If e.ColIndex = 3 Or e.ColIndex = 4 Then
 110:        If IsNumeric(e.NewText) = True Then
@@ -222,7 +222,7 @@ ErrorHandler:
 9580:   Me.Cursor = Cursors.Default
 9590:   Call Module1.Kluda("frmpvn08", "IGridPVN1II_BeforeCommitEdit", CStr(Erl()), CStr(Err.Number), Err.Source, Err.Description)
     End Sub
-    Private Sub IGridPVN2_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN2_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGridPVN2.AfterCommitEdit
 10:     On Error GoTo ErrorHandler
 100:    Me.IGridPVN2.Cols(e.ColIndex).AutoWidth()
 9560:   Exit Sub
@@ -235,7 +235,7 @@ ErrorHandler:
     ''' Columns "4" to "6" start at Decimal 0 and column "9" starts at the current time. This
     ''' matches the date column checked at index 8 when edits are committed.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 10:     On Error GoTo ErrorHandler
 20:     Me.PvnSummaryGrid.Rows.Add()
 30:     Me.PvnSummaryGrid.Cells(Me.PvnSummaryGrid.Rows.Count - 1, "4").Value = 0D
@@ -248,7 +248,7 @@ ErrorHandler:
 9220:   Me.Cursor = Cursors.Default
 9230:   Call Module1.Kluda("frmpvn08", "Button4_Click", CStr(Erl()), CStr(Err.Number), Err.Source, Err.Description)
     End Sub
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 10:     On Error GoTo ErrorHandler
 20:     If IsNothing(Me.PvnSummaryGrid.CurRow) Then
 30:         MessageBox.Show("Nav izvēlēta rinda nodzēšanai !", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -263,7 +263,7 @@ ErrorHandler:
 
 #End Region
 #Region "pasakumi pie PVN2 tabulas"
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
 10:     On Error GoTo ErrorHandler
 100:    PVN2_rindinas_pievienosana()
 9560:   Exit Sub
@@ -291,7 +291,7 @@ ErrorHandler:
 9590:   Call Module1.Kluda("frmpvn08", "PVN2_rindinas_pievienosana", CStr(Erl()), CStr(Err.Number), Err.Source, Err.Description)
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 10:     On Error GoTo ErrorHandler
 20:     If IsNothing(Me.IGridPVN2.CurRow) Then
 30:         MessageBox.Show("Nav izvēlēta rinda nodzēšanai !", "", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -1,4 +1,4 @@
-Partial Class VatReportForm
+Partial Class VatInputForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

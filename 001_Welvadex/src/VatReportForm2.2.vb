@@ -1,4 +1,4 @@
-Partial Friend Class VatReportForm2
+Partial Friend Class Frmpvn09
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents Label3 As Label

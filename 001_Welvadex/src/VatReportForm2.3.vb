@@ -1,6 +1,6 @@
 Imports VistaDB.Provider
 
-Partial Friend Class VatReportForm2
+Partial Friend Class Frmpvn09
     Inherits Form
 
     ''' <summary>

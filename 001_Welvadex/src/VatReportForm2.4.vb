@@ -2,7 +2,7 @@ Imports VB = Microsoft.VisualBasic
 Imports VistaDB.Provider
 Imports TenTec.Windows.iGridLib
 
-Partial Friend Class VatReportForm2
+Partial Friend Class Frmpvn09
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

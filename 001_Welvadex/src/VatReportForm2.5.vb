@@ -1,6 +1,6 @@
 Imports TenTec.Windows.iGridLib
 
-Partial Class VatReportForm2
+Partial Class Frmpvn09
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
@@ -14,7 +14,7 @@ Partial Class VatReportForm2
     ''' stores the strings "1" to "5", "T", "X" and "V", so code comparing those cell values has to
     ''' use the matching type for each grid.
     ''' </summary>
-    Private Sub Frmpvn09_Load(sender As Object, e As EventArgs)
+    Private Sub Frmpvn09_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 10:     On Error GoTo Err_
 90:
 100:    TabControl1.SelectedIndex = 0

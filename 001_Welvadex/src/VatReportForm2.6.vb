@@ -1,4 +1,4 @@
-Partial Friend Class VatReportForm2
+Partial Friend Class Frmpvn09
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
@@ -6,7 +6,7 @@ Partial Friend Class VatReportForm2
     ''' <summary>
     ''' Totals are recomputed after every committed grid edit; a failure is reported and swallowed.
     ''' </summary>
-    Private Sub IGridPVN_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGridPVN.AfterCommitEdit
 10:         On Error GoTo ErrorHandler
 
 20:         AprekinatPVNkopsummas()
@@ -18,7 +18,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton1.Click
         Close()
     End Sub
 
@@ -26,7 +26,7 @@ ErrorHandler:
     ''' Only tab indexes 0 to 4 map to a report; any other selection exits without showing the
     ''' preview window.
     ''' </summary>
-    Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2.Click
 
 10:     On Error GoTo ErrorHandler
 

@@ -1,6 +1,6 @@
 Imports System.Xml
 
-Partial Friend Class VatReportForm2
+Partial Friend Class Frmpvn09
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
@@ -9,7 +9,7 @@ Partial Friend Class VatReportForm2
     ''' from the year and period. Each check stops at the first bad row, selects that cell and
     ''' switches to its tab.
     ''' </summary>
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         ' Holds the list of type codes tested with IndexOf when writing PVN1 part III.
         Dim cn As String
 10:     On Error GoTo Kludas_Apstrade

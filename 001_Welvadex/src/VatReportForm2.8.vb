@@ -7,7 +7,7 @@ Imports Microsoft.VisualBasic.Compatibility
 
 #End Region
 
-Partial Friend Class VatReportForm2
+Partial Friend Class Frmpvn09
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
@@ -21,7 +21,7 @@ Partial Friend Class VatReportForm2
     ''' IGridPVN1I. A missing key raises an error after the row is already added, which leaves a row
     ''' with only some defaults set.
     ''' </summary>
-    Private Sub Command2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Command2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Command2.Click
         'pievienošanas poga
 
 10:     On Error GoTo ErrorHandler
@@ -53,7 +53,7 @@ ErrorHandler:
     ''' Visibility follows Checked both ways, so the extra fields hide again when unchecked, and
     ''' their text is not cleared.
     ''' </summary>
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
 
 10:     On Error GoTo ErrorHandler
 
@@ -82,7 +82,7 @@ ErrorHandler:
     ''' CurRow is Nothing when the grid has no current row, which includes an empty grid. Only the
     ''' current row is removed.
     ''' </summary>
-    Private Sub Command3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Command3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Command3.Click
         'dzēšanas poga
 
 10:     On Error GoTo ErrorHandler
@@ -107,7 +107,7 @@ ErrorHandler:
     ''' After each edit, every column except key "1" is resized to fit its content, and key "1"
     ''' keeps its width.
     ''' </summary>
-    Private Sub IGridPVN1I_AfterCommitEdit(ByVal sender As Object, ByVal e As iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN1I_AfterCommitEdit(ByVal sender As Object, ByVal e As iGAfterCommitEditEventArgs) Handles IGridPVN1I.AfterCommitEdit
 
 10:     On Error GoTo ErrorHandler
 
@@ -134,7 +134,7 @@ ErrorHandler:
     ''' keeps. Columns are matched by position, not by key, so moving a column changes which cells
     ''' get rounded or turned into dates.
     ''' </summary>
-    Private Sub IGridPVN1I_BeforeCommitEdit(ByVal sender As Object, ByVal e As iGBeforeCommitEditEventArgs)
+    Private Sub IGridPVN1I_BeforeCommitEdit(ByVal sender As Object, ByVal e As iGBeforeCommitEditEventArgs) Handles IGridPVN1I.BeforeCommitEdit
 
 10:     On Error GoTo ErrorHandler
 
@@ -166,7 +166,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         'Īsa informācija
 
 10:     On Error GoTo ErrorHandler
@@ -185,7 +185,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub Button2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub Button2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Button2.Click
         'pievienošanas poga
 
 10:     On Error GoTo ErrorHandler
@@ -214,7 +214,7 @@ ErrorHandler:
 9590:   Call Kluda("frmpvn09", "Button2_Click", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
 
-    Private Sub Button1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub Button1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Button1.Click
         'dzēšanas poga
 
 10:     On Error GoTo ErrorHandler
@@ -238,7 +238,7 @@ ErrorHandler:
     ''' <summary>
     ''' Here every column of PersonalGrid is resized, with no key left out.
     ''' </summary>
-    Private Sub IGridPVN1III_AfterCommitEdit(ByVal sender As Object, ByVal e As iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN1III_AfterCommitEdit(ByVal sender As Object, ByVal e As iGAfterCommitEditEventArgs) Handles PersonalGrid.AfterCommitEdit
 
 10:     On Error GoTo ErrorHandler
 
@@ -255,7 +255,7 @@ ErrorHandler:
     ''' This handler has no On Error, so an error here does not reach Kluda and goes on to the
     ''' caller. For example, "1e30" passes IsNumeric but is beyond Decimal range, so CDec fails.
     ''' </summary>
-    Private Sub IGridPVN1III_BeforeCommitEdit(ByVal sender As Object, ByVal e As iGBeforeCommitEditEventArgs)
+    Private Sub IGridPVN1III_BeforeCommitEdit(ByVal sender As Object, ByVal e As iGBeforeCommitEditEventArgs) Handles PersonalGrid.BeforeCommitEdit
 
         If e.ColIndex = 7 Then
             ' Any text that is not a date, including empty text, becomes the current date and
@@ -287,7 +287,7 @@ ErrorHandler:
     ''' <summary>
     ''' There is no error handler here either. Key "3" keeps its width.
     ''' </summary>
-    Private Sub IGridPVN1II_AfterCommitEdit1(ByVal sender As Object, ByVal e As iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN1II_AfterCommitEdit1(ByVal sender As Object, ByVal e As iGAfterCommitEditEventArgs) Handles SummaryGrid.AfterCommitEdit
 
 
         If SummaryGrid.Cols(e.ColIndex).Key <> "3" Then
@@ -303,7 +303,7 @@ ErrorHandler:
     ''' <summary>
     ''' The date column here is index 8, not 7 as in the other grids.
     ''' </summary>
-    Private Sub IGridPVN1II_BeforeCommitEdit(ByVal sender As Object, ByVal e As iGBeforeCommitEditEventArgs)
+    Private Sub IGridPVN1II_BeforeCommitEdit(ByVal sender As Object, ByVal e As iGBeforeCommitEditEventArgs) Handles SummaryGrid.BeforeCommitEdit
 
 
 10:     On Error GoTo ErrorHandler
@@ -333,7 +333,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub IGridPVN2_AfterCommitEdit(ByVal sender As Object, ByVal e As iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN2_AfterCommitEdit(ByVal sender As Object, ByVal e As iGAfterCommitEditEventArgs) Handles IGridPVN2.AfterCommitEdit
 
 
 10:     On Error GoTo ErrorHandler
@@ -351,7 +351,7 @@ ErrorHandler:
     ''' Only the amount columns and the date get defaults, so the text cells of a new row start
     ''' empty.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
         'pievienošanas poga
 
 10:     On Error GoTo ErrorHandler
@@ -373,7 +373,7 @@ ErrorHandler:
 9230:   Call Kluda("frmpvn09", "Button4_Click", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         'dzēšanas poga
 
 10:     On Error GoTo ErrorHandler
@@ -393,7 +393,7 @@ ErrorHandler:
 9230:   Call Kluda("frmpvn09", "Button3_Click", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button6.Click
 
 
         'šis ir kad tiek uzspiesta poga Pievienot rindu
@@ -437,7 +437,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button5.Click
         'šīs poga ir paredzēta datu dzēšanai no grida
 
 10:     On Error GoTo ErrorHandler

@@ -1,4 +1,4 @@
-Partial Friend Class VatReportForm3
+Partial Friend Class VatEntryForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents Label3 As System.Windows.Forms.Label

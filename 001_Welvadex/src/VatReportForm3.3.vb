@@ -1,7 +1,7 @@
 Imports VistaDB.Provider
 Imports System.Data.SqlClient
 
-Partial Friend Class VatReportForm3
+Partial Friend Class VatEntryForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

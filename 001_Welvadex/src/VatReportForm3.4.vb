@@ -1,5 +1,5 @@
 Imports VB = Microsoft.VisualBasic
-Partial Friend Class VatReportForm3
+Partial Friend Class VatEntryForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox

@@ -7,7 +7,7 @@ Imports System.Text
 Imports Microsoft
 Imports Microsoft.Win32
 
-Partial Class VatReportForm3
+Partial Class VatEntryForm
     Inherits System.Windows.Forms.Form
 
 

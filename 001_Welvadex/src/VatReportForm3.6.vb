@@ -1,4 +1,4 @@
-Partial Friend Class VatReportForm3
+Partial Friend Class VatEntryForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox

@@ -1,6 +1,6 @@
 Imports TenTec.Windows.iGridLib
 
-Partial Friend Class VatReportForm3
+Partial Friend Class VatEntryForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

@@ -25,6 +25,8 @@ Public Class frmMain
         mnuDatubaze.DropDownItems.Add("Eksportēt vaicājumu uz XLS", Nothing, Sub() EksportsXLS())
         mnuDatubaze.DropDownItems.Add(New ToolStripSeparator)
         mnuDatubaze.DropDownItems.Add("Iziet", Nothing, Sub() Close())
+        mnuPVN.DropDownItems.Add("PVN deklarācija (no 2022)", Nothing, Sub() ParaditF(Frmpvn09))
+        mnuPVN.DropDownItems.Add("PVN deklarācija (2018-2022)", Nothing, Sub() ParaditF(VatInputForm))
         mnuUzstadijumi.DropDownItems.Add("Tekstu sagatves", Nothing, Sub() ParaditF(frmtekstusagatves))
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)

@@ -274,7 +274,7 @@ Namespace TenTec.Windows.iGridLib
             fGrid.Sync(True)
             Return col
         End Function
-        ''' <summary>A column by its index (a number) or its key (a string).</summary>
+        ''' <summary>A column by its index (a number) or its key (a string, in any letter case).</summary>
         Default Public Overloads ReadOnly Property Item(ByVal indexOrKey As Object) As iGCol
             Get
                 Return MyBase.Item(IndexOf(indexOrKey))
@@ -284,7 +284,7 @@ Namespace TenTec.Windows.iGridLib
             If TypeOf indexOrKey Is iGCol Then Return MyBase.IndexOf(DirectCast(indexOrKey, iGCol))
             If Not TypeOf indexOrKey Is String Then Return CInt(indexOrKey)
             For i = 0 To Count - 1
-                If MyBase.Item(i).Key = CStr(indexOrKey) Then Return i
+                If String.Equals(MyBase.Item(i).Key, CStr(indexOrKey), StringComparison.OrdinalIgnoreCase) Then Return i
             Next
             Throw New ArgumentException("No column with the key " & CStr(indexOrKey))
         End Function
