@@ -3,6 +3,7 @@
 ' SQL dialect is translated statement by statement in Sql.vb.
 Imports System.ComponentModel
 Imports System.Data.Common
+Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
 Namespace VistaDB.Provider
@@ -55,7 +56,6 @@ Namespace VistaDB.Provider
                 .ReadOnly = Part("Open Mode").EndsWith("ReadOnly", StringComparison.OrdinalIgnoreCase)}
             Db = New SqliteConnection(b.ToString)
             Db.Open()
-            Sql.Register(Db)
         End Sub
 
         Public Sub Close()
@@ -134,24 +134,40 @@ Namespace VistaDB.Provider
 
         ''' <summary>
         ''' Runs every statement of CommandText in turn; the rows of the last one that returns columns
-        ''' are read whole into a table, so no SQLite statement stays open behind a reader.
+        ''' are read whole into a table, so no SQLite statement stays open behind a reader. A script's
+        ''' "DECLARE @name type = expression" keeps a value for the statements after it; PRINT is
+        ''' skipped.
         ''' </summary>
         Friend Function Run(ByRef changes As Integer) As DataTable
             Dim result As DataTable = Nothing
+            Dim values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+            For Each p As VistaDBParameter In Parameters
+                values(p.ParameterName) = Sql.ToDb(p.Value, p.VistaDBType)
+            Next
             For Each statement As String In Sql.Split(CommandText)
                 Dim file As String = Sql.CreateDatabaseFile(statement)
                 If file IsNot Nothing Then
                     Connection.Attach(file, True)
                     Continue For
                 End If
+                If Regex.IsMatch(statement, "^PRINT\b", RegexOptions.IgnoreCase) Then Continue For
                 If Connection.Db Is Nothing Then Throw New InvalidOperationException("The connection is not open.")
+                Dim declared As Match = Regex.Match(statement, "^DECLARE\s+(@\w+)\s+\w+\s*=\s*(.+)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+                If declared.Success Then statement = "SELECT " & declared.Groups(2).Value
                 For Each s As String In Sql.Translate(statement, Connection.Db)
                     Using c As New SqliteCommand(s, Connection.Db)
-                        For Each p As VistaDBParameter In Parameters
-                            If s.IndexOf(p.ParameterName, StringComparison.OrdinalIgnoreCase) >= 0 Then c.Parameters.AddWithValue(p.ParameterName, Sql.ToDb(p.Value, p.VistaDBType))
+                        For Each v As KeyValuePair(Of String, Object) In values
+                            If s.IndexOf(v.Key, StringComparison.OrdinalIgnoreCase) >= 0 Then c.Parameters.AddWithValue(v.Key, v.Value)
                         Next
                         Using r As SqliteDataReader = c.ExecuteReader()
-                            If r.FieldCount > 0 Then result = Sql.Load(r)
+                            If r.FieldCount > 0 Then
+                                Dim t As DataTable = Sql.Load(r)
+                                If Not declared.Success Then
+                                    result = t
+                                ElseIf t.Rows.Count > 0 Then
+                                    values(declared.Groups(1).Value) = t.Rows(0)(0)
+                                End If
+                            End If
                             If r.RecordsAffected > 0 Then changes += r.RecordsAffected
                         End Using
                     End Using

@@ -36,12 +36,112 @@ Namespace VistaDB.Provider
 
         ''' <summary>One statement of the engine's dialect as the SQLite statements that do its work.</summary>
         Friend Function Translate(ByVal statement As String, ByVal db As SqliteConnection) As List(Of String)
+            Dim m As Match = Regex.Match(statement, "^sp_rename\s+'\[?(\w+)\]?\.\[?(\w+)\]?'\s*,\s*'(\w+)'\s*,\s*'COLUMN'$", RegexOptions.IgnoreCase)
+            If m.Success Then Return New List(Of String) From {String.Format("ALTER TABLE [{0}] RENAME COLUMN [{1}] TO [{2}]", m.Groups(1).Value, m.Groups(2).Value, m.Groups(3).Value)}
+            m = Regex.Match(statement, "^ALTER\s+TABLE\s+\[?(\w+)\]?\s+ALTER\s+COLUMN\s+\[?(\w+)\]?\s+(.+)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If m.Success Then Return AlterColumn(m.Groups(1).Value, m.Groups(2).Value, Columns(Expressions(m.Groups(3).Value)), db)
+            m = Regex.Match(statement, "^ALTER\s+TABLE\s+(\[?\w+\]?)\s+ADD\s+(.+)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If m.Success Then Return SplitList(Columns(Expressions(m.Groups(2).Value))).ConvertAll(Function(c) "ALTER TABLE " & m.Groups(1).Value & " ADD COLUMN " & c)
+            statement = Expressions(statement)
+            If Regex.IsMatch(statement, "^CREATE\s+TABLE\b", RegexOptions.IgnoreCase) Then statement = Columns(statement)
+            m = Regex.Match(statement, "^SELECT\s+TOP\s+(\d+)\s+(.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If m.Success Then statement = "SELECT " & m.Groups(2).Value & " LIMIT " & m.Groups(1).Value
+            statement = Regex.Replace(statement, "^INSERT\s+(?!INTO\b)", "INSERT INTO ", RegexOptions.IgnoreCase)
             Return New List(Of String) From {statement}
         End Function
 
-        ''' <summary>The functions of the dialect that SQLite lacks, for every connection.</summary>
-        Friend Sub Register(ByVal db As SqliteConnection)
-        End Sub
+        ''' <summary>
+        ''' Column definitions: an IDENTITY key as SQLite's AUTOINCREMENT key, text compared without
+        ''' regard to case, decimals stored as REAL (read back as Decimal).
+        ''' </summary>
+        Private Function Columns(ByVal definitions As String) As String
+            definitions = Regex.Replace(definitions, "\bInt(?:eger)?\s+(?:NOT\s+NULL\s+)?IDENTITY\s*\(\s*\d+\s*,\s*\d+\s*\)\s+PRIMARY\s+KEY\b", "INTEGER NOT NULL PRIMARY KEY AUTOINCREMENT", RegexOptions.IgnoreCase)
+            definitions = Regex.Replace(definitions, "\bN?VarChar\s*\(\s*\d+\s*\)", "$0 COLLATE NOCASE", RegexOptions.IgnoreCase)
+            Return Regex.Replace(definitions, "\bDecimal\b", "Decimal Real", RegexOptions.IgnoreCase)
+        End Function
+
+        ''' <summary>
+        ''' The expression forms of the dialect, outside string literals: + beside a string joins
+        ''' text, #M/d/yyyy h:mm:ss AM# and 'yyyy-MM-ddThh:mm:ss' are dates, @@IDENTITY, GetDate(),
+        ''' YEAR(), LEN() and the [database schema] system table.
+        ''' </summary>
+        Private Function Expressions(ByVal statement As String) As String
+            Dim parts As String() = Regex.Split(statement, "('(?:[^']|'')*')")
+            For i As Integer = 0 To parts.Length - 1
+                If i Mod 2 = 1 Then
+                    parts(i) = Regex.Replace(parts(i), "^'(\d{4}-\d\d-\d\d)T(\d\d:\d\d:\d\d)'$", "'$1 $2'")
+                    Continue For
+                End If
+                Dim p As String = parts(i)
+                If i > 0 Then p = Regex.Replace(p, "^\s*\+", " ||")
+                If i < parts.Length - 1 Then p = Regex.Replace(p, "\+\s*$", "|| ")
+                p = Regex.Replace(p, "#(\d{1,2})/(\d{1,2})/(\d{4})(?:\s+(\d{1,2}):(\d\d):(\d\d)\s*([AP]M)?)?#", AddressOf DateLiteral, RegexOptions.IgnoreCase)
+                p = Regex.Replace(p, "@@IDENTITY\b", "last_insert_rowid()", RegexOptions.IgnoreCase)
+                p = Regex.Replace(p, "\bGetDate\s*\(\s*\)", Now.ToString("\'" & DateFormat & "\'", CultureInfo.InvariantCulture), RegexOptions.IgnoreCase)
+                p = Regex.Replace(p, "\bYEAR\s*\(\s*([\w.\[\]]+)\s*\)", "CAST(strftime('%Y', $1) AS INTEGER)", RegexOptions.IgnoreCase)
+                p = Regex.Replace(p, "\bLEN\s*\(", "length(", RegexOptions.IgnoreCase)
+                parts(i) = Regex.Replace(p, "\[database schema\]", SchemaTable, RegexOptions.IgnoreCase)
+            Next
+            Return String.Concat(parts)
+        End Function
+
+        Private Function DateLiteral(ByVal m As Match) As String
+            Dim hour As Integer = If(m.Groups(4).Success, CInt(m.Groups(4).Value), 0)
+            If m.Groups(7).Value.ToUpper = "PM" AndAlso hour < 12 Then hour += 12
+            If m.Groups(7).Value.ToUpper = "AM" AndAlso hour = 12 Then hour = 0
+            Return New Date(CInt(m.Groups(3).Value), CInt(m.Groups(1).Value), CInt(m.Groups(2).Value), hour,
+                If(m.Groups(5).Success, CInt(m.Groups(5).Value), 0), If(m.Groups(6).Success, CInt(m.Groups(6).Value), 0)).ToString("\'" & DateFormat & "\'", CultureInfo.InvariantCulture)
+        End Function
+
+        ''' <summary>The engine's system table: tables (typeid 1) and their indexes (typeid 2).</summary>
+        Private Const SchemaTable As String = "(SELECT m.rowid AS objectid, CASE m.type WHEN 'table' THEN 1 WHEN 'index' THEN 2 ELSE 0 END AS typeid, " &
+            "m.name COLLATE NOCASE AS name, CASE m.type WHEN 'index' THEN (SELECT t.rowid FROM sqlite_master t WHERE t.type = 'table' AND t.name = m.tbl_name) END AS foreignReference FROM sqlite_master m)"
+
+        ''' <summary>The items of a comma list, split outside parentheses and quotes.</summary>
+        Private Function SplitList(ByVal text As String) As List(Of String)
+            Dim list As New List(Of String)
+            Dim depth As Integer = 0, start As Integer = 0, quoted As Boolean = False
+            For i As Integer = 0 To text.Length
+                Dim c As Char = If(i < text.Length, text(i), ","c)
+                If c = "'"c Then quoted = Not quoted
+                If quoted Then Continue For
+                If c = "("c Then depth += 1
+                If c = ")"c Then depth -= 1
+                If c = ","c AndAlso depth = 0 Then
+                    list.Add(text.Substring(start, i - start).Trim)
+                    start = i + 1
+                End If
+            Next
+            Return list
+        End Function
+
+        ''' <summary>
+        ''' ALTER COLUMN, which SQLite lacks: the table is made again with the new column definition,
+        ''' its rows copied over and its indexes made again.
+        ''' </summary>
+        Private Function AlterColumn(ByVal table As String, ByVal column As String, ByVal definition As String, ByVal db As SqliteConnection) As List(Of String)
+            Dim create As String = Nothing
+            Dim indexes As New List(Of String)
+            Using c As New SqliteCommand("SELECT type, sql FROM sqlite_master WHERE tbl_name = @t COLLATE NOCASE AND sql IS NOT NULL", db)
+                c.Parameters.AddWithValue("@t", table)
+                Using r As SqliteDataReader = c.ExecuteReader()
+                    While r.Read()
+                        If r.GetString(0) = "table" Then create = r.GetString(1) Else indexes.Add(r.GetString(1))
+                    End While
+                End Using
+            End Using
+            If create Is Nothing Then Throw New InvalidOperationException("Table not found: " & table)
+            Dim open As Integer = create.IndexOf("("c)
+            Dim items As List(Of String) = SplitList(create.Substring(open + 1, create.LastIndexOf(")"c) - open - 1))
+            Dim k As Integer = items.FindIndex(Function(d) String.Equals(Regex.Match(d, "^[\[""]?(\w+)").Groups(1).Value, column, StringComparison.OrdinalIgnoreCase))
+            If k < 0 Then Throw New InvalidOperationException("Column not found: " & table & "." & column)
+            items(k) = "[" & column & "] " & definition
+            Dim temp As String = "[" & table & "_alter]"
+            Dim list As New List(Of String) From {"CREATE TABLE " & temp & " (" & String.Join(", ", items) & ")",
+                "INSERT INTO " & temp & " SELECT * FROM [" & table & "]", "DROP TABLE [" & table & "]", "ALTER TABLE " & temp & " RENAME TO [" & table & "]"}
+            list.AddRange(indexes)
+            Return list
+        End Function
 
         ''' <summary>A parameter value as SQLite stores it: dates as sortable text, decimals as REAL.</summary>
         Friend Function ToDb(ByVal value As Object, ByVal type As VistaDBType?) As Object
@@ -90,11 +190,11 @@ Namespace VistaDB.Provider
         Private Function FromDb(ByVal r As SqliteDataReader, ByVal i As Integer) As Object
             If r.IsDBNull(i) Then Return DBNull.Value
             Dim v As Object = r.GetValue(i)
-            If TypeOf v Is Long AndAlso CLng(v) >= Integer.MinValue AndAlso CLng(v) <= Integer.MaxValue Then Return CInt(v)
-            If r.GetDataTypeName(i) <> "" Then Return v
+            Dim type As String = r.GetDataTypeName(i).ToUpperInvariant
             Dim d As Date
-            If TypeOf v Is Double AndAlso Math.Abs(CDbl(v)) < 1.0E+28 Then Return Convert.ToDecimal(v)
-            If TypeOf v Is String AndAlso Date.TryParseExact(CStr(v), DateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
+            If type.StartsWith("DECIMAL") OrElse (type = "" AndAlso TypeOf v Is Double AndAlso Math.Abs(CDbl(v)) < 1.0E+28) Then Return Convert.ToDecimal(v)
+            If TypeOf v Is Long AndAlso CLng(v) >= Integer.MinValue AndAlso CLng(v) <= Integer.MaxValue Then Return CInt(v)
+            If type = "" AndAlso TypeOf v Is String AndAlso Date.TryParseExact(CStr(v), DateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
             Return v
         End Function
 
