@@ -381,9 +381,9 @@ ErrorHandler:
                 ' Strips the time and sets it to 15:00. TimeSerial(15, 0, 0).ToOADate is 0.625 of
                 ' a day, so a whole-day OADate plus 0.625 gives 15:00 on that day. The parameter
                 ' is ByRef, so the caller's variable changes as well.
-                KlientaNotikumaDatums = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatums), Month(KlientaNotikumaDatums), Day(KlientaNotikumaDatums)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
+                KlientaNotikumaDatums = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatums), Month(KlientaNotikumaDatums), DateAndTime.Day(KlientaNotikumaDatums)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
 520:
-                KlientaNotikumaDatumsBeigas = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatumsBeigas), Month(KlientaNotikumaDatumsBeigas), Day(KlientaNotikumaDatumsBeigas)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
+                KlientaNotikumaDatumsBeigas = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatumsBeigas), Month(KlientaNotikumaDatumsBeigas), DateAndTime.Day(KlientaNotikumaDatumsBeigas)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
 
 1000:
 
@@ -525,9 +525,9 @@ ErrorHandler:
                 ' Same 15:00 normalization as above, and it changes the caller's variable. Here
                 ' the result is sent as a DateTime parameter, so the stored time comes from this
                 ' line.
-                KlientaNotikumaDatums = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatums), Month(KlientaNotikumaDatums), Day(KlientaNotikumaDatums)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
+                KlientaNotikumaDatums = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatums), Month(KlientaNotikumaDatums), DateAndTime.Day(KlientaNotikumaDatums)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
 520:
-                KlientaNotikumaDatumsBeigas = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatumsBeigas), Month(KlientaNotikumaDatumsBeigas), Day(KlientaNotikumaDatumsBeigas)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
+                KlientaNotikumaDatumsBeigas = Date.FromOADate(DateSerial(Year(KlientaNotikumaDatumsBeigas), Month(KlientaNotikumaDatumsBeigas), DateAndTime.Day(KlientaNotikumaDatumsBeigas)).ToOADate + TimeSerial(15, 0, 0).ToOADate)
 
 1000:
 
@@ -660,5 +660,13 @@ ErrorHandler:
     Private Sub AddTextParameter(ByVal cmd As VistaDBCommand, ByVal name As String, ByVal value As String)
         cmd.Parameters.Add(name, VistaDBType.NVarChar).Value = If(value, String.Empty)
     End Sub
+
+    ''' <summary>
+    ''' The KlientsID of the company's own client record (Tips 0), whose structural units are the
+    ''' clients of Tips 10 with Tips1 set to it; 0 while there is none.
+    ''' </summary>
+    Public Function PasuPersonasKlientsID() As Integer
+        Return Val(Zalktis_DAL.DAL.SelectScalar("ModuleDB.PasuPersonasKlientsID", "SELECT TOP 1 KlientsID FROM Klients WHERE Tips = 0 ORDER BY KlientsID") & "")
+    End Function
 
 End Module
