@@ -157,7 +157,7 @@ Namespace VistaDB.Provider
                 For Each s As String In Sql.Translate(statement, Connection.Db)
                     Using c As New SqliteCommand(s, Connection.Db)
                         For Each v As KeyValuePair(Of String, Object) In values
-                            If s.IndexOf(v.Key, StringComparison.OrdinalIgnoreCase) >= 0 Then c.Parameters.AddWithValue(v.Key, v.Value)
+                            If Regex.IsMatch(s, Regex.Escape(v.Key) & "(?!\w)", RegexOptions.IgnoreCase) Then c.Parameters.AddWithValue(v.Key, v.Value)
                         Next
                         Using r As SqliteDataReader = c.ExecuteReader()
                             If r.FieldCount > 0 Then
