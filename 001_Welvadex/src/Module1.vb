@@ -939,6 +939,7 @@ Kluda:
     Friend Function DatubazeMape() As String
 10:     On Error GoTo Kluda
 100:    DatubazeMape = Left(System.Environment.SystemDirectory.ToString, 1) & ":\Datubaze"
+110:    If System.Environment.SystemDirectory = "" Then DatubazeMape = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Datubaze" ' no system drive (Mono on Linux): the home folder
 900:    Exit Function
 
 Kluda:

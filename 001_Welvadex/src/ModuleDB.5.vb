@@ -14,11 +14,11 @@ Partial Module ModuleDB
 20:
         Dim kludas As String = ""
 30:
-        ' The file path is appended to the connection string. Using disposes the connection and
-        ' command even though errors are resumed rather than thrown.
-        Using cnnDB As New VistaDB.Provider.VistaDBConnection(cnnStrMultiUserReadWrite & DatubazesFails)
+        ' The file path is appended to the connection string. Plain declarations, not Using blocks,
+        ' because Resume Next can't return into a Using block and would skip every later probe.
+        Dim cnnDB As New VistaDB.Provider.VistaDBConnection(cnnStrMultiUserReadWrite & DatubazesFails)
 40:
-            Using cmm As New VistaDB.Provider.VistaDBCommand("", cnnDB)
+            Dim cmm As New VistaDB.Provider.VistaDBCommand("", cnnDB)
 50:
                 ' If Open fails, execution continues, and each probe then fails too, so one
                 ' connection problem shows up as a report line for every table.
@@ -320,9 +320,9 @@ Partial Module ModuleDB
 1000:
                 cnnDB.Close()
 1010:
-            End Using
+            cmm.Dispose()
 1020:
-        End Using
+        cnnDB.Dispose()
 
 9000:
         ' A non-zero length converts to True. An empty kludas means no table, currency or index

@@ -69,7 +69,7 @@ Public Class frmSplash
     ''' schema and data files that ship in Kodi\.
     ''' </summary>
     Friend Function KoduDatubaze() As String
-        Dim Mape As String = My.Application.Info.DirectoryPath & "\Kodi\"
+        Dim Mape As String = AppDomain.CurrentDomain.BaseDirectory & "\Kodi\"
         Dim Fails As String = Mape & "Kodi.vdb6"
         If IO.File.Exists(Fails) Then Return Fails
         Using cnn As New VistaDB.Provider.VistaDBConnection("Open Mode = ExclusiveReadWrite")

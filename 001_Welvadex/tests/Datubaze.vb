@@ -41,7 +41,7 @@ Public Class Datubaze
 
     <Fact>
     Public Sub DBkontroleAtrodVeseluUnBojatuUzbuvi()
-        Using Dialogs As New Dialogi("OK", "OK")
+        Using Dialogs As New Dialogi("OK", "OK", "OK", "OK")
             DBcreate(Fails)
             DBupdate()
             Assert.True(DBkontrole(Fails))
@@ -57,6 +57,18 @@ Public Class Datubaze
             Assert.Contains("idx_HronoGram_HronoID", Zinojums)
             Assert.DoesNotContain("idx_Hrono_DokKlientsID", Zinojums)
             Assert.DoesNotContain("Tabula", Zinojums)
+            ' A changed table is reported, and the probes after it still run.
+            Using cnn As New VistaDB.Provider.VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite)
+                cnn.Open()
+                Using cmd As New VistaDB.Provider.VistaDBCommand("sp_rename 'Klients.Dokuments', 'Dok', 'COLUMN'", cnn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Dim Ieprieks As Integer = Dialogs.Teksti.Count
+            Assert.False(DBkontrole(Fails))
+            Zinojums = String.Join(vbLf, Dialogs.Teksti.Skip(Ieprieks))
+            Assert.Contains("Tabula Klients izmainīta uzbūve", Zinojums)
+            Assert.Contains("idx_HronoGram_HronoID", Zinojums)
         End Using
     End Sub
 

@@ -20,7 +20,7 @@ Friend Class Dialogi
         Dim Dialogs As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If Dialogs Is Nothing Then Exit Sub
         Dim Zinojums = Dialogs.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Teksti.Add(Dialogs.Text & ": " & If(Zinojums?.GetValue(Dialogs), String.Join(" ", Dialogs.Controls.OfType(Of Label).Select(Function(l) l.Text))))
+        Teksti.Add(Dialogs.Text & ": " & If(Zinojums?.GetValue(Dialogs), String.Join(" ", Dialogs.Controls.Cast(Of Control).Where(Function(c) TypeOf c Is Label OrElse TypeOf c Is TextBox).Select(Function(c) c.Text))))
         Dim Atbilde As String = If(Atbildes.Count > 0, Atbildes.Dequeue(), "Cancel")
         Dim Rezultats As DialogResult = DialogResult.OK
         If [Enum].GetNames(GetType(DialogResult)).Contains(Atbilde) Then

@@ -48,16 +48,17 @@ Public Class Dazadi
             ' the real key instead of the redirected one.
             If Not Environment.Is64BitOperatingSystem Then
                 'Searching in the 32bit region
-                result = Convert.ToString(My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\\Microsoft\\Cryptography").GetValue("MachineGuid"))
+                result = Convert.ToString(My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\\Microsoft\\Cryptography")?.GetValue("MachineGuid"))
             Else
                 'Searching in the 64bit region
                 Dim regVar = RegistryKey.OpenBaseKey(RegistryHive.LocalMachine, RegistryView.Registry64)
                 regVar = regVar.OpenSubKey("SOFTWARE\\Microsoft\\Cryptography")
-                result = Convert.ToString(regVar.GetValue("MachineGuid"))
+                result = Convert.ToString(regVar?.GetValue("MachineGuid"))
             End If
 
         Catch ex As Exception
-            ' The cursor is reset before reporting. Any failure returns "".
+            ' The cursor is reset before reporting. Any failure, or a machine with no such key, returns
+            ' "": KludaEx's log record calls this function again, so a missing key must not throw.
             Cursor.Current = Cursors.Default
             KludaEx("nav", ex)
         End Try
