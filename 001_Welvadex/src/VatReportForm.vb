@@ -162,8 +162,8 @@ ErrorExit:
   ''' <summary>
   ''' Returns the sum of posted (Kontets = 1) entries whose PVN mode maps from the return row, dated
   ''' within the whole months from Datums1's month to Datums2's month. The result starts at -1 and
-  ''' stays -1 on any error. When no entry matches, SUM yields NULL, CDec fails on it and -1 is
-  ''' returned. Rows 5201-5209 and 6201-6209 map to the same modes 481-489. An unlisted row leaves
+  ''' stays -1 on any error. When no entry matches, SUM yields NULL, which counts as 0. Rows
+  ''' 5201-5209 and 6201-6209 map to the same modes 481-489. An unlisted row leaves
   ''' the mode at 0. The upper bound is the last day of Datums2's month, from DateSerial(year, month
   ''' + 1, 0); for February 2024 that is day 29.
   ''' </summary>
@@ -240,7 +240,7 @@ ErrorExit:
          " AND Kontets = 1 AND PVNRezims = " & PVNRezims & _
          " AND DokDatums >= '" & Datums1.Year & "-" & Datums1.Month.ToString("00") & "-01" & "T00:00:00' " & _
           " AND DokDatums <= '" & Datums2.Year & "-" & Datums2.Month.ToString("00") & "-" & DateSerial(Datums2.Year, Datums2.Month + 1, 0).Day & "T23:59:59' "
-1010:   Summa_Rez_1 = CDec(cmdb.ExecuteScalar)
+1010:   Summa_Rez_1 = ConvertToDecimal(cmdb.ExecuteScalar)
 350:
       End Using
 360:

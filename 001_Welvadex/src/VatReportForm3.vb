@@ -193,7 +193,7 @@ Error_Renamed:
                                      " AND PVNRezims = " & PVNRezims & _
                                      " AND DokDatums >= '" & Datums1.Year & "-" & Datums1.Month.ToString("00") & "-01T00:00:00' " & _
                                      " AND DokDatums <= '" & Datums2.Year & "-" & Datums2.Month.ToString("00") & "-" & DateSerial(Datums2.Year, Datums2.Month + 1, 0).Day & "T23:59:59' "
-1010:           sumDecimal = CDec(writer.ExecuteScalar())
+1010:           sumDecimal = ConvertToDecimal(writer.ExecuteScalar())
 350:
             End Using
 360:
