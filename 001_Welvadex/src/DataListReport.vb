@@ -19,7 +19,7 @@ Partial Public Class DataListReport
     ''' The field names "1" to "8" must match the names FetchData assigns. The column captions
     ''' change only for EUR and otherwise keep their designed text.
     ''' </summary>
-    Private Sub arpvn37_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub arpvn37_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo Err_Renamed
 20:
 50:     If BilancesValuta = "EUR" Then
@@ -109,7 +109,7 @@ Err_Renamed:
     ''' columns "Summa" and "PVN" feed fields 4 and 5, and the other fields read the grid columns
     ''' with the same name.
     ''' </summary>
-    Private Sub arpvn37_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub arpvn37_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 10:     On Error GoTo Err_Renamed
 20:
         ' Kept between FetchData calls as the index of the next grid row to print; it starts at 0
@@ -145,7 +145,7 @@ Err_Renamed:
 9060:   eArgs.EOF = True
     End Sub
 
-    Private Sub arpvn_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub arpvn_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 10:     On Error GoTo Err_Renamed
 100:    arSetAinava(Me)
 9000:   Exit Sub

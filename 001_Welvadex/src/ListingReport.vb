@@ -23,7 +23,7 @@ Partial Public Class ListingReport
     ''' Sets up the page header and the field list before any row is fetched. Any error is logged
     ''' and cleared, so the report still prints with whatever labels were already filled.
     ''' </summary>
-    Private Sub arpvn36_DataInitialize(sender As Object, e As EventArgs)
+    Private Sub arpvn36_DataInitialize(sender As Object, e As EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo ErrorHandler
 
 50:     If BilancesValuta = "EUR" Then
@@ -112,7 +112,7 @@ ErrorHandler:
     ''' under the same names as the grid column keys. Static keeps the row index between calls on
     ''' this report instance, and nothing here resets it.
     ''' </summary>
-    Private Sub arpvn36_FetchData(sender As Object, eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub arpvn36_FetchData(sender As Object, eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 10:     On Error GoTo ErrorHandler
 20:     Static _initStage As Integer = 0
 30:     eArgs.EOF = False
@@ -149,7 +149,7 @@ ErrorHandler:
     ''' <summary>
     ''' The layout is applied in ReportStart so it is in place before rendering begins.
     ''' </summary>
-    Private Sub arpvn36_ReportStart(sender As Object, e As EventArgs)
+    Private Sub arpvn36_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
 10:     On Error GoTo ErrorHandler
 
 100:    Module1.arSetAinava(Me)

@@ -8,7 +8,7 @@ Partial Friend Class VatEntryForm
     ''' <summary>
     ''' Errors are reported but never stop the window closing, because e.Cancel is never set.
     ''' </summary>
-    Private Sub frmpvn07_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmpvn07_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 10:     On Error GoTo Error_Renamed
 
 100:    SetAtslega("frmpvn031-konts", TextBox2.Text.Trim)

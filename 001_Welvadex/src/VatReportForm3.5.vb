@@ -21,7 +21,7 @@ Partial Class VatEntryForm
     ''' only by that empty name. An existing file is never overwritten; the user must choose a new
     ''' name.
     ''' </summary>
-    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
 10:     On Error GoTo labojums
 
         '--------------------------------------------------------------------------------------------

@@ -12,7 +12,7 @@ Partial Friend Class VatEntryForm
     ''' following line. The amounts start as Decimal 0, not Integer, so they match the Decimal
     ''' values Apalot writes on edit.
     ''' </summary>
-    Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
         'pievienot rindu
 10:     On Error GoTo ErrorHandler
 
@@ -49,7 +49,7 @@ ErrorHandler:
     ''' Both label and text box pairs always follow the checkbox together, so all four controls are
     ''' either shown or hidden at once.
     ''' </summary>
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
         'parādam šo simbola rekviztu
 10:     On Error GoTo ErrorHandler
         '
@@ -79,7 +79,7 @@ ErrorHandler:
     ''' <summary>
     ''' If no row is current, the user sees a message and nothing is removed.
     ''' </summary>
-    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
         'rindu nodzēst
 10:     On Error GoTo ErrorHandler
 
@@ -98,7 +98,7 @@ ErrorHandler:
     ''' <summary>
     ''' The column keyed "1" keeps its width. Every other column is resized to fit after an edit.
     ''' </summary>
-    Private Sub IGridPVN1I_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN1I_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGridPVN1I.AfterCommitEdit
 10:     On Error GoTo ErrorHandler
 
 100:    If IGridPVN1I.Cols(e.ColIndex).Key <> "1" Then
@@ -117,7 +117,7 @@ ErrorHandler:
     ''' number, so "12abc" gives 12 and empty text gives 0, and the result is then passed through
     ''' Apalot.
     ''' </summary>
-    Private Sub IGridPVN1I_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs)
+    Private Sub IGridPVN1I_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs) Handles IGridPVN1I.BeforeCommitEdit
 10:     On Error GoTo ErrorHandler
 
 100:    If e.ColIndex = 3 Or e.ColIndex = 4 Then
@@ -149,7 +149,7 @@ ErrorHandler:
     End Sub
 
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 10:     On Error GoTo ErrorHandler
 
 100:    MessageBox.Show("Aprēķināt komanda aprēķina visu informāciju uzreiz visos pielikumos." & vbNewLine & "Tad varat pārbaudīt visus pielikumus un ja nepieciešams, pielabot." & vbNewLine & "Tikai tad var izdrukāt katru no pielikumiem vai sagatavot visu uzreiz uz 1 VID EDS failu.", "Īsā informācija", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
@@ -164,7 +164,7 @@ ErrorHandler:
     ''' PersonalID starts at -1 for a row entered by hand. Column "6" starts as empty text, even
     ''' though it is labelled as a date.
     ''' </summary>
-    Private Sub Button2_Click(eventSender As Object, eventArgs As EventArgs)
+    Private Sub Button2_Click(eventSender As Object, eventArgs As EventArgs) Handles Button2.Click
         'pievienot rindu
 10:     On Error GoTo ErrorHandler
 
@@ -200,7 +200,7 @@ ErrorHandler:
 9590:   Call Kluda(Me.Name, "Button2_Click", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
 
-    Private Sub Button1_Click(eventSender As Object, eventArgs As EventArgs)
+    Private Sub Button1_Click(eventSender As Object, eventArgs As EventArgs) Handles Button1.Click
         'rindu nodzēst
 10:     On Error GoTo ErrorHandler
 
@@ -216,7 +216,7 @@ ErrorHandler:
 9590:   Call Kluda(Me.Name, "Button1_Click", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
 
-    Private Sub IGridPVN1III_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN1III_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles PersonalLinesGrid.AfterCommitEdit
 10:     On Error GoTo ErrorHandler
 
 
@@ -233,7 +233,7 @@ ErrorHandler:
     ''' column 7 and columns 3 and 4 never overlap. These statements have no labels, so Erl reports
     ''' 10 for any error in them.
     ''' </summary>
-    Private Sub IGridPVN1III_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs)
+    Private Sub IGridPVN1III_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs) Handles PersonalLinesGrid.BeforeCommitEdit
 10:     On Error GoTo ErrorHandler
 
 
@@ -265,7 +265,7 @@ ErrorHandler:
     ''' This handler has no On Error trap, so an error here is not reported through Kluda. Column
     ''' "3" keeps its width.
     ''' </summary>
-    Private Sub IGridPVN1II_AfterCommitEdit1(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN1II_AfterCommitEdit1(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles ServicesGrid.AfterCommitEdit
 
 
         If ServicesGrid.Cols(e.ColIndex).Key <> "3" Then
@@ -278,7 +278,7 @@ ErrorHandler:
     ''' The same amount rules apply to columns 3 and 4, but this grid keeps its date at column 8,
     ''' not 7.
     ''' </summary>
-    Private Sub IGridPVN1II_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs)
+    Private Sub IGridPVN1II_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs) Handles ServicesGrid.BeforeCommitEdit
 10:     On Error GoTo ErrorHandler
 
 100:    If e.ColIndex = 3 Or e.ColIndex = 4 Then
@@ -309,7 +309,7 @@ ErrorHandler:
 9590:   Call Kluda(Me.Name, "IGridPVN1II_BeforeCommitEdit", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
 
-    Private Sub IGridPVN2_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGridPVN2_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGridPVN2.AfterCommitEdit
 10:     On Error GoTo ErrorHandler
 
 
@@ -325,7 +325,7 @@ ErrorHandler:
     ''' This resizes every column after any edit. The handler only takes plain EventArgs, so it does
     ''' not know which cell changed.
     ''' </summary>
-    Private Sub IGridPVN5_AfterCommitEdit(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub IGridPVN5_AfterCommitEdit(ByVal sender As Object, ByVal e As EventArgs) Handles IGridPVN5.AfterCommitEdit
         On Error GoTo ErrorHandler
 
 
@@ -341,7 +341,7 @@ ErrorHandler:
     ''' The amount column is found by its key "Summa", so this keeps working if columns are
     ''' reordered. These statements have no labels, so Erl reports 0.
     ''' </summary>
-    Private Sub IGridPVN5_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs)
+    Private Sub IGridPVN5_BeforeCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs) Handles IGridPVN5.BeforeCommitEdit
         On Error GoTo ErrorHandler
 
         If IGridPVN5.Cols(e.ColIndex).Key = "Summa" Then
@@ -363,7 +363,7 @@ ErrorHandler:
     ''' Only columns "4", "5", "6" (set to 0) and "9" (set to now) get values. All other cells of
     ''' the new row stay unset.
     ''' </summary>
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         '2015_04_03
         'jauna rinda 2. pielok II un 3 pielok
 10:     On Error GoTo ErrorHandler
@@ -384,7 +384,7 @@ ErrorHandler:
 9230:   Call Kluda(Me.Name, "Button4_Click", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         'rindu nodzēst
 10:     On Error GoTo ErrorHandler
 
@@ -400,7 +400,7 @@ ErrorHandler:
 9230:   Call Kluda(Me.Name, "Button3_Click", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         '
 10:     On Error GoTo ErrorHandler
 100:    PVN2_rindinas_pievienosana()

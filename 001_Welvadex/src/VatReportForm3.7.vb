@@ -4,7 +4,7 @@ Partial Friend Class VatEntryForm
     ''' <summary>
     ''' Deletes the current row; with no current row, only an error box is shown.
     ''' </summary>
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
 10:       On Error GoTo ers
 20:       If IsNothing(IGridPVN2.CurRow) Then
 30:           MessageBox.Show("Nav izvēlēta rinda nodzēšanai !", "", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -27,6 +27,7 @@ Public Class frmMain
         mnuDatubaze.DropDownItems.Add("Iziet", Nothing, Sub() Close())
         mnuPVN.DropDownItems.Add("PVN deklarācija (no 2022)", Nothing, Sub() ParaditF(Frmpvn09))
         mnuPVN.DropDownItems.Add("PVN deklarācija (2018-2022)", Nothing, Sub() ParaditF(VatInputForm))
+        mnuPVN.DropDownItems.Add("PVN deklarācija (2013-2017)", Nothing, Sub() ParaditF(VatEntryForm))
         mnuUzstadijumi.DropDownItems.Add("Tekstu sagatves", Nothing, Sub() ParaditF(frmtekstusagatves))
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)
