@@ -30,7 +30,8 @@ Partial Class VatInputForm
         ToolStripButton2 = New ToolStripButton("Drukāt")
         ToolStripButton3 = New ToolStripButton("Eksports uz VID EDS")
         ToolStripButton1 = New ToolStripButton("Aizvērt")
-        ToolStrip1 = New ToolStrip(New ToolStripItem() {ToolStripButton4, ToolStripButton2, ToolStripButton3, ToolStripButton1})
+        ToolStrip1 = New ToolStrip
+        ToolStrip1.Items.AddRange({ToolStripButton4, ToolStripButton2, ToolStripButton3, ToolStripButton1})
         ComboBox1 = New ComboBox With {.Width = 70}
         ComboBox2 = New ComboBox With {.Width = 110, .DropDownStyle = ComboBoxStyle.DropDownList}
         LinkLabel1 = New LinkLabel With {.Text = "Īsā informācija", .AutoSize = True}

@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Answers the modal dialogs that the program's code opens while a test runs, in order: an answer
 ''' that names a DialogResult ("OK", "Yes", "No", "Cancel") presses that button; any other answer is
-''' typed into the dialog's text box (or picked in its list) and then OK is pressed. The texts of
+''' typed into the dialog's text box (or picked in its list, or typed into an editable one: a file
+''' dialog's name) and then OK (or the dialog's accept button) is pressed. The texts of
 ''' every dialog answered are kept in Teksti.
 ''' </summary>
 Friend Class Dialogi
@@ -27,11 +28,14 @@ Friend Class Dialogi
             Rezultats = [Enum].Parse(GetType(DialogResult), Atbilde)
         Else
             For Each c As Control In Dialogs.Controls
-                If TypeOf c Is ComboBox Then DirectCast(c, ComboBox).SelectedIndex = DirectCast(c, ComboBox).FindStringExact(Atbilde)
+                Dim Saraksts = TryCast(c, ComboBox)
+                If Saraksts IsNot Nothing Then Saraksts.SelectedIndex = Saraksts.FindStringExact(Atbilde)
+                If Saraksts?.SelectedIndex < 0 AndAlso Saraksts.DropDownStyle <> ComboBoxStyle.DropDownList Then Saraksts.Text = Atbilde
                 If TypeOf c Is TextBox Then c.Text = Atbilde
             Next
         End If
         Dim Poga As Button = Dialogs.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Rezultats)
+        If Poga Is Nothing AndAlso Rezultats = DialogResult.OK Then Poga = TryCast(Dialogs.AcceptButton, Button)
         If Poga IsNot Nothing Then Poga.PerformClick() Else Dialogs.DialogResult = Rezultats
     End Sub
 
