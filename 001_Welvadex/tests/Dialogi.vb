@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Answers the modal dialogs that the program's code opens while a test runs, in order: an answer
 ''' that names a DialogResult ("OK", "Yes", "No", "Cancel") presses that button; any other answer is
-''' typed into the dialog's text box (or picked in its list, or typed into an editable one: a file
-''' dialog's name) and then OK (or the dialog's accept button) is pressed. The texts of
+''' typed into the dialog's text box (or picked in its list, or typed into an editable list that lacks
+''' it, as a file dialog's name) and then OK (or the dialog's accept button) is pressed. The texts of
 ''' every dialog answered are kept in Teksti.
 ''' </summary>
 Friend Class Dialogi
@@ -29,8 +29,11 @@ Friend Class Dialogi
         Else
             For Each c As Control In Dialogs.Controls
                 Dim Saraksts = TryCast(c, ComboBox)
-                If Saraksts IsNot Nothing Then Saraksts.SelectedIndex = Saraksts.FindStringExact(Atbilde)
-                If Saraksts?.SelectedIndex < 0 AndAlso Saraksts.DropDownStyle <> ComboBoxStyle.DropDownList Then Saraksts.Text = Atbilde
+                If Saraksts IsNot Nothing AndAlso Saraksts.FindStringExact(Atbilde) >= 0 Then
+                    Saraksts.SelectedIndex = Saraksts.FindStringExact(Atbilde)
+                ElseIf Saraksts IsNot Nothing AndAlso Saraksts.DropDownStyle <> ComboBoxStyle.DropDownList Then
+                    Saraksts.Text = Atbilde
+                End If
                 If TypeOf c Is TextBox Then c.Text = Atbilde
             Next
         End If
