@@ -23,6 +23,7 @@ Public Class frmMain
         mnuDatubaze.DropDownItems.Add("Pārbaudīt datubāzi", Nothing, Sub() DBkontrole(Sistēmdati.DBFails))
         mnuDatubaze.DropDownItems.Add("Pakot datubāzi", Nothing, Sub() Pakot())
         mnuDatubaze.DropDownItems.Add("Eksportēt vaicājumu uz XLS", Nothing, Sub() EksportsXLS())
+        mnuDatubaze.DropDownItems.Add("Lietotāji", Nothing, Sub() ParaditF(frmDBUsers))
         mnuDatubaze.DropDownItems.Add(New ToolStripSeparator)
         mnuDatubaze.DropDownItems.Add("Iziet", Nothing, Sub() Close())
         mnuUzstadijumi.DropDownItems.Add("Tekstu sagatves", Nothing, Sub() ParaditF(frmtekstusagatves))

@@ -47,7 +47,20 @@ Namespace VistaDB.Provider
             m = Regex.Match(statement, "^SELECT\s+TOP\s+(\d+)\s+(.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             If m.Success Then statement = "SELECT " & m.Groups(2).Value & " LIMIT " & m.Groups(1).Value
             statement = Regex.Replace(statement, "^INSERT\s+(?!INTO\b)", "INSERT INTO ", RegexOptions.IgnoreCase)
+            m = Regex.Match(statement, "^INSERT\s+INTO\s+\[?(\w+)\]?\s+(SELECT\b.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If m.Success Then statement = "INSERT INTO [" & m.Groups(1).Value & "] (" & String.Join(", ", FilledColumns(m.Groups(1).Value, db)) & ") " & m.Groups(2).Value
             Return New List(Of String) From {statement}
+        End Function
+
+        ''' <summary>The columns that an INSERT without a column list fills: all but the IDENTITY key.</summary>
+        Private Function FilledColumns(ByVal table As String, ByVal db As SqliteConnection) As List(Of String)
+            Dim list As New List(Of String)
+            Using c As New SqliteCommand("PRAGMA table_info([" & table & "])", db), r As SqliteDataReader = c.ExecuteReader()
+                While r.Read()
+                    If Not (Convert.ToInt32(r("pk")) = 1 AndAlso CStr(r("type")).ToUpperInvariant = "INTEGER") Then list.Add("[" & CStr(r("name")) & "]")
+                End While
+            End Using
+            Return list
         End Function
 
         ''' <summary>
