@@ -132,4 +132,13 @@ Public Class frmSplash
         DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
         Saglabat()
     End Sub
+
+    ''' <summary>Prints the list: arsplash, which reads DataGridView1, in the report preview.</summary>
+    Private Sub Command5_Click(sender As Object, e As EventArgs) Handles Command5.Click
+        Dim forma1 As New PrePrintForm
+        Dim report As New arsplash
+        report.Run()
+        forma1.Viewer1.Document = report.Document
+        forma1.ShowDialog(Me)
+    End Sub
 End Class

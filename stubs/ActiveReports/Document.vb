@@ -78,20 +78,24 @@ Namespace GrapeCity.ActiveReports.Document.Section
             Draw(g, bounds, System.Drawing.Text.TextRenderingHint.AntiAlias, 1, 1, DrawOptions.All)
         End Sub
 
-        ''' <summary>Draws the page into bounds, given in inches, scaled once more by scaleX and scaleY.</summary>
+        ''' <summary>
+        ''' Draws the page into bounds, given in inches, scaled once more by scaleX and scaleY. It
+        ''' draws in pixels with no transform, because libgdiplus places text wrongly in inch units.
+        ''' </summary>
         Public Sub Draw(g As Graphics, bounds As RectangleF, hint As System.Drawing.Text.TextRenderingHint, scaleX As Single, scaleY As Single, options As DrawOptions)
             If options = DrawOptions.None Then Return
             Dim state = g.Save()
-            g.PageUnit = GraphicsUnit.Inch
+            g.PageUnit = GraphicsUnit.Pixel
             g.TextRenderingHint = hint
-            g.TranslateTransform(bounds.X, bounds.Y)
-            g.ScaleTransform(bounds.Width / Size.Width * scaleX, bounds.Height / Size.Height * scaleY)
+            Dim kx = bounds.Width / Size.Width * scaleX * g.DpiX, ky = bounds.Height / Size.Height * scaleY * g.DpiY
+            Dim ox = bounds.X * g.DpiX, oy = bounds.Y * g.DpiY
+            Dim map = Function(r As RectangleF) New RectangleF(ox + r.X * kx, oy + r.Y * ky, r.Width * kx, r.Height * ky)
             If Watermark IsNot Nothing Then
                 Dim w = Watermark.Width / Watermark.HorizontalResolution, h = Watermark.Height / Watermark.VerticalResolution
-                g.DrawImage(Watermark, (Size.Width - w) / 2, (Size.Height - h) / 2, w, h)
+                g.DrawImage(Watermark, map(New RectangleF((Size.Width - w) / 2, (Size.Height - h) / 2, w, h)))
             End If
             For Each item In Items
-                item.Draw(g)
+                item.Draw(g, map(item.Bounds), ky)
             Next
             g.Restore(state)
         End Sub
@@ -121,18 +125,19 @@ Namespace GrapeCity.ActiveReports.Document.Section
             Return Math.Max(If(TryCast(Control, TextControl)?.Font?.Size, size), 1)
         End Function
 
-        Friend Sub Draw(g As Graphics)
+        ''' <summary>Draws the item at r, in pixels; perInch is the pixels of an inch.</summary>
+        Friend Sub Draw(g As Graphics, r As RectangleF, perInch As Single)
             Dim line = TryCast(Control, SectionReportModel.Line)
             If line IsNot Nothing Then
-                Using pen As New Pen(line.LineColor, line.LineWeight / 72)
-                    g.DrawLine(pen, Bounds.Location, New PointF(Bounds.Right, Bounds.Bottom))
+                Using pen As New Pen(line.LineColor, line.LineWeight / 72 * perInch)
+                    g.DrawLine(pen, r.Location, New PointF(r.Right, r.Bottom))
                 End Using
                 Return
             End If
             Dim shape = TryCast(Control, Shape)
             If shape IsNot Nothing Then
-                Using brush As New SolidBrush(shape.BackColor), pen As New Pen(shape.LineColor, 1 / 72)
-                    g.FillRectangle(brush, Bounds) : g.DrawRectangle(pen, Bounds.X, Bounds.Y, Bounds.Width, Bounds.Height)
+                Using brush As New SolidBrush(shape.BackColor), pen As New Pen(shape.LineColor, perInch / 72)
+                    g.FillRectangle(brush, r) : g.DrawRectangle(pen, r.X, r.Y, r.Width, r.Height)
                 End Using
                 Return
             End If
@@ -140,30 +145,30 @@ Namespace GrapeCity.ActiveReports.Document.Section
             If c Is Nothing Then Return
             If StyleOf("background-color") <> "" Then
                 Using brush As New SolidBrush(ColorTranslator.FromHtml(StyleOf("background-color")))
-                    g.FillRectangle(brush, Bounds)
+                    g.FillRectangle(brush, r)
                 End Using
             End If
             With c.Border
-                DrawSide(g, .TopStyle, .TopColor, Bounds.Left, Bounds.Top, Bounds.Right, Bounds.Top)
-                DrawSide(g, .BottomStyle, .BottomColor, Bounds.Left, Bounds.Bottom, Bounds.Right, Bounds.Bottom)
-                DrawSide(g, .LeftStyle, .LeftColor, Bounds.Left, Bounds.Top, Bounds.Left, Bounds.Bottom)
-                DrawSide(g, .RightStyle, .RightColor, Bounds.Right, Bounds.Top, Bounds.Right, Bounds.Bottom)
+                DrawSide(g, .TopStyle, .TopColor, perInch, r.Left, r.Top, r.Right, r.Top)
+                DrawSide(g, .BottomStyle, .BottomColor, perInch, r.Left, r.Bottom, r.Right, r.Bottom)
+                DrawSide(g, .LeftStyle, .LeftColor, perInch, r.Left, r.Top, r.Left, r.Bottom)
+                DrawSide(g, .RightStyle, .RightColor, perInch, r.Right, r.Top, r.Right, r.Bottom)
             End With
             If String.IsNullOrEmpty(Text) Then Return
             Dim family = "Arial", bold = StyleOf("font-weight") = "bold"
             If StyleOf("font-family") <> "" Then family = StyleOf("font-family")
             If c.Font IsNot Nothing Then family = c.Font.Name : bold = c.Font.Style = Global.GrapeCity.ActiveReports.Document.Drawing.FontStyle.Bold
             Dim align = If(c.Alignment <> TextAlignment.Left, c.Alignment.ToString().ToLowerInvariant(), StyleOf("text-align"))
-            Using font As New Font(family, FontSize(), If(bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point),
+            Using font As New Font(family, FontSize() / 72 * perInch, If(bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Pixel),
                   brush As New SolidBrush(c.ForeColor),
                   format As New StringFormat With {.Alignment = If(align = "center", StringAlignment.Center, If(align = "right", StringAlignment.Far, StringAlignment.Near))}
-                g.DrawString(Text, font, brush, Bounds, format)
+                g.DrawString(Text, font, brush, r, format)
             End Using
         End Sub
 
-        Private Shared Sub DrawSide(g As Graphics, style As BorderLineStyle, color As Color, x1 As Single, y1 As Single, x2 As Single, y2 As Single)
+        Private Shared Sub DrawSide(g As Graphics, style As BorderLineStyle, color As Color, perInch As Single, x1 As Single, y1 As Single, x2 As Single, y2 As Single)
             If style = BorderLineStyle.None Then Return
-            Using pen As New Pen(color, 1 / 72) With {.DashStyle = If(style = BorderLineStyle.Dot, Drawing2D.DashStyle.Dot, Drawing2D.DashStyle.Solid)}
+            Using pen As New Pen(color, perInch / 72) With {.DashStyle = If(style = BorderLineStyle.Dot, Drawing2D.DashStyle.Dot, Drawing2D.DashStyle.Solid)}
                 g.DrawLine(pen, x1, y1, x2, y2)
             End Using
         End Sub

@@ -55,8 +55,8 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             items.Add(">", Nothing, Sub() CurrentPage += 1)
             items.Add(">|", Nothing, Sub() CurrentPage = Integer.MaxValue)
             items.Add(New ToolStripSeparator)
-            items.Add("-", Nothing, Sub() Zoom = ActualZoom() / 1.25F)
-            items.Add("+", Nothing, Sub() Zoom = ActualZoom() * 1.25F)
+            items.Add("Zoom out", Nothing, Sub() Zoom = ActualZoom() / 1.25F)
+            items.Add("Zoom in", Nothing, Sub() Zoom = ActualZoom() * 1.25F)
             items.Add("Page width", Nothing, Sub() Zoom = -3)
             items.Add("Whole page", Nothing, Sub() Zoom = -2)
             While items.Count < 38
@@ -113,7 +113,7 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
         Friend Function ActualZoom() As Single
             Dim page = _document?.Pages.FirstOrDefault()
             If _zoom > 0 OrElse page Is Nothing Then Return Math.Max(_zoom, 0.1F)
-            Dim fitWidth = (_pane.ClientSize.Width - 20) / (page.Size.Width * _pane.ScreenDpi)
+            Dim fitWidth = (_pane.ClientSize.Width - 20 - SystemInformation.VerticalScrollBarWidth) / (page.Size.Width * _pane.ScreenDpi)
             If _zoom = -2 Then Return Math.Max(Math.Min(fitWidth, (_pane.ClientSize.Height - 20) / (page.Size.Height * _pane.ScreenDpi)), 0.1F)
             Return Math.Max(fitWidth, 0.1F)
         End Function

@@ -1,0 +1,137 @@
+Imports System.IO
+Imports System.Text
+Imports System.Text.RegularExpressions
+Imports GrapeCity.ActiveReports.Document.Section
+Imports GrapeCity.ActiveReports.Export.Image.Tiff.Section
+
+''' <summary>
+''' Issue 4: a report of the program (arsplash, the company list of frmSplash) runs on rows that the
+''' test puts into frmSplash's grid; frmSplash's print button shows it in PrePrintForm, whose export
+''' buttons write the files.
+''' </summary>
+Public Class ReportPreviewTests
+
+    Private Shared Function FillSplash(rows As Integer) As frmSplash
+        Dim splash = Global.Welvadex.My.MyProject.Forms.frmSplash
+        splash.DataGridView1.Rows.Clear()
+        For i = 1 To rows
+            splash.DataGridView1.Rows.Add("Uzņēmums " & i, "/dati/" & i & ".vdb6")
+        Next
+        Return splash
+    End Function
+
+    Private Shared Function Texts(page As Page) As List(Of String)
+        Return page.Items.Select(Function(i) i.Text).ToList()
+    End Function
+
+    Private Shared Function TextOf(page As Page, control As String) As String
+        Return page.Items.Single(Function(i) i.Control.Name = control).Text
+    End Function
+
+    <Fact>
+    Public Sub ArsplashPrintsTheCompanyListOnNumberedPages()
+        FillSplash(70)
+        Dim report As New arsplash
+        report.Run()
+
+        ' 67 rows of 0.156 in fit between the header and the footer of an A4 page (arSetPortrets).
+        Dim pages = report.Document.Pages
+        Assert.Equal(2, pages.Count)
+        Assert.Equal(New SizeF(8.27F, 11.69F), pages(0).Size)
+        Assert.Contains("Uzņēmuma nosaukums", Texts(pages(0)))
+        Assert.Contains("Uzņēmuma nosaukums", Texts(pages(1)))
+        Assert.Contains("Uzņēmums 1", Texts(pages(0)))
+        Assert.Contains("/dati/67.vdb6", Texts(pages(0)))
+        Assert.Contains("Uzņēmums 68", Texts(pages(1)))
+        Assert.DoesNotContain("Uzņēmums 68", Texts(pages(0)))
+        Assert.Contains(WelvadexVersija(), Texts(pages(1)))
+        ' Field3 runs the page number, Field4 shows the page count.
+        Assert.Equal("1", TextOf(pages(0), "Field3"))
+        Assert.Equal("2", TextOf(pages(1), "Field3"))
+        Assert.Equal("2", TextOf(pages(0), "Field4"))
+    End Sub
+
+    ''' <summary>Runs action while a timer hands each modal form that opens to answer.</summary>
+    Private Shared Sub AnswerDialogs(action As Action, answer As Action(Of Form))
+        Dim seen As New HashSet(Of Form)
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not seen.Contains(x)).ToList()
+                                           seen.Add(f)
+                                           answer(f)
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+    End Sub
+
+    ''' <summary>The texts that a PDF's content streams show, decoded through the font's Differences.</summary>
+    Private Shared Function PdfTexts(path As String) As List(Of String)
+        Dim pdf = Encoding.GetEncoding(28591).GetString(File.ReadAllBytes(path))
+        Dim names = Regex.Match(pdf, "/Differences \[128 ([^\]]*)\]").Groups(1).Value.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+        Return Regex.Matches(pdf, "\(((?:\\.|[^\\)])*)\) Tj").Cast(Of Match)().Select(
+            Function(m) String.Concat(Regex.Unescape(m.Groups(1).Value.Replace("\(", "(").Replace("\)", ")")).Select(
+                Function(c) If(AscW(c) >= 128, ChrW(Convert.ToInt32(names(AscW(c) - 128).Substring(4), 16)), c)))).ToList()
+    End Function
+
+    <Fact>
+    Public Sub PreviewExportsTheListAsTextPdfAndTiff()
+        Dim splash = FillSplash(3)
+        Dim folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
+        Directory.CreateDirectory(folder)
+        Dim files As New Queue(Of String)({"list.TXT", "list.PDF", "list.tif"}.Select(Function(n) Path.Combine(folder, n)))
+        Dim buttons As String() = Nothing, tiffError As Exception = Nothing
+        Dim pageCount = 0, errors As New List(Of Form)
+
+        splash.Show()
+        AnswerDialogs(Sub() splash.Command5.PerformClick(),
+            Sub(f)
+                Dim preview = TryCast(f, PrePrintForm)
+                If preview IsNot Nothing Then
+                    buttons = preview.Viewer1.Toolbar.ToolStrip.Items.Cast(Of ToolStripItem)().Take(8).Select(Function(i) i.Text).ToArray()
+                    pageCount = preview.Viewer1.Document.Pages.Count
+                    ' The buttons are clicked from the message loop, so that the timer answers their dialogs.
+                    preview.BeginInvoke(Sub()
+                                            For Each name In {"TXT", "PDF", "TIF"}
+                                                preview.Viewer1.Toolbar.ToolStrip.Items.OfType(Of ToolStripButton)().First(Function(b) b.Text = name).PerformClick()
+                                            Next
+                                            tiffError = Record.Exception(Sub() Call New TiffExport().Export(preview.Viewer1.Document, Path.Combine(folder, "direct.tif")))
+                                            preview.Close()
+                                        End Sub)
+                ElseIf f.Text = "Save As" Then
+                    f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = files.Dequeue()
+                    f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                Else
+                    errors.Add(f)
+                    f.Close()
+                End If
+            End Sub)
+        splash.Hide()
+
+        ' Load hid the design item and put the six export buttons after the first stock item.
+        Assert.Equal({"Design", "TIF", "TXT", "RTF", "PDF", "HTM", "XLS", ""}, buttons)
+        Assert.Equal(1, pageCount)
+        Dim text = File.ReadAllText(Path.Combine(folder, "list.TXT"))
+        Assert.Contains("Uzņēmuma nosaukums Datubāzes atrašanās vieta", text)
+        Assert.Contains("Uzņēmums 3 /dati/3.vdb6", text)
+
+        Dim pdf = Path.Combine(folder, "list.PDF")
+        Assert.StartsWith("%PDF-1.7", File.ReadAllText(pdf, Encoding.GetEncoding(28591)))
+        Assert.Contains("Uzņēmums 2", PdfTexts(pdf))
+        Assert.Contains("Datubāzes atrašanās vieta", PdfTexts(pdf))
+
+        ' The TIF button hands the pages to 002's TiffExportService. Mono's libgdiplus can't set
+        ' property items on an in-memory bitmap, so there the export fails in TiffTagWriter, the
+        ' button reports the error and the file stays empty.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Assert.IsType(Of NotSupportedException)(tiffError)
+            Assert.Contains("TiffTagWriter.WriteAdditionalTags", tiffError.StackTrace)
+            Assert.NotEmpty(errors)
+            Assert.Equal(0, New FileInfo(Path.Combine(folder, "list.tif")).Length)
+        Else
+            Assert.Null(tiffError)
+            Assert.True(New FileInfo(Path.Combine(folder, "list.tif")).Length > 0)
+        End If
+    End Sub
+End Class
