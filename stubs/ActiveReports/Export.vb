@@ -7,6 +7,20 @@ Imports System.Text
 Imports GrapeCity.ActiveReports.Document
 Imports GrapeCity.ActiveReports.Document.Section.Document.Filters
 
+Namespace GrapeCity.ActiveReports.Export
+
+    ''' <summary>What the exports share: Export, and Dispose for the callers' Using.</summary>
+    Public MustInherit Class SectionExport
+        Implements IDisposable
+
+        Public MustOverride Sub Export(document As SectionDocument, filePath As String)
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+    End Class
+
+End Namespace
+
 Namespace GrapeCity.ActiveReports.Export.Excel.Section
 
     Public Enum FileFormat
@@ -16,11 +30,11 @@ Namespace GrapeCity.ActiveReports.Export.Excel.Section
 
     ''' <summary>One worksheet row a text line, one cell a text, written by the SpreadBuilder workbook.</summary>
     Public Class XlsExport
-        Implements IDisposable
+        Inherits Global.GrapeCity.ActiveReports.Export.SectionExport
 
         Public Property FileFormat As FileFormat = FileFormat.Xls97Plus
 
-        Public Sub Export(document As SectionDocument, filePath As String)
+        Public Overrides Sub Export(document As SectionDocument, filePath As String)
             Dim book As New SpreadBuilder.Workbook
             book.Sheets.AddNew()
             Dim row = 0
@@ -32,9 +46,6 @@ Namespace GrapeCity.ActiveReports.Export.Excel.Section
             Next
             book.Save(filePath)
         End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
 End Namespace
@@ -43,9 +54,9 @@ Namespace GrapeCity.ActiveReports.Export.Html.Section
 
     ''' <summary>A page a block, a text line a paragraph.</summary>
     Public Class HtmlExport
-        Implements IDisposable
+        Inherits Global.GrapeCity.ActiveReports.Export.SectionExport
 
-        Public Sub Export(document As SectionDocument, filePath As String)
+        Public Overrides Sub Export(document As SectionDocument, filePath As String)
             Dim html As New StringBuilder("<!DOCTYPE html>" & vbLf & "<html><head><meta charset=""utf-8""><title>Report</title></head><body>" & vbLf)
             For Each page In document.Pages
                 html.Append("<div class=""page"">" & vbLf)
@@ -55,9 +66,6 @@ Namespace GrapeCity.ActiveReports.Export.Html.Section
                 html.Append("</div><hr>" & vbLf)
             Next
             File.WriteAllText(filePath, html.Append("</body></html>" & vbLf).ToString(), New UTF8Encoding(False))
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
@@ -76,12 +84,12 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
     ''' so the file has the version's header but is not PDF/A conformant.
     ''' </summary>
     Public Class PdfExport
-        Implements IDisposable
+        Inherits Global.GrapeCity.ActiveReports.Export.SectionExport
 
         Public Property Version As PdfVersion
         Public Property NeverEmbedFonts As String = ""
 
-        Public Sub Export(document As SectionDocument, filePath As String)
+        Public Overrides Sub Export(document As SectionDocument, filePath As String)
             Dim codes As New Dictionary(Of Char, Integer)
             Dim objects As New List(Of String) From {"<< /Type /Catalog /Pages 2 0 R >>", Nothing, Nothing}
             Dim kids As New List(Of String)
@@ -126,9 +134,6 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
                 write("trailer" & vbLf & "<< /Size " & objects.Count + 1 & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & xref & vbLf & "%%EOF" & vbLf)
             End Using
         End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
 End Namespace
@@ -137,9 +142,9 @@ Namespace GrapeCity.ActiveReports.Export.Word.Section
 
     ''' <summary>An RTF document: a text line a paragraph, a page break between pages.</summary>
     Public Class RtfExport
-        Implements IDisposable
+        Inherits Global.GrapeCity.ActiveReports.Export.SectionExport
 
-        Public Sub Export(document As SectionDocument, filePath As String)
+        Public Overrides Sub Export(document As SectionDocument, filePath As String)
             Dim rtf As New StringBuilder("{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\f0\fs20" & vbLf)
             For Each page In document.Pages
                 If page IsNot document.Pages(0) Then rtf.Append("\page" & vbLf)
@@ -158,9 +163,6 @@ Namespace GrapeCity.ActiveReports.Export.Word.Section
             Next
             File.WriteAllText(filePath, rtf.Append("}" & vbLf).ToString(), Encoding.ASCII)
         End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
 End Namespace
@@ -169,14 +171,11 @@ Namespace GrapeCity.ActiveReports.Export.Xml.Section
 
     ''' <summary>UTF-8 text: a line a text line, a form feed between pages.</summary>
     Public Class TextExport
-        Implements IDisposable
+        Inherits Global.GrapeCity.ActiveReports.Export.SectionExport
 
-        Public Sub Export(document As SectionDocument, filePath As String)
+        Public Overrides Sub Export(document As SectionDocument, filePath As String)
             File.WriteAllText(filePath, String.Join(vbFormFeed, document.Pages.Select(
                 Function(p) String.Concat(p.Lines().Select(Function(l) String.Join(" ", l) & vbCrLf)))), Encoding.UTF8)
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
@@ -194,19 +193,16 @@ Namespace GrapeCity.ActiveReports.Export.Image.Tiff.Section
 
     ''' <summary>Hands the pages to the TIFF export service, loaded by type name from the program's folder.</summary>
     Public Class TiffExport
-        Implements IDisposable
+        Inherits Global.GrapeCity.ActiveReports.Export.SectionExport
 
         Private Const ServiceType = "GrapeCity.ActiveReports.Export.Image.Win.TiffExportService, GrapeCity.ActiveReports.Export.Image.Win"
         Private ReadOnly _settings As New Internal.ExportSettings
 
-        Public Sub Export(document As SectionDocument, filePath As String)
+        Public Overrides Sub Export(document As SectionDocument, filePath As String)
             Dim service = DirectCast(Activator.CreateInstance(Type.GetType(ServiceType, True)), Internal.ITiffExport)
             Using stream As New FileStream(filePath, FileMode.Create, FileAccess.ReadWrite)
                 service.Export(_settings, document.Pages.Cast(Of IFilteredPage)(), document, "", stream)
             End Using
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
