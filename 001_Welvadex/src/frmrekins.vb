@@ -4,7 +4,8 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 ''' <summary>
 ''' The invoice, with the members arrekins reads: the document name (Combo101), series (Combo1) and
 ''' number (txtFields), the date (DateTimePicker1), the client (ComboBox1, ItemData = KlientsID), the
-''' payment terms (Combo5), notes (TextBox1), the places of issue and receipt, the item lines of
+''' payment terms (Combo5), notes (TextBox1), the places of issue (TB_Sanem_Vieta) and receipt
+''' (TB_Izsn_Vieta), as arrekins prints them beside its labels, the item lines of
 ''' IGrid1 (name "1", unit "2", quantity "3", price "4", amount "5") and the totals of IGrid2: row 0
 ''' the sum, row 1 the VAT rate (-1: none), the VAT and the VAT mode of the lines, row 2 the total.
 ''' It posts the invoice (Hrono DokTips 7; a HronoGram row a line, Tips 0, and one VAT row, Tips 1,
@@ -53,7 +54,7 @@ Public Class frmrekins
         IGrid2.Cells(0, 0).Value = "Kopā"
         IGrid2.Cells(2, 0).Value = "Kopējā summa"
         Izkartot(Me, {"Dokuments:", Combo101, "Datums:", DateTimePicker1, "Sērija:", Combo1, "Numurs:", txtFields, "Saņēmējs:", ComboBox1, "Apmaksas termiņš:", Combo5,
-                      "Izsniegšanas vieta:", TB_Izsn_Vieta, "Saņemšanas vieta:", TB_Sanem_Vieta, "Piezīmes:", TextBox1},
+                      "Izsniegšanas vieta:", TB_Sanem_Vieta, "Saņemšanas vieta:", TB_Izsn_Vieta, "Piezīmes:", TextBox1},
                  {Command1, Command2, Command3, Command4, Command5, Command6, Command7, Command8, Statuss}, IGrid1, IGrid2)
         Jauns()
     End Sub
@@ -105,8 +106,8 @@ Public Class frmrekins
         Combo1.Text = h("DokSerija") & ""
         txtFields.Text = h("DokNumurs") & ""
         TextBox1.Text = h("Pamatojums") & ""
-        TB_Izsn_Vieta.Text = h("Fadr") & ""
-        TB_Sanem_Vieta.Text = h("Kadr") & ""
+        TB_Sanem_Vieta.Text = h("Fadr") & ""
+        TB_Izsn_Vieta.Text = h("Kadr") & ""
         Combo5.Text = h("Apmaksasveids") & ""
         IGrid1.Rows.Clear()
         For Each r As DataRow In Zalktis_DAL.DAL.GetDataTable(Name, "SELECT * FROM HronoGram WHERE HronoID = @ID AND Tips = 0 ORDER BY HronoGramID", {"@ID"}, New Object() {ID}).Rows
@@ -181,7 +182,7 @@ Public Class frmrekins
                          Skaitlis(Rinda.Cells("3").Value), Skaitlis(Rinda.Cells("4").Value), Likme, 0)
         Next
         If IGrid2.Cells(1, 1).Value <> 0 Then AddHronoGram(0, ID, IGrid2.Cells(1, 1).Value, IGrid2.Cells(1, 1).Value, 0, Rezims + 100, "PVN " & Likme & "%", "", 0, 0, Likme, 1)
-        AddHronopaligs(ID, Rekins, "", TB_Izsn_Vieta.Text, TB_Sanem_Vieta.Text, Combo5.Text, 0, 0, "", "", "", "", "", "", 0)
+        AddHronopaligs(ID, Rekins, "", TB_Sanem_Vieta.Text, TB_Izsn_Vieta.Text, Combo5.Text, 0, 0, "", "", "", "", "", "", 0)
         HronoID = ID
         txtFields.Text = Numurs
         Paradit("Grāmatots")
