@@ -4,8 +4,8 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 ''' <summary>
 ''' What the client, cash-order and invoice screens share: a combo of clients (VB6 ItemData =
 ''' KlientsID), the text templates of frmtekstusagatves, the lists of a posting row's journal column
-''' (HronoGram.IenemIzdevTips) and VAT mode (HronoGram.PVNRezims), the list of posted documents, and
-''' the plain layout of an entry screen.
+''' (HronoGram.IenemIzdevTips) and VAT mode (HronoGram.PVNRezims), printing, and the plain layout
+''' of an entry screen.
 ''' </summary>
 Friend Module Dokumenti
 
@@ -41,25 +41,6 @@ Friend Module Dokumenti
         Return If(IsNumeric(Vertiba), CDec(Vertiba), 0D)
     End Function
 
-    ''' <summary>The number AddHrono gives the next document of the date's year (Atslega "yyyy" + 1).</summary>
-    Friend Function NakamaisNumurs(ByVal Datums As Date) As String
-        Return CStr(Val(GetAtslega(CStr(Datums.Year))) + 1)
-    End Function
-
-    ''' <summary>A document is posted only with a client and an amount; else this says what is missing.</summary>
-    Friend Function VarGramatot(ByVal Klients As ComboBox, ByVal Summa As Decimal) As Boolean
-        Dim Zinojums As String = If(Klients.SelectedIndex = -1, "Nav izvēlēts klients!", If(Summa = 0, "Nav ievadīta summa!", ""))
-        If Zinojums <> "" Then MessageBox.Show(Zinojums, "Welvadex", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Return Zinojums = ""
-    End Function
-
-    ''' <summary>Asks, then reverses a posted document through Storno, which sets HronoID to 0.</summary>
-    Friend Function Stornet(ByRef HronoID As Integer) As Boolean
-        If HronoID = 0 OrElse MessageBox.Show("Stornēt šo dokumentu?", "Welvadex", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return False
-        Storno(HronoID)
-        Return HronoID = 0
-    End Function
-
     ''' <summary>The filled lines 0 to 19 of a text template of frmtekstusagatves, e.g. "txt-ienemier-pamat".</summary>
     Friend Function Sagataves(ByVal Kods As String) As String()
         Return Enumerable.Range(0, 20).Select(Function(i) GetAtslega(Kods & i)).Where(Function(t) Trim(t) <> "").ToArray()
@@ -84,7 +65,8 @@ Friend Module Dokumenti
     ''' <summary>
     ''' The VAT modes of a posting row (HronoGram.PVNRezims), each shown with the VAT return row that
     ''' sums it (VatReportForm*.PVNAtskrindsumma): 1xx the value of supplies, 2xx the VAT on them
-    ''' (1xx + 100), 3xx the value of purchases and 4xx their input VAT; 0 is outside VAT.
+    ''' (1xx + 100), 3xx the value of purchases and 4xx their input VAT; 0 is outside VAT. An invoice
+    ''' takes only the supplies (TikaiPiegades).
     ''' </summary>
     Friend Function PVNRezimi(Optional ByVal TikaiPiegades As Boolean = False) As iGDropDownList
         PVNRezimi = Saraksts("0|Bez PVN", "110|41 Ar PVN standartlikmi apliekamie darījumi", "111|41.1 Iekšzemē veiktie darījumi, par kuriem nodokli maksā saņēmējs",
@@ -110,19 +92,6 @@ Friend Module Dokumenti
         For Each v In Vienumi
             Saraksts.Items.Add(CInt(v.Split("|"c)(0)), v.Split("|"c)(1))
         Next
-    End Function
-
-    ''' <summary>
-    ''' Lets the user pick a posted document of one kind (Hronopaligs.Dokumentaveids), newest first;
-    ''' returns its HronoID, or 0.
-    ''' </summary>
-    Friend Function IzveletiesDokumentu(ByVal Dokumentaveids As Integer) As Integer
-        Dim Saraksts As DataTable = Zalktis_DAL.DAL.GetDataTable("Dokumenti", "SELECT Hrono.HronoID, DokDatums, DokSerija, DokNumurs, Uzvards, Vards, Kontets FROM Hrono, Hronopaligs, Klients " &
-            "WHERE Hrono.HronoID = Hronopaligs.HronoID AND DokKlientsID = KlientsID AND Dokumentaveids = @Veids ORDER BY DokDatums DESC, Hrono.HronoID DESC", {"@Veids"}, New Object() {Dokumentaveids})
-        Dim Nr As Integer = If(Saraksts.Rows.Count > 0, 0, -1)
-        If ComboInputBox("Atvērt dokumentu", "Dokuments:", Nr, Saraksts.Rows.Cast(Of DataRow).Select(Function(r) CDate(r("DokDatums")).ToString("dd.MM.yyyy") & "  " &
-            Trim(r("DokSerija") & " " & r("DokNumurs")) & "  " & Trim(r("Uzvards") & " " & r("Vards")) & If(r("Kontets") = 2, "  (stornēts)", "")).ToArray()) <> DialogResult.OK OrElse Nr < 0 Then Return 0
-        Return Saraksts.Rows(Nr)("HronoID")
     End Function
 
     ''' <summary>

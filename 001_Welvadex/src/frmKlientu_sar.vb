@@ -16,8 +16,8 @@ Public Class frmKlientu_sar
 
     Public Sub New()
         Me.Text = "Klienti"
-        For Each k In {"KlientsID|ID", "Nosaukums|Nosaukums", "Tips|Tips", "NMR|Reģ. nr.", "Iela|Iela", "Pilseta|Pilsēta", "PastsID|Pasta indekss", "PVN|PVN reģ. nr."}
-            IGrid1.Cols.Add(k.Split("|"c)(0), k.Split("|"c)(1), If(k.StartsWith("Nos"), 220, 90))
+        For Each k In {"KlientsID|ID|40", "Nosaukums|Nosaukums|200", "Tips|Tips|110", "NMR|Reģ. nr.|80", "Iela|Iela|80", "Pilseta|Pilsēta|80", "PastsID|Pasta indekss|80", "PVN|PVN reģ. nr.|80"}
+            IGrid1.Cols.Add(k.Split("|"c)(0), k.Split("|"c)(1), k.Split("|"c)(2))
         Next
         IGrid1.Cols("Tips").CellStyle.DropDownControl = Saraksts(KlientuTipi)
         Izkartot(Me, {}, {Command1, Command2, Command3, Command4}, IGrid1)

@@ -12,8 +12,9 @@ Public Class frmienemieraksts
         End Get
     End Property
 
-    Protected Overrides Function Atskaite(ByVal Izdruka As Integer) As GrapeCity.ActiveReports.SectionReport
-        If Izdruka = 0 Then Return New arkasesienemord
+    ''' <summary>The order's print in the layout chosen in ComboBox3.</summary>
+    Protected Overrides Function Atskaite() As GrapeCity.ActiveReports.SectionReport
+        If ComboBox3.SelectedIndex = 0 Then Return New arkasesienemord
         Return New ReceiptReport
     End Function
 End Class

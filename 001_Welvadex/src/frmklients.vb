@@ -31,7 +31,7 @@ Public Class frmklients
             IGrid2.Cols.Add(k.Split("|"c)(0), k.Split("|"c)(1), 120)
         Next
         IGrid2.Rows.Add()
-        Izkartot(Me, {"Tips:", ComboBox1, "Uzvārds / nosaukums:", TextBox0, "Vārds:", TextBox2, "Iela:", Text7, "Pilsēta:", Text1}, {Command1, Command2}, IGrid2)
+        Izkartot(Me, {"Uzvārds / nosaukums:", TextBox0, "Vārds:", TextBox2, "Iela:", Text7, "Pilsēta:", Text1, "Tips:", ComboBox1}, {Command1, Command2}, IGrid2)
     End Sub
 
     ''' <summary>Shows one client, or an empty card for a new one (0).</summary>
