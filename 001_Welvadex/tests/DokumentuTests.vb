@@ -76,6 +76,25 @@ Public Class DokumentuTests
     End Sub
 
     <Fact>
+    Public Sub KlientuArDokumentiemNedzes()
+        Dim Datums As Date = #3/1/2024#
+        AddHrono(0, 1, Datums, Datums, 1, 0, "", "", "", Klients("SIA Koks"), "", "", "EUR")
+        Klients("SIA Egle")
+        Dim Saraksts As frmKlientu_sar = Formas.frmKlientu_sar
+        Saraksts.Show()
+        Using Dialogs As New Dialogi("OK", "Yes")
+            For Each Rinda In {1, 0}
+                Saraksts.IGrid1.CurRow = Saraksts.IGrid1.Rows(Rinda)
+                Saraksts.Command3.PerformClick()
+            Next
+            Assert.Contains("Klientam ir dokumenti, to nevar dzēst!", Dialogs.Teksti(0))
+            Assert.Contains("Dzēst klientu SIA Egle?", Dialogs.Teksti(1))
+        End Using
+        Assert.Equal({"SIA Koks"}, Saraksts.IGrid1.Rows.Cast(Of TenTec.Windows.iGridLib.iGRow).Select(Function(r) r.Cells(1).Text))
+        Assert.Equal({"SIA Koks"}, Tabula("SELECT Uzvards FROM Klients").Select(Function(r) r(0)))
+    End Sub
+
+    <Fact>
     Public Sub KasesOrderiGramatojasUnDrukajasAbosVeidos()
         Klients("SIA Koks")
         Dim Ienem As frmienemieraksts = Formas.frmienemieraksts
@@ -157,6 +176,12 @@ Public Class DokumentuTests
                      Tabula("SELECT * FROM Hrono, HronoGram WHERE Hrono.HronoID = HronoGram.HronoID AND DokTips = 7 ORDER BY HronoGramID").Select(
                          Function(r) r("Teksts") & " " & String.Join(" ", {r("Daudzums"), r("Cena"), r("Summa")}.Select(Function(d) CDec(d).ToString("0.##", Globalization.CultureInfo.InvariantCulture))) & " " & r("PVNRezims") & " " & r("PVNlikme") & " " & r("Tips")))
 
+        Rekins.Command7.PerformClick()
+        Using Dialogs As New Dialogi("15.03.2024  AB 1  SIA Koks")
+            Rekins.Command6.PerformClick()
+        End Using
+        Assert.Equal({"Galds", "Krēsls", "Piegāde"}, Rekins.IGrid1.Rows.Cast(Of TenTec.Windows.iGridLib.iGRow).Select(Function(r) r.Cells("1").Text))
+        Assert.Equal(191.18D, Rekins.IGrid2.Cells(2, 1).Value)
         Rekins.Command4.PerformClick()
         Dim Izdrukats As String = Izdruka()
         For Each Teksts In {"Rēķins Nr.", "AB 1", "SIA Koks", "Galds", "Krēsls", "Piegāde", "158.00", "33.18", "191.18", "Izsniegšanas vieta: Rīga", "10 dienu laikā",
