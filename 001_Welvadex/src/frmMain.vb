@@ -34,6 +34,9 @@ Public Class frmMain
         mnuDokumenti.DropDownItems.Add("Kases ieņēmumu orderis", Nothing, Sub() ParaditF(frmienemieraksts))
         mnuDokumenti.DropDownItems.Add("Kases izdevumu orderis", Nothing, Sub() ParaditF(frmizdevieraksts))
         mnuDokumenti.DropDownItems.Add("Rēķins", Nothing, Sub() ParaditF(frmrekins))
+        mnuPVN.DropDownItems.Add("PVN deklarācija (no 2022)", Nothing, Sub() ParaditF(Frmpvn09))
+        mnuPVN.DropDownItems.Add("PVN deklarācija (2018-2022)", Nothing, Sub() ParaditF(VatInputForm))
+        mnuPVN.DropDownItems.Add("PVN deklarācija (2013-2017)", Nothing, Sub() ParaditF(VatEntryForm))
         mnuUzstadijumi.DropDownItems.Add("Tekstu sagatves", Nothing, Sub() ParaditF(frmtekstusagatves))
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)
