@@ -22,7 +22,7 @@ Partial Public Class DataReport
     ''' unless the "atbildigapersona" setting reads as nonzero, and Val turns empty or non-numeric
     ''' text into 0.
     ''' </summary>
-    Private Sub ar_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ar_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo atcelt
 20:
 30:     Me.PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Landscape
@@ -114,7 +114,7 @@ atcelt:
     ''' object. Each call reads one grid row and moves on by one. An empty grid ends the report at
     ''' once with no detail rows.
     ''' </summary>
-    Private Sub ar_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub ar_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 10:     On Error GoTo atcelt
 20:     Static _initState As Integer = 0
 

@@ -24,7 +24,7 @@ Partial Public Class DataSectionReport4
     ''' FetchData assigns them, and their names match the grid column keys. The numeric labels let
     ''' Erl report which step failed to Kluda.
     ''' </summary>
-    Private Sub arpvn33_DataInitialize(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub arpvn33_DataInitialize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo Err_Renamed
 20:     Dim Atslega As String
 30:     Me.PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Landscape
@@ -104,7 +104,7 @@ Err_Renamed:
     ''' Builds one detail row per call from the grid on frmpvn35. An empty grid gives EOF on the
     ''' first call, so no detail rows print.
     ''' </summary>
-    Private Sub arpvn33_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub arpvn33_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 10:     On Error GoTo Err_Renamed
 20:     Static _currentRow As Integer
 

@@ -28,7 +28,7 @@ Partial Public Class DataSectionReport5
 	''' director signs when "atbildigapersona" reads as 0, which includes blank or non-numeric text,
 	''' since Val gives 0. Any other number picks the accountant.
 	''' </summary>
-	Private Sub arpvn36_DataInitialize(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub arpvn36_DataInitialize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.DataInitialize
 
 10:     On Error GoTo ErrorHandler
 20:
@@ -113,7 +113,7 @@ ErrorHandler:
 	''' IGrid1. The static counter starts at 0 and keeps its value between calls on the same
 	''' instance. An empty grid prints no detail rows.
 	''' </summary>
-	Private Sub arpvn36_FetchData(ByVal sender As Object, ByVal eArgs As FetchEventArgs)
+	Private Sub arpvn36_FetchData(ByVal sender As Object, ByVal eArgs As FetchEventArgs) Handles Me.FetchData
 
 10:     On Error GoTo ErrorHandler
         '-------------------------------------------------------------------------------

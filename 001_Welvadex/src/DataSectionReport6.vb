@@ -19,7 +19,7 @@ Partial Public Class DataSectionReport6
     ''' Sets up the page, the eight data fields and the header boxes. The field names "1" to "8"
     ''' must match those filled in FetchData and used by the layout.
     ''' </summary>
-    Private Sub ar_DataInitialize(sender As Object, e As EventArgs)
+    Private Sub ar_DataInitialize(sender As Object, e As EventArgs) Handles Me.DataInitialize
 
 10:     On Error GoTo ErrorHandler
 
@@ -103,7 +103,7 @@ ErrorHandler:
     ''' instance and is not reset here. EOF is raised once it passes the last row index, so an empty
     ''' grid prints no lines.
     ''' </summary>
-    Private Sub arpvn37_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub arpvn37_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 
 10:     On Error GoTo ErrorHandler
 

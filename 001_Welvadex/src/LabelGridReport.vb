@@ -10,7 +10,7 @@ Partial Public Class LabelGridReport
     ''' the handler, so the boxes after the failing line stay as designed and the report still
     ''' prints.
     ''' </summary>
-    Private Sub arpvn05a_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub arpvn05a_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize
 
 10:     On Error GoTo ErrorHandler
 20:

@@ -23,7 +23,7 @@ Partial Public Class LabelLayoutReport
     ''' its 13th character, written twice into two separate box rows. Erl reports the numeric line
     ''' labels, so each must stay distinct.
     ''' </summary>
-    Private Sub arpvn06_DataInitialize(sender As Object, e As System.EventArgs)
+    Private Sub arpvn06_DataInitialize(sender As Object, e As System.EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo ERR_
 20:
 110:    Me.PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Portrait

@@ -7,7 +7,7 @@ Partial Public Class LabelReport
     ''' only its first four characters are used, one per box. Any error jumps to Err_, so labels
     ''' filled before the failure keep their values and the rest keep their layout text.
     ''' </summary>
-    Private Sub arpvn031_1dala_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub arpvn031_1dala_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo Err_
 110:    PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Portrait
 

@@ -37,6 +37,15 @@ Public Class frmMain
         mnuPVN.DropDownItems.Add("PVN deklarācija (no 2022)", Nothing, Sub() ParaditF(Frmpvn09))
         mnuPVN.DropDownItems.Add("PVN deklarācija (2018-2022)", Nothing, Sub() ParaditF(VatInputForm))
         mnuPVN.DropDownItems.Add("PVN deklarācija (2013-2017)", Nothing, Sub() ParaditF(VatEntryForm))
+        mnuPVN.DropDownItems.Add(New ToolStripMenuItem("Vecākās deklarācijas", Nothing,
+            New ToolStripMenuItem("PVN deklarācija", Nothing, Sub() ParaditF(frmpvn05)),
+            New ToolStripMenuItem("PVN deklarācija ar 41¹ rindu", Nothing, Sub() ParaditF(frmpvn06)),
+            New ToolStripMenuItem("PVN1 I daļa", Nothing, Sub() ParaditF(frmpvn35)),
+            New ToolStripMenuItem("PVN1 I daļa (2. veidlapa)", Nothing, Sub() ParaditF(frmpvn35_1)),
+            New ToolStripMenuItem("PVN1 II daļa", Nothing, Sub() ParaditF(frmpvn36)),
+            New ToolStripMenuItem("PVN1 III daļa", Nothing, Sub() ParaditF(frmpvn37)),
+            New ToolStripMenuItem("PVN1 III daļa (2. veidlapa)", Nothing, Sub() ParaditF(frmpvn37_1)),
+            New ToolStripMenuItem("PVN2", Nothing, Sub() ParaditF(frmpvn2v01))))
         mnuUzstadijumi.DropDownItems.Add("Tekstu sagatves", Nothing, Sub() ParaditF(frmtekstusagatves))
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)
