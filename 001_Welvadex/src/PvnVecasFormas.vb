@@ -59,7 +59,7 @@ End Class
 
 ''' <summary>
 ''' A PVN1 or PVN2 annex: its rows in IGrid1, added and deleted by hand or calculated (Command1) by
-''' the VAT return 2018–2022, which computes the same annex: the return opens for the same period,
+''' the VAT return 2018–2022, which computes the same annex: the return opens beside the form for the same period,
 ''' calculates, and its annex rows are copied in, column by column in order; then it closes.
 ''' </summary>
 Friend MustInherit Class PvnPielikumaForma
@@ -77,8 +77,8 @@ Friend MustInherit Class PvnPielikumaForma
     End Sub
 
     Private Sub Command1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command1.Click
-        Dim Deklaracija As New VatInputForm
-        ParaditF(Deklaracija)
+        Dim Deklaracija As New VatInputForm With {.MdiParent = MdiParent}
+        Deklaracija.Show()
         Try
             Deklaracija.ComboBox1.Text = ComboBox1.Text
             Deklaracija.ComboBox2.SelectedIndex = ComboBox2.SelectedIndex
