@@ -14,8 +14,7 @@ Public Class GridTests
 
     <Fact>
     Public Sub TekstuSagatvesGlabajasAtslegaUnNolasas()
-        Dim fails = IO.Path.Combine(IO.Path.GetTempPath(), "welvadex-" & Guid.NewGuid().ToString("N") & ".vdb6")
-        Assert.True(New frmSplash().Izveidot("Testi", fails))
+        Dim fails = TestaDatubaze.Jauna()
         Try
             Using frm As New frmtekstusagatves
                 frm.Show()
