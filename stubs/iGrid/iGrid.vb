@@ -1,6 +1,6 @@
 ' Stand-in for the grid library's iGrid control (TenTec.Windows.iGridLib): rows, columns and cell values
 ' are kept here; drawing and in-cell text editing are handed to a DataGridView inside (virtual mode),
-' and a column's drop-down control is shown in a pop-up under the cell.
+' and a column's drop-down control is shown under the cell, over the form.
 Namespace TenTec.Windows.iGridLib
 
     Public Class iGrid
@@ -17,7 +17,7 @@ Namespace TenTec.Windows.iGridLib
         Private fCurCol As Integer = -1
         Private fReadOnly As Boolean
         Private fRowMode As Boolean
-        ' The open drop-down, its pop-up, and the cell it edits.
+        ' The open drop-down, its control, and the cell it edits.
         Private fDropDown As IiGDropDownControl
         Private fDropDownCtl As Control
         Private fEditRow, fEditCol As Integer
