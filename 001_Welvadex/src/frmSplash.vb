@@ -69,7 +69,7 @@ Public Class frmSplash
     ''' schema and data files that ship in Kodi\.
     ''' </summary>
     Friend Function KoduDatubaze() As String
-        Dim Mape As String = My.Application.Info.DirectoryPath & "\Kodi\"
+        Dim Mape As String = AppDomain.CurrentDomain.BaseDirectory & "\Kodi\"
         Dim Fails As String = Mape & "Kodi.vdb6"
         If IO.File.Exists(Fails) Then Return Fails
         Using cnn As New VistaDB.Provider.VistaDBConnection("Open Mode = ExclusiveReadWrite")
@@ -131,5 +131,14 @@ Public Class frmSplash
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
         Saglabat()
+    End Sub
+
+    ''' <summary>Prints the list: arsplash, which reads DataGridView1, in the report preview.</summary>
+    Private Sub Command5_Click(sender As Object, e As EventArgs) Handles Command5.Click
+        Dim forma1 As New PrePrintForm
+        Dim report As New arsplash
+        report.Run()
+        forma1.Viewer1.Document = report.Document
+        forma1.ShowDialog(Me)
     End Sub
 End Class
