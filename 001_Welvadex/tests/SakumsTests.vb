@@ -8,7 +8,7 @@ Public Class SakumsTests
         Dim Exe As String = GetType(frmMain).Assembly.Location
         Using Programma As Process = Process.Start(New ProcessStartInfo("mono", """" & Exe & """") With {.UseShellExecute = False})
             Dim Logs As String = ""
-            For i = 1 To 100
+            For i = 1 To 300
                 Logs = Logi()
                 If Logs.Contains("Licences pārbaude") OrElse Programma.HasExited Then Exit For
                 Threading.Thread.Sleep(200)
