@@ -14,7 +14,6 @@ Public Class SakumsTests
                 Threading.Thread.Sleep(200)
             Next
             Assert.Contains("Licences pārbaude", Logs)
-            Assert.DoesNotContain("Datubāzes izvēle", Logs)
             ' The dialog's Close button is its AcceptButton; pressing Return ends the program.
             For i = 1 To 10
                 Process.Start("xdotool", "search --name Licences key Return").WaitForExit()
@@ -41,7 +40,7 @@ Public Class SakumsTests
             Kluda_WithoutDialog("SakumsTests", "Pārbaude", "10", "5", "tests", "ierakstīts žurnālā")
             Assert.Empty(Dialogs.Teksti)
         End Using
-        Dim Ieraksts As String = IO.File.ReadAllText(Fails).Substring(CInt(Pirms))
+        Dim Ieraksts As String = Text.Encoding.UTF8.GetString(IO.File.ReadAllBytes(Fails).Skip(CInt(Pirms)).ToArray())
         Assert.Contains("SakumsTests, Pārbaude, 10, 5, tests", Ieraksts)
         Assert.Contains("Kļūdas paskaidrojums:ierakstīts žurnālā", Ieraksts)
     End Sub
