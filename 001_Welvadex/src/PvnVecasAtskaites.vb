@@ -81,12 +81,20 @@ Friend Module PvnVecasAtskaites
         Rutinas(Atskaite, Sadala, 3.35, Y + 0.55, 0.25, No(152, 142))
     End Sub
 
+    ''' <summary>A4 paper with narrow margins, so that the form's width fits across.</summary>
+    Private Sub Papirs(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Platums As Single)
+        Atskaite.PrintWidth = Platums
+        Atskaite.PageSettings.PaperKind = Printing.PaperKind.A4
+        Atskaite.PageSettings.Margins.Left = 0.4 : Atskaite.PageSettings.Margins.Right = 0.4
+        Atskaite.PageSettings.Margins.Top = 0.5 : Atskaite.PageSettings.Margins.Bottom = 0.5
+    End Sub
+
     ''' <summary>The date in boxes (day, month, year) with their captions.</summary>
     Private Sub Datums(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Sadala As Section, ByVal X As Single, ByVal Y As Single)
-        Rutinas(Atskaite, Sadala, X, Y, 0.2, No(384, 377))
-        L(Atskaite, "Label385", Sadala, X, Y + 0.2, 0.4, 0.2, "Diena", False)
-        L(Atskaite, "Label386", Sadala, X + 0.4, Y + 0.2, 0.4, 0.2, "Mēnesis", False)
-        L(Atskaite, "Label387", Sadala, X + 0.8, Y + 0.2, 0.8, 0.2, "Gads", False)
+        Rutinas(Atskaite, Sadala, X, Y, 0.25, No(384, 377))
+        L(Atskaite, "Label385", Sadala, X, Y + 0.2, 0.5, 0.2, "Diena", False)
+        L(Atskaite, "Label386", Sadala, X + 0.5, Y + 0.2, 0.5, 0.2, "Mēnesis", False)
+        L(Atskaite, "Label387", Sadala, X + 1, Y + 0.2, 1, 0.2, "Gads", False)
     End Sub
 
     ''' <summary>
@@ -96,7 +104,7 @@ Friend Module PvnVecasAtskaites
     ''' where the report declares them.
     ''' </summary>
     Friend Sub PvnDeklaracija(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Rindas As List(Of (Kods As String, Teksts As String, Kolonna As Integer)), ByVal Vertibas As String)
-        Atskaite.PrintWidth = 7.3
+        Papirs(Atskaite, 7.3)
         Dim Galva = Nosaukt(Atskaite, "PageHeader", ArSadala(Of PageHeader)(Atskaite, 0))
         Dim D = Nosaukt(Atskaite, "Detail", ArSadala(Of Detail)(Atskaite, 14))
         Dim Kaja = Nosaukt(Atskaite, "PageFooter", ArSadala(Of PageFooter)(Atskaite, 0.25))
@@ -168,7 +176,7 @@ Friend Module PvnVecasAtskaites
     ''' </summary>
     Friend Sub PvnPielikums(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Virsraksts As String, ByVal Kolonnas As (Teksts As String, Platums As Single, Formats As String)(),
                             ByVal Lauki As String, ByVal Kopsummas As String, ByVal Lapas As String)
-        Atskaite.PrintWidth = 10.8
+        Papirs(Atskaite, 10.8)
         Dim Galva = Nosaukt(Atskaite, "ReportHeader", ArSadala(Of ReportHeader)(Atskaite, 2.2))
         Dim Lapa = Nosaukt(Atskaite, "PageHeader", ArSadala(Of PageHeader)(Atskaite, 0.17))
         Dim D = Nosaukt(Atskaite, "Detail", ArSadala(Of Detail)(Atskaite, 0.17))
@@ -183,7 +191,7 @@ Friend Module PvnVecasAtskaites
             L(Atskaite, "Label" & (26 + i), Lapa, X, 0, Kolonnas(i).Platums, 0.17, CStr(i + 1), True, "font-size: 7pt; text-align: center")
             Nosaukt(Atskaite, Vardi(i), ArLauks(D, CStr(i + 1), X, 0, Kolonnas(i).Platums, 0.17, Kolonnas(i).Formats))
             If i = 3 OrElse i = 4 Then Nosaukt(Atskaite, Summas(i - 3), ArLauks(Beigas, CStr(i + 1), X, 0, Kolonnas(i).Platums, 0.17, Kolonnas(i).Formats, True))
-            If i = 2 Then ArUzraksts(Beigas, X, 0, Kolonnas(i).Platums, 0.17, "Kopā:")
+            If i = 3 Then ArUzraksts(Beigas, 0, 0, X, 0.17, "Kopā:", False, "font-size: 8pt; text-align: right")
             X += Kolonnas(i).Platums
         Next
         Datums(Atskaite, Beigas, 0.2, 0.45)
