@@ -136,6 +136,7 @@ Friend MustInherit Class PvnDeklaracijasForma
                 Jauna.Cells(If(Rinda.Kolonna = 46, 3 + 2 * k, Rinda.Kolonna - 1)).Value = Kodi(k).Trim()
             Next
         Next
+        IGrid1.Cols("0").Width = 420
         Lauki.Controls.AddRange({CheckBox2, Uzraksts("Summa:"), TextBox1, Uzraksts("Konts:"), TextBox2, Uzraksts("Amats:"), TextBox3,
                                  Uzraksts("Paraksts:"), TextBox4, Uzraksts("Vārds, uzvārds:"), TextBox5, Uzraksts("Tālrunis:"), TextBox6})
         Controls.Add(Lauki)
