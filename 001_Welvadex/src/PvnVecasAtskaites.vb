@@ -219,6 +219,10 @@ Friend Module PvnVecasAtskaites
     Friend ReadOnly PvnPielikumaIII As (Teksts As String, Platums As Single, Formats As String)() = {
         ("Darījuma partnera nosaukums", 2.6!, Nothing), ("Darījuma partnera PVN reģistrācijas numurs", 1.5!, Nothing), ("PVN deklarācijas rindas numurs", 0.8!, Nothing),
         ("Darījuma vērtība bez PVN", 1.3!, "0.00"), ("PVN", 1.1!, "0.00"), ("Dokumenta veids", 1!, Nothing), ("Dokumenta numurs", 1.3!, Nothing), ("Dokumenta datums", 1.2!, "dd.MM.yyyy")}
+
+    ''' <summary>The labels of frmpvn05's rows' values in LabelReport and LabelGridReport.</summary>
+    Friend Const PvnVertibas05 As String = "Label161 Label164 Label169 Label170 Label173 Label176 Label179 Label182 Label185 Label188 Label191 Label194 Label197 Label200 " &
+        "Label203 Label206 Label209 Label212 Label215 Label218 Label221 Label224 Label227 Label230 Label233 Label3 Label284 Label290,Label291 Label306,Label307 Label308,Label309 Label310 Label311"
 End Module
 
 Partial Public Class LabelReport
@@ -228,8 +232,7 @@ Partial Public Class LabelReport
 
     ''' <summary>The declaration with the overpaid tax directed to other taxes (IGrid2), from frmpvn05.</summary>
     Private Sub InitializeComponent()
-        PvnDeklaracija(Me, PvnDeklaracijasRindas(False, True), "Label161 Label164 Label169 Label170 Label173 Label176 Label179 Label182 Label185 Label188 Label191 Label194 Label197 Label200 " &
-                       "Label203 Label206 Label209 Label212 Label215 Label218 Label221 Label224 Label227 Label230 Label233 Label3 Label284 Label290,Label291 Label306,Label307 Label308,Label309 Label310 Label311")
+        PvnDeklaracija(Me, PvnDeklaracijasRindas(False, True), PvnVertibas05)
     End Sub
 End Class
 
@@ -240,8 +243,7 @@ Partial Public Class LabelGridReport
 
     ''' <summary>The declaration of frmpvn05.</summary>
     Private Sub InitializeComponent()
-        PvnDeklaracija(Me, PvnDeklaracijasRindas(False, True), "Label161 Label164 Label169 Label170 Label173 Label176 Label179 Label182 Label185 Label188 Label191 Label194 Label197 Label200 " &
-                       "Label203 Label206 Label209 Label212 Label215 Label218 Label221 Label224 Label227 Label230 Label233 Label3 Label284 Label290,Label291 Label306,Label307 Label308,Label309 Label310 Label311")
+        PvnDeklaracija(Me, PvnDeklaracijasRindas(False, True), PvnVertibas05)
     End Sub
 End Class
 
