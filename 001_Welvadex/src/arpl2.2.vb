@@ -9,7 +9,7 @@ Partial Public Class arpl2
     ''' order. Both queries must keep the same WHERE clause, or the count and the rows read will not
     ''' match.
     ''' </summary>
-    Private Sub arpl2_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub arpl2_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo Err_Renamed
 
 20:     Dim SQL As String
@@ -222,7 +222,7 @@ Err_Renamed:
     ''' Hands the report one array row per call and ends the data once the index passes the last
     ''' filled slot.
     ''' </summary>
-    Private Sub arpl2_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub arpl2_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 10:     On Error GoTo Err_Renamed
 20:
 30:     eArgs.EOF = False

@@ -11,7 +11,7 @@ Partial Public Class arpl3
     ''' The count query uses the same tables, joins and filter as the data query, so that the arrays
     ''' fit every record. If they differ, an index error ends loading early.
     ''' </summary>
-    Private Sub arpl2_DataInitialize(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub arpl2_DataInitialize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.DataInitialize
         ' Running totals for one asset. calc adds PLsumplus of codes 1 to 4. calc1 does the same
         ' but subtracts PLsumminus of code 10, and calc2 subtracts code 11 instead. For example,
         ' code 1 with 1000 and then code 10 with 100 gives calc 1000, calc1 900 and calc2 1000.
@@ -218,7 +218,7 @@ ERRORS:
     ''' Each call supplies one stored row. EOF is raised once Revision passes UBound, that is, after
     ''' skaitsLimit rows.
     ''' </summary>
-    Private Sub arpl2_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub arpl2_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 10:     On Error GoTo ERRORS
 20:
 30:     eArgs.EOF = False

@@ -25,6 +25,10 @@ Public Class frmMain
         mnuDatubaze.DropDownItems.Add("Eksportēt vaicājumu uz XLS", Nothing, Sub() EksportsXLS())
         mnuDatubaze.DropDownItems.Add(New ToolStripSeparator)
         mnuDatubaze.DropDownItems.Add("Iziet", Nothing, Sub() Close())
+        mnuPamatlidzekli.DropDownItems.Add("Pamatlīdzekļu grupas", Nothing, Sub() ParaditF(frmplgrupa))
+        mnuPamatlidzekli.DropDownItems.Add("Pamatlīdzekļu kartītes", Nothing, Sub() ParaditF(frmplsaraksts))
+        mnuPamatlidzekli.DropDownItems.Add("Nolietojuma aprēķins", Nothing, Sub() ParaditF(frmplnol))
+        mnuPamatlidzekli.DropDownItems.Add("Pamatlīdzekļu atskaites", Nothing, Sub() ParaditF(frmplatskaites))
         mnuUzstadijumi.DropDownItems.Add("Tekstu sagatves", Nothing, Sub() ParaditF(frmtekstusagatves))
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)

@@ -57,8 +57,8 @@ ErrorHandler:
 10020:  Kluda(Me.Name, "Command2_Click", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
     ''' <summary>
-    ''' This uses the same check and report class as Command2. The button starts hidden in the
-    ''' designer.
+    ''' This uses the same check as Command2 and prints arpl3, the analytical and depreciation
+    ''' card. The button starts hidden in the designer.
     ''' </summary>
     Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command3.Click
 10:     On Error GoTo ErrorHandler
@@ -73,7 +73,7 @@ ErrorHandler:
         'jānosauc PirmsDruka forma
 100:    Dim forma1 As New PrePrintForm
         'jānosauc atskaites parādīšanas Class vai modulis
-110:    Dim report As New arpl2
+110:    Dim report As New arpl3
 120:    report.Run()
 140:    forma1.Viewer1.Document = report.Document
         'jāsakrata atskaite
