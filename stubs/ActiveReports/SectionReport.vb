@@ -19,9 +19,13 @@ Namespace GrapeCity.ActiveReports
         Public Property Value As Object
     End Class
 
-    ''' <summary>The report's unbound fields, by name; TextBox.DataField reads them.</summary>
+    ''' <summary>The report's unbound fields, by name in any case (arpl3 adds "Plsum4" and sets "PLsum4"); TextBox.DataField reads them.</summary>
     Public Class FieldCollection
         Inherits Collections.ObjectModel.KeyedCollection(Of String, Field)
+
+        Public Sub New()
+            MyBase.New(StringComparer.OrdinalIgnoreCase)
+        End Sub
 
         Public Overloads Sub Add(name As String)
             If Not Contains(name) Then Add(New Field With {.Name = name})
