@@ -14,7 +14,10 @@ Public Class frmpl
     Friend WithEvents ToolStrip1 As ToolStrip
     Friend WithEvents ToolStripButton1, ToolStripButton2 As ToolStripButton
 
-    ''' <summary>The card's PLdati entries as the grid edits them; PLdatiID is -1 on a new row.</summary>
+    ''' <summary>The kinds of entry (PLdatikods), each written after its code.</summary>
+    Friend Shared ReadOnly Operacijas() As String = {"0 piezīme", "1 iegāde", "2 kapitālie ieguldījumi", "3 norakstīšana", "4 pārvērtēšana", "5 likvidācijas vērtība", "10 finansu nolietojums", "11 nodokļu nolietojums"}
+
+    ''' <summary>The card's PLdati entries as the grid edits them (Operacija is one of Operacijas); PLdatiID is -1 on a new row.</summary>
     Friend Rindas As DataTable
     Private PLsarakstsID As Integer
 
@@ -23,7 +26,8 @@ Public Class frmpl
     End Sub
 
     Private Sub InitializeComponent()
-        Dim Uzraksti() As String = {"Grupa:", "Struktūrvienība:", "Atbildīgais darbinieks:", "Inventāra nr.:", "Kartītes nr.:", "Nosaukums:", "Sākuma datums:", "Sākuma dokuments:", "Finansu nolietojums, % gadā:", "Nodokļu nolietojums, % gadā:"}
+        ClientSize = New Size(700, 425)
+        Dim Uzraksti() As String = {"Grupa:", "Struktūrvienība:", "Atbildīgais darbinieks:", "Inventāra nr.:", "Kartītes nr.:", "Nosaukums:", "Sākuma datums:", "Sākuma dokuments:", "Finansu nolietojums, %:", "Nodokļu nolietojums, %:"}
         Combo1 = New ComboBox With {.Name = "Combo1", .DropDownStyle = ComboBoxStyle.DropDownList}
         Combo2 = New ComboBox With {.Name = "Combo2", .DropDownStyle = ComboBoxStyle.DropDownList}
         Combo3 = New ComboBox With {.Name = "Combo3", .DropDownStyle = ComboBoxStyle.DropDownList}
@@ -32,20 +36,17 @@ Public Class frmpl
         Text4 = New TextBox With {.Name = "Text4"} : Text5 = New TextBox With {.Name = "Text5"} : Text6 = New TextBox With {.Name = "Text6"}
         Dim Lauki() As Control = {Combo1, Combo2, Combo3, Text1, Text2, Text3, DateTimePicker1, Text4, Text5, Text6}
         For i As Integer = 0 To Lauki.Length - 1
-            Controls.Add(New Label With {.Text = Uzraksti(i), .Location = New Point(8 + 330 * (i \ 5), 11 + 28 * (i Mod 5)), .AutoSize = True})
-            Lauki(i).SetBounds(160 + 330 * (i \ 5), 8 + 28 * (i Mod 5), 160, 23)
+            Controls.Add(New Label With {.Text = Uzraksti(i), .Location = New Point(8 + 345 * (i \ 5), 11 + 28 * (i Mod 5)), .Size = New Size(170, 20)})
+            Lauki(i).SetBounds(180 + 345 * (i \ 5), 8 + 28 * (i Mod 5), 160, 23)
             Lauki(i).TabIndex = i
             Controls.Add(Lauki(i))
         Next
-        Grid1 = New DataGridView With {.Name = "Grid1", .Location = New Point(8, 150), .Size = New Size(640, 230), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
+        Grid1 = New DataGridView With {.Name = "Grid1", .Location = New Point(8, 150), .Size = New Size(684, 240), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
             .AutoGenerateColumns = False, .AllowUserToAddRows = True, .AllowUserToDeleteRows = True, .TabIndex = 10}
-        Dim Kodi As New DataTable
-        Kodi.Columns.Add("Kods", GetType(Integer)) : Kodi.Columns.Add("Nosaukums", GetType(String))
-        For Each k In {"0 piezīme", "1 iegāde", "2 kapitālie ieguldījumi", "3 norakstīšana", "4 pārvērtēšana", "5 likvidācijas vērtība", "10 finansu nolietojums", "11 nodokļu nolietojums"}
-            Kodi.Rows.Add(CInt(Split(k)(0)), k)
-        Next
-        Grid1.Columns.Add(New DataGridViewTextBoxColumn With {.DataPropertyName = "PLdatidatums", .HeaderText = "Datums", .Width = 85})
-        Grid1.Columns.Add(New DataGridViewComboBoxColumn With {.DataPropertyName = "PLdatikods", .HeaderText = "Operācija", .Width = 170, .DataSource = Kodi, .ValueMember = "Kods", .DisplayMember = "Nosaukums"})
+        Grid1.Columns.Add(New DataGridViewTextBoxColumn With {.DataPropertyName = "PLdatidatums", .HeaderText = "Datums", .Width = 85, .DefaultCellStyle = New DataGridViewCellStyle With {.Format = "d"}})
+        Dim Operacija As New DataGridViewComboBoxColumn With {.DataPropertyName = "Operacija", .HeaderText = "Operācija", .Width = 180}
+        Operacija.Items.AddRange(Operacijas)
+        Grid1.Columns.Add(Operacija)
         Grid1.Columns.Add(New DataGridViewTextBoxColumn With {.DataPropertyName = "PLsumplus", .HeaderText = "Palielinājums", .Width = 95})
         Grid1.Columns.Add(New DataGridViewTextBoxColumn With {.DataPropertyName = "PLsumminus", .HeaderText = "Samazinājums", .Width = 95})
         Grid1.Columns.Add(New DataGridViewTextBoxColumn With {.DataPropertyName = "PLpiezime", .HeaderText = "Piezīmes", .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill})
@@ -55,7 +56,6 @@ Public Class frmpl
         ToolStrip1.Items.AddRange({ToolStripButton1, ToolStripButton2})
         Controls.AddRange({Grid1, ToolStrip1})
         Font = New Font("Arial", 9.75!, FontStyle.Regular, GraphicsUnit.Point, CType(186, Byte))
-        ClientSize = New Size(656, 415)
         Name = "frmpl"
         Text = "Pamatlīdzekļa kartīte"
     End Sub
@@ -79,12 +79,12 @@ Public Class frmpl
 200:    Rindas = New DataTable
 210:    Rindas.Columns.Add("PLdatiID", GetType(Integer)).DefaultValue = -1
 220:    Rindas.Columns.Add("PLdatidatums", GetType(Date)).DefaultValue = Today
-230:    Rindas.Columns.Add("PLdatikods", GetType(Integer)).DefaultValue = 1
+230:    Rindas.Columns.Add("Operacija", GetType(String)).DefaultValue = Operacijas(1)
 240:    Rindas.Columns.Add("PLsumplus", GetType(Decimal)).DefaultValue = 0D
 250:    Rindas.Columns.Add("PLsumminus", GetType(Decimal)).DefaultValue = 0D
 260:    Rindas.Columns.Add("PLpiezime", GetType(String)).DefaultValue = ""
 270:    For Each r As DataRow In Zalktis_DAL.DAL.GetDataTable(Me.Name, "SELECT PLdatiID, PLdatidatums, PLdatikods, PLsumplus, PLsumminus, PLpiezime FROM PLdati WHERE PLsarakstsID = @ID ORDER BY PLdatidatums, PLdatiID", {"@ID"}, {ID}).Rows
-280:        Rindas.Rows.Add(r.ItemArray)
+280:        Rindas.Rows.Add(r(0), r(1), If(Operacijas.FirstOrDefault(Function(o) Val(o) = r(2)), CStr(r(2))), r(3), r(4), r(5))
         Next
 290:    Rindas.AcceptChanges()
 300:    Grid1.DataSource = Rindas
@@ -130,7 +130,7 @@ ErrorHandler:
 140:                    Zalktis_DAL.DAL.CRUD(Me.Name, "DELETE FROM PLdati WHERE PLdatiID = @ID", {"@ID"}, {r("PLdatiID", DataRowVersion.Original)})
                     End If
 150:            Case DataRowState.Added, DataRowState.Modified
-160:                AddPLdati(r("PLdatiID"), PLsarakstsID, r("PLdatidatums"), r("PLsumplus"), r("PLsumminus"), r("PLdatikods"), r("PLpiezime") & "")
+160:                AddPLdati(r("PLdatiID"), PLsarakstsID, r("PLdatidatums"), r("PLsumplus"), r("PLsumminus"), CInt(Val(r("Operacija"))), r("PLpiezime") & "")
             End Select
         Next
 200:    uzstadijumi(PLsarakstsID)

@@ -58,7 +58,7 @@ Public Class PamatlidzekliTests
         Karte.Text5.Text = Fin
         Karte.Text6.Text = Nod
         For Each r In Ieraksti
-            Karte.Rindas.Rows.Add(-1, r(0), r(1), r(2), r(3), "")
+            Karte.Rindas.Rows.Add(-1, r(0), frmpl.Operacijas.First(Function(o) Val(o) = r(1)), r(2), r(3), "")
         Next
         Using d As New Dialogi()
             Karte.ToolStripButton1.PerformClick()
@@ -194,7 +194,7 @@ Public Class PamatlidzekliTests
         Assert.Equal(New Dictionary(Of String, Decimal) From {{"001", 300D}, {"002", 600D}}, Summas(11))
         ' The rows show on the card.
         Dim Karte = Atvert(Saraksts, 0)
-        Assert.Equal({"1:1200", "10:0", "11:0"}, Karte.Rindas.Rows.Cast(Of DataRow).Select(Function(r) r("PLdatikods") & ":" & CInt(r("PLsumplus"))))
+        Assert.Equal({"1 iegāde:1200", "10 finansu nolietojums:0", "11 nodokļu nolietojums:0"}, Karte.Rindas.Rows.Cast(Of DataRow).Select(Function(r) r("Operacija") & ":" & CInt(r("PLsumplus"))))
         Assert.Equal({0D, 100D, 300D}, Karte.Rindas.Rows.Cast(Of DataRow).Select(Function(r) CDec(r("PLsumminus"))))
         Karte.Close()
         ' The financial rows of a day are deleted; the tax rows stay.
