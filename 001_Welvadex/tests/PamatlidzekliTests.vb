@@ -243,6 +243,17 @@ Public Class PamatlidzekliTests
         Nolietojums(True, True, #7/1/2024#)
         Assert.Equal(2, Summas(10).Count)
         Formas.frmplnol.Close()
+        ' On the card, an entry of the closed period is neither deleted nor added.
+        Dim Karte = Atvert(Saraksts, 0)
+        Karte.Rindas.Rows(0).Delete()
+        Karte.Rindas.Rows.Add(-1, #6/1/2024#, frmpl.Operacijas(2), 50D, 0D, "")
+        Using d As New Dialogi("OK", "OK")
+            Karte.ToolStripButton1.PerformClick()
+            Assert.Contains(d.Teksti, Function(t) t.Contains("Nav iespējams dzēst ierakstu noblokētā laika periodā"))
+            Assert.Contains(d.Teksti, Function(t) t.Contains("Nav iespējams iegrāmatojums noblokētā laika periodā"))
+        End Using
+        Assert.Equal({1200D, 0D}, Karte.Rindas.Rows.Cast(Of DataRow).Select(Function(r) CDec(r("PLsumplus"))))
+        Karte.Close()
         Saraksts.Close()
     End Sub
 
