@@ -11,7 +11,7 @@ Partial Public Class ardarbatabele1
     ''' In landscape the long side of A4, PaperHeight, runs across the page, so the print width is
     ''' PaperHeight less 0.1 and both margins. With 11.69 and 1-inch margins that gives 9.59.
     ''' </summary>
-    Private Sub ardarbatabele1_ReportStart(sender As Object, e As EventArgs)
+    Private Sub ardarbatabele1_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
 10:     On Error GoTo Kluda
 
 

@@ -6,7 +6,7 @@ Partial Public Class ardarbatabele
     ''' Runs before data is fetched. It fills the header from settings and the calling form, runs
     ''' the sheet query for the chosen table and declares the report fields.
     ''' </summary>
-    Private Sub aralgasar1_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub aralgasar1_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.DataInitialize
         ' Landscape gives room for one column per day of the month plus the totals.
         Me.PageSettings.Orientation =
        GrapeCity.ActiveReports.Document.Section.PageOrientation.Landscape
@@ -51,9 +51,11 @@ Partial Public Class ardarbatabele
             ' DateSerial rolls an out-of-range day into the next month. In a 28-day month, i = 30
             ' gives day 2 of the following month, so the i = d.Day check skips days the month
             ' lacks.
-            d = DateSerial(CDate(dread("AprMenesis")).Year, CDate(dread("AprMenesis")).Month, i)
+            ' The month is the editor's: the reader here has no row read yet.
+            d = DateSerial(frmalgastabelej1.DateTimePicker1.Value.Year, frmalgastabelej1.DateTimePicker1.Value.Month, i)
             If i = d.Day Then
                 If AlguLikmes.Svetkudienas(d) Or d.DayOfWeek = DayOfWeek.Sunday Or d.DayOfWeek = DayOfWeek.Saturday Then
+                    DienuUzraksti(i - 1).ForeColor = Color.Red
                 Else
                 End If
             End If

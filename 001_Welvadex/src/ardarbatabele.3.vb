@@ -8,7 +8,7 @@ Partial Public Class ardarbatabele
     ''' Supplies one employee row per call, then sets EOF True and releases the database objects
     ''' when no row is left.
     ''' </summary>
-    Private Sub aralgasar1_FetchData(sender As Object, eArgs As SectionReport.FetchEventArgs)
+    Private Sub aralgasar1_FetchData(sender As Object, eArgs As SectionReport.FetchEventArgs) Handles MyBase.FetchData
 10:     On Error GoTo Kluda
 20:
 30:     eArgs.EOF = False

@@ -14,7 +14,7 @@ Partial Public Class ardarbatabele1
     ''' followed by the day number and then one digit from 0 to 4. For example, "D254" is day 25,
     ''' slot 4. These names must match the columns the data source supplies.
     ''' </summary>
-    Private Sub ardarbatabele_DataInitialize(sender As Object, e As EventArgs)
+    Private Sub ardarbatabele_DataInitialize(sender As Object, e As EventArgs) Handles MyBase.DataInitialize
 10:     On Error GoTo ErrHandler
 20:
 30:

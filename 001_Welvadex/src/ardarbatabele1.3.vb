@@ -9,7 +9,7 @@ Partial Public Class ardarbatabele1
     ''' employee as a block of exactly five rows, in the same order as the P0 to P4 labels on the
     ''' report.
     ''' </summary>
-    Private Sub aralgasar1_FetchData(sender As Object, eArgs As FetchEventArgs)
+    Private Sub aralgasar1_FetchData(sender As Object, eArgs As FetchEventArgs) Handles MyBase.FetchData
 10:     On Error GoTo Kluda
 21:     Static currentRow As Integer = 0
 30:     eArgs.EOF = False

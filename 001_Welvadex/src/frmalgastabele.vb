@@ -31,10 +31,22 @@ Kluda:
     Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
 10:     On Error GoTo Kluda
 20:     If IsNothing(IGrid1.CurRow) Then Exit Sub
+        ' The editor is handed the chosen timesheet first; Redaktors_FormClosed takes it back.
+24:     Redaktors = My.Forms.frmalgastabelej1
+26:     Redaktors.TabulaID = CInt(IGrid1.Cells(IGrid1.CurRow.Index, 0).Value)
 28:     ParaditF(My.Forms.frmalgastabelej1)
 50:     Exit Sub
 Kluda:
 90:     Kluda(Me.Name, "Command2_Click", Erl(), Err.Number, Err.Source, Err.Description)
+    End Sub
+    Private WithEvents Redaktors As frmalgastabelej1
+
+    ''' <summary>On the editor's return the list is read again, with the timesheet it held as the current row.</summary>
+    Private Sub Redaktors_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Redaktors.FormClosed
+        frmalgastabele_Activated(Me, New System.EventArgs())
+        For i As Integer = 0 To IGrid1.Rows.Count - 1
+            If CInt(IGrid1.Cells(i, 0).Value) = Redaktors.TabulaID Then IGrid1.SetCurCell(i, 1)
+        Next
     End Sub
     '=========================================================================
     Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command3.Click
