@@ -147,29 +147,24 @@ Kluda:
 
     ''' <summary>Prints the grid: five rows for each employee.</summary>
     Private Sub Command2_Click(sender As Object, e As EventArgs) Handles Command2.Click
-10:     On Error GoTo Kluda
-20:     IGrid1.CommitEditCurCell()
-30:     Dim frm As New PrePrintForm
-40:     Dim rpt As New ardarbatabele1
-50:     rpt.Run()
-60:     frm.Viewer1.Document = rpt.Document
-70:     ParaditF(frm)
-9000:   Exit Sub
-Kluda:
-9030:   Kluda(Me.Name, "Command2_Click", Erl(), Err.Number, Err.Source, Err.Description)
+        IGrid1.CommitEditCurCell()
+        Drukat(New ardarbatabele1)
     End Sub
 
     ''' <summary>Saves, then prints the saved rows, one line each.</summary>
     Private Sub Command3_Click(sender As Object, e As EventArgs) Handles Command3.Click
+        Command1_Click(Command1, e)
+        Drukat(New ardarbatabele)
+    End Sub
+
+    Private Sub Drukat(ByVal rpt As GrapeCity.ActiveReports.SectionReport)
 10:     On Error GoTo Kluda
-20:     Command1_Click(Command1, e)
-30:     Dim frm As New PrePrintForm
-40:     Dim rpt As New ardarbatabele
-50:     rpt.Run()
-60:     frm.Viewer1.Document = rpt.Document
-70:     ParaditF(frm)
+20:     Dim frm As New PrePrintForm
+30:     rpt.Run()
+40:     frm.Viewer1.Document = rpt.Document
+50:     ParaditF(frm)
 9000:   Exit Sub
 Kluda:
-9030:   Kluda(Me.Name, "Command3_Click", Erl(), Err.Number, Err.Source, Err.Description)
+9030:   Kluda(Me.Name, "Drukat " & rpt.Name, Erl(), Err.Number, Err.Source, Err.Description)
     End Sub
 End Class
