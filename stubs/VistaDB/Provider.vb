@@ -16,6 +16,10 @@ Namespace VistaDB.Provider
         Inherits Component
         Friend Db As SqliteConnection
 
+        Shared Sub New()
+            SqliteFunction.RegisterFunction(GetType(IsNumericFunction))
+        End Sub
+
         Public Sub New()
         End Sub
 

@@ -232,4 +232,13 @@ Namespace VistaDB.Provider
             Return t Is GetType(Integer) OrElse t Is GetType(Long) OrElse t Is GetType(Double) OrElse t Is GetType(Decimal)
         End Function
     End Module
+
+    ''' <summary>The engine's ISNUMERIC, which SQLite lacks: 1 where the value reads as a number, else 0.</summary>
+    <SqliteFunction(Name:="ISNUMERIC", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    Friend Class IsNumericFunction
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            Return If(Information.IsNumeric(args(0)), 1, 0)
+        End Function
+    End Class
 End Namespace
