@@ -35,6 +35,33 @@ Friend Module ArIzkartojums
         Return Linija
     End Function
 
+    ''' <summary>
+    ''' Fills a VAT print's boxes as the reports' DataInitialize do: the year's digits, the month's two
+    ''' digits or the tick of the quarter or half-year, and the company's VAT number after its country
+    ''' code, one character a box.
+    ''' </summary>
+    Friend Sub ArPeriods(ByVal Gads As ComboBox, ByVal Periods As ComboBox, ByVal GadaLodzini As Label(), ByVal MenesaLodzini As Label(), ByVal Atzimes As Label(), ByVal PvnLodzini As Label())
+        For i As Integer = 0 To 3
+            GadaLodzini(i).Text = Mid(Gads.Text.Trim, i + 1, 1)
+        Next
+        If Periods.SelectedIndex >= 12 Then
+            Atzimes(Periods.SelectedIndex - 12).Text = "√"
+        Else
+            MenesaLodzini(0).Text = Mid((Periods.SelectedIndex + 1).ToString("00"), 1, 1)
+            MenesaLodzini(1).Text = Mid((Periods.SelectedIndex + 1).ToString("00"), 2, 1)
+        End If
+        Dim Pvn As String = GetAtslega("PVN")
+        For i As Integer = 0 To PvnLodzini.Length - 1
+            PvnLodzini(i).Text = Mid(Pvn, i + 3, 1)
+        Next
+    End Sub
+
+    ''' <summary>The responsible person as the prints sign: the director or, if so set, the accountant.</summary>
+    Friend Function ArAtbildigais() As String
+        If CInt(Val(GetAtslega("atbildigapersona"))) = 0 Then Return "/" & GetAtslega("DirektorsAmats") & " " & GetAtslega("Direktors") & "/"
+        Return "/" & GetAtslega("GramatvedisAmats") & " " & GetAtslega("Gramatvedis") & "/"
+    End Function
+
     Private Function Novietot(Of T As TextControl)(ByVal Sadala As Section, ByVal Kontrole As T, ByVal X As Single, ByVal Y As Single, ByVal Platums As Single, ByVal Augstums As Single, ByVal Ramis As Boolean) As T
         Kontrole.Left = X : Kontrole.Top = Y : Kontrole.Width = Platums : Kontrole.Height = Augstums
         If Ramis Then

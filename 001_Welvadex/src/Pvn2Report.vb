@@ -42,7 +42,7 @@ Public Class Pvn2Report
         Rinda = 0
         Virsraksts.Text = "PVN2. Pārskats par preču piegādēm un sniegtajiem pakalpojumiem Eiropas Savienības teritorijā" & vbCrLf & Gads.Text & ". gada " & Periods.Text
         Uznemums.Text = "Apliekamā persona: " & GetAtslega("Company") & vbCrLf & "PVN reģistrācijas numurs: " & GetAtslega("PVN")
-        Persona.Text = If(CInt(Val(GetAtslega("atbildigapersona"))) = 0, "/" & GetAtslega("DirektorsAmats") & " " & GetAtslega("Direktors") & "/", "/" & GetAtslega("GramatvedisAmats") & " " & GetAtslega("Gramatvedis") & "/")
+        Persona.Text = ArAtbildigais()
     End Sub
 
     ''' <summary>One grid row a call; the data ends after the last row.</summary>

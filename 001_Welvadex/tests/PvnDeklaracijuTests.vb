@@ -258,7 +258,7 @@ Public Class PvnDeklaracijuTests
             Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
             Assert.Contains("1000.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
             Assert.Contains("SIA Partneris ", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
-            Assert.Contains("PVN1 II", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
+            Assert.Contains("Partner GmbH ", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
             Assert.Contains("LV40003000001", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
             Dim Pvn2 = Drukat(frm.TabControl1, frm.ToolStripButton2, 4)
             Assert.Contains("123456789", Pvn2)
@@ -276,7 +276,7 @@ Public Class PvnDeklaracijuTests
             frm.ComboBox1.Text = "2023"
             Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
             Assert.Contains("189.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
-            Assert.Contains("PVN1 I daļa. Nodokļa summas par iekšzemē iegādātajām precēm un saņemtajiem pakalpojumiem", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
+            Assert.Contains("105.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
             Assert.Contains("Partner GmbH ", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
             Assert.Contains("210.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
             Assert.Contains("DE", Drukat(frm.TabControl1, frm.ToolStripButton2, 4))
@@ -292,8 +292,11 @@ Public Class PvnDeklaracijuTests
         Try
             frm.ComboBox1.Text = "2015"
             Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-            Assert.Contains("Pievienotās vērtības nodokļa deklarācija", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
-            Assert.Contains("PVN1 I daļa. Nodokļa summas par iekšzemē iegādātajām precēm un saņemtajiem pakalpojumiem", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
+            Assert.Contains("189.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
+            frm.TabControl1.SelectedIndex = 1
+            frm.Command2.PerformClick()
+            Ierakstit(frm.IGridPVN1I, 0, 0, "SIA Pārdevējs")
+            Assert.Contains("SIA Pārdevējs", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
             Assert.Contains("84.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
             Assert.Contains("SIA Partneris ", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
             Assert.Contains("300.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 4))
