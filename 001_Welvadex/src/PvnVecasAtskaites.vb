@@ -100,10 +100,12 @@ Friend Module PvnVecasAtskaites
     ''' <summary>
     ''' The declaration (portrait, two pages). Vertibas names the labels of the rows' values in the
     ''' order of the rows, a pair "LabelA,LabelB" for a row with values in both columns 4 and 6.
-    ''' The block of IGrid2 (Label313–337), the entry of Label6 and the boxes of the account follow
+    ''' The block of IGrid2 (Label313–337), the entry of Parmaksa (the overpaid sum of earlier
+    ''' periods) and the boxes of the account follow
     ''' where the report declares them.
     ''' </summary>
-    Friend Sub PvnDeklaracija(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Rindas As List(Of (Kods As String, Teksts As String, Kolonna As Integer)), ByVal Vertibas As String)
+    Friend Sub PvnDeklaracija(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Rindas As List(Of (Kods As String, Teksts As String, Kolonna As Integer)), ByVal Vertibas As String,
+                              Optional ByVal Parmaksa As String = "Label6")
         Papirs(Atskaite, 7.3)
         Dim Galva = Nosaukt(Atskaite, "PageHeader", ArSadala(Of PageHeader)(Atskaite, 0))
         Dim D = Nosaukt(Atskaite, "Detail", ArSadala(Of Detail)(Atskaite, 14))
@@ -154,9 +156,9 @@ Friend Module PvnVecasAtskaites
         L(Atskaite, "Label347", D, 0, Y + 0.5!, 1.2, 0.2, "Konts:", False, "font-size: 8pt")
         Rutinas(Atskaite, D, 1.2, Y + 0.5!, 0.2, No(348, 368))
         Y += 0.8!
-        If Ir(Atskaite, "Label6") Then
+        If Ir(Atskaite, Parmaksa) Then
             L(Atskaite, "Label7", D, 0, Y, 5.35, 0.2, "Iepriekšējos taksācijas periodos pārmaksātā nodokļa summa", True, "font-size: 7pt")
-            L(Atskaite, "Label6", D, 5.35, Y, 1, 0.2, "", True, "font-size: 8pt; text-align: right")
+            L(Atskaite, Parmaksa, D, 5.35, Y, 1, 0.2, "", True, "font-size: 8pt; text-align: right")
             Y += 0.3!
         End If
         For Each Persona In {(370, 369, "Amats:"), (372, 373, "Vārds, uzvārds:"), (374, 371, "Paraksts:"), (376, 375, "Tālrunis:")}
@@ -173,6 +175,8 @@ Friend Module PvnVecasAtskaites
     ''' on each page, one line per row bound to the fields "1" on, the sums of fields 4 and 5, the
     ''' date and the responsible person, the page numbers. Lauki names the detail boxes in the order
     ''' of the fields, Kopsummas the two sum boxes, Lapas the boxes of the page number and count.
+    ''' The heads of the value and VAT columns are Label18 and Label19, which ListingReport and
+    ''' DataListReport word by their own text.
     ''' </summary>
     Friend Sub PvnPielikums(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Virsraksts As String, ByVal Kolonnas As (Teksts As String, Platums As Single, Formats As String)(),
                             ByVal Lauki As String, ByVal Kopsummas As String, ByVal Lapas As String)
@@ -187,7 +191,7 @@ Friend Module PvnVecasAtskaites
         PeriodsUnNumurs(Atskaite, Galva, 0.7)
         Dim Vardi = Lauki.Split(" "c), Summas = Kopsummas.Split(" "c), X As Single = 0
         For i As Integer = 0 To Kolonnas.Length - 1
-            L(Atskaite, "Label" & (16 + i), Galva, X, 1.5, Kolonnas(i).Platums, 0.65, Kolonnas(i).Teksts, True, "font-size: 7pt; text-align: center")
+            L(Atskaite, "Label" & {16, 17, 20, 18, 19, 21, 22, 23, 24}(i), Galva, X, 1.5, Kolonnas(i).Platums, 0.65, Kolonnas(i).Teksts, True, "font-size: 7pt; text-align: center")
             L(Atskaite, "Label" & (26 + i), Lapa, X, 0, Kolonnas(i).Platums, 0.17, CStr(i + 1), True, "font-size: 7pt; text-align: center")
             Nosaukt(Atskaite, Vardi(i), ArLauks(D, CStr(i + 1), X, 0, Kolonnas(i).Platums, 0.17, Kolonnas(i).Formats))
             If i = 3 OrElse i = 4 Then Nosaukt(Atskaite, Summas(i - 3), ArLauks(Beigas, CStr(i + 1), X, 0, Kolonnas(i).Platums, 0.17, Kolonnas(i).Formats, True))
