@@ -2,8 +2,8 @@
 ''' Answers the modal dialogs that the program's code opens while a test runs, in order: an answer
 ''' that names a DialogResult ("OK", "Yes", "No", "Cancel") presses that button; any other answer is
 ''' typed into the dialog's text box (or picked in its list, or typed into an editable list that lacks
-''' it, as a file dialog's name) and then OK (or the dialog's accept button) is pressed. The texts of
-''' every dialog answered are kept in Teksti.
+''' it, as a file dialog's name) and then OK (or, where no button gives OK, the dialog's accept button)
+''' is pressed. The texts of every dialog answered are kept in Teksti.
 ''' </summary>
 Friend Class Dialogi
     Implements IDisposable
@@ -38,7 +38,7 @@ Friend Class Dialogi
             Next
         End If
         Dim Poga As Button = Dialogs.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Rezultats)
-        If Poga Is Nothing AndAlso Rezultats = DialogResult.OK Then Poga = TryCast(Dialogs.AcceptButton, Button)
+        If Poga Is Nothing AndAlso Not [Enum].GetNames(GetType(DialogResult)).Contains(Atbilde) Then Poga = TryCast(Dialogs.AcceptButton, Button)
         If Poga IsNot Nothing Then Poga.PerformClick() Else Dialogs.DialogResult = Rezultats
     End Sub
 
