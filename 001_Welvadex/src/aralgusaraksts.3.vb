@@ -12,7 +12,7 @@ Partial Public Class aralgusaraksts
     ''' leaves a second reader open on the employee rows for FetchData. The first reader must be
     ''' closed before the second ExecuteReader.
     ''' </summary>
-    Private Sub aralgasar1_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub aralgasar1_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.DataInitialize
 10:      On Error GoTo Kluda
 20:      PageSettings.Orientation = PageOrientation.Landscape
 40:
@@ -120,7 +120,7 @@ Kluda:
     ''' both carry Iempensijuf. Iempensijuf is part of Bruto and also of Ietur, so Izmaksa always
     ''' equals Bruto minus Ietur. For example, Bruto 1000.00 and Ietur 300.00 give Izmaksa 700.00.
     ''' </summary>
-    Private Sub aralgasar1_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub aralgasar1_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles MyBase.FetchData
 10:     On Error GoTo Kluda
 20:     Static _initState As Integer = 1
 30:     eArgs.EOF = False
@@ -176,7 +176,7 @@ Kluda:
     ''' Releases the reader, connection and command that stay open across all FetchData calls. The
     ''' reader is closed before its connection.
     ''' </summary>
-    Private Sub aralgasar1_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub aralgasar1_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         dread.Close()
         _connection.Close()
         cmd.Dispose()

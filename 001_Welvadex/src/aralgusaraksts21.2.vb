@@ -6,7 +6,7 @@ Partial Public Class aralgusaraksts21
     ''' Runs once before rows are fetched. _connection and cmd must already exist, because this
     ''' method uses them without creating them. Only event types from 1 to 9999 are listed.
     ''' </summary>
-    Private Sub aralgusaraksts21_DataInitialize(sender As Object, e As EventArgs)
+    Private Sub aralgusaraksts21_DataInitialize(sender As Object, e As EventArgs) Handles MyBase.DataInitialize
 
 10:     On Error GoTo Errorhandler
 
@@ -50,7 +50,7 @@ Errorhandler:
     ''' <summary>
     ''' Runs once per row. The keys "2", "4", "5" and "6" must match those added in DataInitialize.
     ''' </summary>
-    Private Sub aralgusaraksts21_FetchData(sender As Object, eArgs As FetchEventArgs)
+    Private Sub aralgusaraksts21_FetchData(sender As Object, eArgs As FetchEventArgs) Handles MyBase.FetchData
 
 10:     On Error GoTo Errorhandler
 

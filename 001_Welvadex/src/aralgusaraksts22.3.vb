@@ -58,7 +58,7 @@ Partial Public Class aralgusaraksts22
     ''' "yyyy\-MM\-dd" stay literal under any culture's date separator, so the string always has the
     ''' form yyyy-MM-dd.
     ''' </summary>
-    Private Sub aralgusaraksts22_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub aralgusaraksts22_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.DataInitialize
 10:     On Error GoTo err_
 30:     Me.PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Portrait
 31:     Label3.Text = WelvadexVersija()
@@ -92,7 +92,7 @@ err_:
     ''' fetching, and turns True only when Read returns False. Any error is logged and the sub
     ''' returns with EOF still False, so fetching goes on with the next row.
     ''' </summary>
-    Private Sub aralgusaraksts21_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub aralgusaraksts21_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles MyBase.FetchData
 10:     On Error GoTo err_
 30:     eArgs.EOF = False
 50:     If dread.Read = False Then

@@ -16,7 +16,7 @@ Partial Public Class aralgusaraksts5
     ''' Iempensijuf and Ietur 300 with the same 50 gives 700. PirmsIIN is set to 0 when its sum
     ''' would be negative.
     ''' </summary>
-    Private Sub aralgasar1_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub aralgasar1_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.DataInitialize
 10:     On Error GoTo ERR_Renamed
 
 100:    Me.PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Landscape

@@ -6,7 +6,7 @@ Partial Public Class aralgusaraksts5
     ''' connection and sets EOF to end the report. A DBNull column makes CDec fail and jumps to
     ''' Kluda.
     ''' </summary>
-    Private Sub aralgusaraksts5_FetchData(sender As Object, eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub aralgusaraksts5_FetchData(sender As Object, eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles MyBase.FetchData
 
 10:     On Error GoTo Kluda
 

@@ -11,7 +11,7 @@ Public Class aralgusaraksts6
     ''' The connection and command are shared by DataInitialize, FetchData and ReportEnd, and the
     ''' connection stays open while the report runs.
     ''' </summary>
-    Dim cnn As New VistaDBConnection(cnnPririNexDB_MultiUserReadWrite)
+    Dim cnn As New VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite)
     Dim cmd As New VistaDBCommand("", cnn)
     ''' <summary>
     ''' Reused for two queries in turn. The events reader is closed before the monthly reader is

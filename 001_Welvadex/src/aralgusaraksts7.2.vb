@@ -46,7 +46,7 @@ Partial Public Class aralgusaraksts7
     ''' row and the year from column 0 of the current IGrid5 row, so both grids need a selected row.
     ''' Any error jumps to ErrorHandler, and labels not yet reached keep their designer text.
     ''' </summary>
-    Private Sub aralgusaraksts7_DataInitialize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub aralgusaraksts7_DataInitialize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.DataInitialize
 
 10:     On Error GoTo ErrorHandler
 
@@ -272,7 +272,7 @@ ErrorHandler:
     ''' Every call sets EOF, so the report is fed no data rows. Everything it prints is put into
     ''' labels once by DataInitialize.
     ''' </summary>
-    Private Sub aralgusaraksts7_FetchData(ByVal sender As System.Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub aralgusaraksts7_FetchData(ByVal sender As System.Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles MyBase.FetchData
 
 10:     On Error GoTo ErrorHandler
 

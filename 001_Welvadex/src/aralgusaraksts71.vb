@@ -9,7 +9,7 @@ Partial Public Class aralgusaraksts71
     ''' code. Both grids need a current row. Otherwise reading CurRow.Index raises an error and
     ''' control jumps to the handler.
     ''' </summary>
-    Private Sub aralgusaraksts71_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub aralgusaraksts71_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.DataInitialize
 10:     On Error GoTo Err_aralgusaraksts71_DataInitialize
 20:
 30:     Me.PageSettings.Orientation = PageOrientation.Landscape
@@ -179,7 +179,7 @@ Err_aralgusaraksts71_DataInitialize:
     ''' Setting EOF on the first fetch means the report reads no data rows. Its content is only what
     ''' DataInitialize put in the labels.
     ''' </summary>
-    Private Sub aralgusaraksts71_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub aralgusaraksts71_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles MyBase.FetchData
 10:     On Error GoTo Err_aralgusaraksts71_FetchData
 
 30:     eArgs.EOF = True
