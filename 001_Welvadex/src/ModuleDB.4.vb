@@ -8,7 +8,8 @@ Partial Module ModuleDB
 
     ''' <summary>
     ''' Finds the event of type KN.KlientaNotikumaKods for client KN.KlientsID. On a match it fills
-    ''' KN and returns the event ID. It returns -1 when no row matches or on error.
+    ''' KN and returns the event ID. It returns -1, and sets KN.KlientaNotikumsID to -1 (which its
+    ''' callers test), when no row matches; it returns -1 on error.
     ''' KlientaNotikumaKods must be a numeric string, otherwise CInt raises. On a match the code is
     ''' rewritten in integer form, so "07" comes back as "7".
     ''' </summary>
@@ -31,7 +32,7 @@ Partial Module ModuleDB
             cmm2.Parameters("@KlientaNotikumaTips").Value = CInt(KN.KlientaNotikumaKods)
 
 1030:       Dim rs2 As VistaDBDataReader = cmm2.ExecuteReader()
-1100:       If rs2.HasRows = True Then
+1100:       If rs2.Read() Then
 1110:           r = CType(rs2.Item("KlientaNotikumsID"), Integer)
 1120:           KN.KlientaNotikumsID = CType(rs2.Item("KlientaNotikumsID"), Integer)
 1130:           KN.KlientsID = CType(rs2.Item("KlientsID"), Integer)
@@ -42,6 +43,8 @@ Partial Module ModuleDB
 1180:           KN.KlientaNotikumaSumma = CType(rs2.Item("KlientaNotikumaSumma"), Decimal)
 1190:           KN.KlientaNotikumaDokuments = CType(rs2.Item("KlientaNotikumaDokuments"), String)
 1200:           KN.KlientaNotikumaDokumentsNr = CType(rs2.Item("KlientaNotikumaDokumentsNr"), String)
+            Else
+1210:           KN.KlientaNotikumsID = -1
             End If
 2240:       rs2.Close()
         End Using

@@ -33,7 +33,7 @@ Partial Public Class aralgusaraksts
          cmd.Parameters.AddWithValue("@AlgassarakstsID", frmalguatskaites.IGrid2.Cells(frmalguatskaites.IGrid2.CurRow.Index, 0).Value)
 58:      dread = cmd.ExecuteReader()
 
-59:      If dread.HasRows = False Then
+59:      If dread.Read() = False Then
 60:          MsgBox("Tam algu sarakstam nav neviena ieraksta !" & vbCrLf & "Netiek rādīts algu saraksta izdruka !")
 61:          Me.Dispose()
 62:      End If

@@ -38,7 +38,7 @@ Public Class aralgusaraksts1
 57:     cmd.CommandText = s1
 58:     dread = cmd.ExecuteReader
 
-59:     If dread.HasRows = False Then
+59:     If dread.Read() = False Then
 60:         MsgBox("Tam algu sarakstam nav neviena ieraksta !" & vbCrLf & "Netiek rādīts algu saraksta izdruka !")
 61:         Me.Dispose()
 62:

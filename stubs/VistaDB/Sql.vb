@@ -63,7 +63,8 @@ Namespace VistaDB.Provider
         ''' <summary>
         ''' The expression forms of the dialect, outside string literals: + beside a string joins
         ''' text, #M/d/yyyy h:mm:ss AM# and 'yyyy-MM-ddThh:mm:ss' are dates, @@IDENTITY, GetDate(),
-        ''' YEAR(), LEN() and the [database schema] system table.
+        ''' YEAR(), LEN(), a number run into the keyword after it (2AND) and the [database schema]
+        ''' system table.
         ''' </summary>
         Private Function Expressions(ByVal statement As String) As String
             Dim parts As String() = Regex.Split(statement, "('(?:[^']|'')*')")
@@ -80,6 +81,7 @@ Namespace VistaDB.Provider
                 p = Regex.Replace(p, "\bGetDate\s*\(\s*\)", Now.ToString("\'" & DateFormat & "\'", CultureInfo.InvariantCulture), RegexOptions.IgnoreCase)
                 p = Regex.Replace(p, "\bYEAR\s*\(\s*([\w.\[\]]+)\s*\)", "CAST(strftime('%Y', $1) AS INTEGER)", RegexOptions.IgnoreCase)
                 p = Regex.Replace(p, "\bLEN\s*\(", "length(", RegexOptions.IgnoreCase)
+                p = Regex.Replace(p, "(?<![\w.@])(\d+)(?=[A-Za-z])", "$1 ")
                 parts(i) = Regex.Replace(p, "\[database schema\]", SchemaTable, RegexOptions.IgnoreCase)
             Next
             Return String.Concat(parts)
