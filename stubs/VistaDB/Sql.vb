@@ -47,7 +47,20 @@ Namespace VistaDB.Provider
             m = Regex.Match(statement, "^SELECT\s+TOP\s+(\d+)\s+(.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             If m.Success Then statement = "SELECT " & m.Groups(2).Value & " LIMIT " & m.Groups(1).Value
             statement = Regex.Replace(statement, "^INSERT\s+(?!INTO\b)", "INSERT INTO ", RegexOptions.IgnoreCase)
+            m = Regex.Match(statement, "^INSERT\s+INTO\s+\[?(\w+)\]?\s+(SELECT\b.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If m.Success Then statement = "INSERT INTO [" & m.Groups(1).Value & "] (" & String.Join(", ", FilledColumns(m.Groups(1).Value, db)) & ") " & m.Groups(2).Value
             Return New List(Of String) From {statement}
+        End Function
+
+        ''' <summary>The columns that an INSERT without a column list fills: all but the IDENTITY key.</summary>
+        Private Function FilledColumns(ByVal table As String, ByVal db As SqliteConnection) As List(Of String)
+            Dim list As New List(Of String)
+            Using c As New SqliteCommand("PRAGMA table_info([" & table & "])", db), r As SqliteDataReader = c.ExecuteReader()
+                While r.Read()
+                    If Not (Convert.ToInt32(r("pk")) = 1 AndAlso CStr(r("type")).ToUpperInvariant = "INTEGER") Then list.Add("[" & CStr(r("name")) & "]")
+                End While
+            End Using
+            Return list
         End Function
 
         ''' <summary>
@@ -221,4 +234,13 @@ Namespace VistaDB.Provider
             Return t Is GetType(Integer) OrElse t Is GetType(Long) OrElse t Is GetType(Double) OrElse t Is GetType(Decimal)
         End Function
     End Module
+
+    ''' <summary>The engine's ISNUMERIC, which SQLite lacks: 1 where the value reads as a number, else 0.</summary>
+    <SqliteFunction(Name:="ISNUMERIC", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    Friend Class IsNumericFunction
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            Return If(Information.IsNumeric(args(0)), 1, 0)
+        End Function
+    End Class
 End Namespace
