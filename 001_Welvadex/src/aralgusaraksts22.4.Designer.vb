@@ -11,63 +11,63 @@ Partial Public Class aralgusaraksts22
         Dim Pa As String = Ma & "; text-align: right", Vi As String = Ma & "; text-align: center"
         Dim Ki As String = "font-family: Arial; font-size: 7pt"
         Dim Ma1 As String = "font-family: Arial; font-size: 11pt; font-weight: bold", Vi1 As String = Ma1 & "; text-align: center"
-        Me.ReportHeader = New AR.ReportHeader With {.Name = "ReportHeader", .Height = 2.48!}
+        Me.ReportHeader = New AR.ReportHeader With {.Name = "ReportHeader", .Height = 2.68!}
         Me.Label1 = New AR.Label With {.Name = "Label1", .Left = 4.1!, .Top = 0!, .Width = 3!, .Height = 0.16!, .Text = "Veidlapa saskaņā ar MK noteikumiem", .Style = Pa}
         Me.Label18 = New AR.Label With {.Name = "Label18", .Left = 0!, .Top = 0.18!, .Width = 7.1!, .Height = 0.25!, .Text = "ZIŅAS PAR DARBA ŅĒMĒJIEM", .Style = Vi1}
         Me.Label34 = New AR.Label With {.Name = "Label34", .Left = 0!, .Top = 0.43!, .Width = 7.1!, .Height = 0.16!, .Text = "(par darba ņēmēju statusa izmaiņām)", .Style = Vi}
-        Me.Label19 = New AR.Label With {.Name = "Label19", .Left = 0!, .Top = 0.5!, .Width = 2.6!, .Height = 0.16!, .Text = "Darba devēja nosaukums:", .Style = Ma}
-        Me.Label20 = New AR.Label With {.Name = "Label20", .Left = 2.6!, .Top = 0.5!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label23 = New AR.Label With {.Name = "Label23", .Left = 0!, .Top = 0.66!, .Width = 2.6!, .Height = 0.16!, .Text = "Nodokļu maksātāja reģistrācijas numurs:", .Style = Ma}
-        Me.Label21 = New AR.Label With {.Name = "Label21", .Left = 2.6!, .Top = 0.66!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label2 = New AR.Label With {.Name = "Label2", .Left = 0!, .Top = 0.82!, .Width = 2.6!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label26 = New AR.Label With {.Name = "Label26", .Left = 2.6!, .Top = 0.82!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label27 = New AR.Label With {.Name = "Label27", .Left = 0!, .Top = 0.98!, .Width = 2.6!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label35 = New AR.Label With {.Name = "Label35", .Left = 2.6!, .Top = 0.98!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Line10 = New AR.Line With {.Name = "Line10", .Left = 0!, .Top = 1.18!, .Width = 7.1!, .Height = 0!, .X1 = 0!, .Y1 = 1.18!, .X2 = 7.1!, .Y2 = 1.18!}
-        Me.Label4 = New AR.Label With {.Name = "Label4", .Left = 0!, .Top = 1.25!, .Width = 7.1!, .Height = 0.16!, .Text = "Aizpilda Valsts ieņēmumu dienests", .Style = Ma1}
-        Me.Label5 = New AR.Label With {.Name = "Label5", .Left = 0!, .Top = 1.41!, .Width = 2.6!, .Height = 0.16!, .Text = "Saņemšanas datums:", .Style = Ma}
-        Me.Label6 = New AR.Label With {.Name = "Label6", .Left = 2.6!, .Top = 1.41!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label7 = New AR.Label With {.Name = "Label7", .Left = 0!, .Top = 1.57!, .Width = 2.6!, .Height = 0.16!, .Text = "Reģistrācijas numurs:", .Style = Ma}
-        Me.Label8 = New AR.Label With {.Name = "Label8", .Left = 2.6!, .Top = 1.57!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label9 = New AR.Label With {.Name = "Label9", .Left = 0!, .Top = 1.73!, .Width = 2.6!, .Height = 0.16!, .Text = "Pieņēma:", .Style = Ma}
-        Me.Label10 = New AR.Label With {.Name = "Label10", .Left = 2.6!, .Top = 1.73!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label11 = New AR.Label With {.Name = "Label11", .Left = 0!, .Top = 1.89!, .Width = 2.6!, .Height = 0.16!, .Text = "(vārds, uzvārds, paraksts)", .Style = Ma}
-        Me.TextBox1 = New AR.TextBox With {.Name = "TextBox1", .Left = 0!, .Top = 2.07!, .Width = 7.1!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label12 = New AR.Label With {.Name = "Label12", .Left = 0!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label13 = New AR.Label With {.Name = "Label13", .Left = 0.2!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label14 = New AR.Label With {.Name = "Label14", .Left = 0.4!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label15 = New AR.Label With {.Name = "Label15", .Left = 0.6!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label16 = New AR.Label With {.Name = "Label16", .Left = 0.8!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label17 = New AR.Label With {.Name = "Label17", .Left = 1!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label25 = New AR.Label With {.Name = "Label25", .Left = 1.2!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label28 = New AR.Label With {.Name = "Label28", .Left = 1.4!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label29 = New AR.Label With {.Name = "Label29", .Left = 1.6!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label30 = New AR.Label With {.Name = "Label30", .Left = 1.8!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label31 = New AR.Label With {.Name = "Label31", .Left = 2!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label32 = New AR.Label With {.Name = "Label32", .Left = 2.2!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label33 = New AR.Label With {.Name = "Label33", .Left = 2.4!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label36 = New AR.Label With {.Name = "Label36", .Left = 2.6!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label37 = New AR.Label With {.Name = "Label37", .Left = 2.8!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label86 = New AR.Label With {.Name = "Label86", .Left = 3!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label87 = New AR.Label With {.Name = "Label87", .Left = 3.2!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label91 = New AR.Label With {.Name = "Label91", .Left = 3.4!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label94 = New AR.Label With {.Name = "Label94", .Left = 3.6!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label101 = New AR.Label With {.Name = "Label101", .Left = 3.8!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label102 = New AR.Label With {.Name = "Label102", .Left = 4!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label103 = New AR.Label With {.Name = "Label103", .Left = 4.2!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label104 = New AR.Label With {.Name = "Label104", .Left = 4.4!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label105 = New AR.Label With {.Name = "Label105", .Left = 4.6!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label106 = New AR.Label With {.Name = "Label106", .Left = 4.8!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label107 = New AR.Label With {.Name = "Label107", .Left = 5!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label108 = New AR.Label With {.Name = "Label108", .Left = 5.2!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label109 = New AR.Label With {.Name = "Label109", .Left = 5.4!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label110 = New AR.Label With {.Name = "Label110", .Left = 5.6!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label111 = New AR.Label With {.Name = "Label111", .Left = 5.8!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label112 = New AR.Label With {.Name = "Label112", .Left = 6!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label113 = New AR.Label With {.Name = "Label113", .Left = 6.2!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label114 = New AR.Label With {.Name = "Label114", .Left = 6.4!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label115 = New AR.Label With {.Name = "Label115", .Left = 6.6!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
-        Me.Label116 = New AR.Label With {.Name = "Label116", .Left = 6.8!, .Top = 2.27!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label19 = New AR.Label With {.Name = "Label19", .Left = 0!, .Top = 0.68!, .Width = 2.6!, .Height = 0.16!, .Text = "Darba devēja nosaukums:", .Style = Ma}
+        Me.Label20 = New AR.Label With {.Name = "Label20", .Left = 2.6!, .Top = 0.68!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label23 = New AR.Label With {.Name = "Label23", .Left = 0!, .Top = 0.84!, .Width = 2.6!, .Height = 0.16!, .Text = "Nodokļu maksātāja reģistrācijas numurs:", .Style = Ma}
+        Me.Label21 = New AR.Label With {.Name = "Label21", .Left = 2.6!, .Top = 0.84!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label2 = New AR.Label With {.Name = "Label2", .Left = 0!, .Top = 1!, .Width = 2.6!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label26 = New AR.Label With {.Name = "Label26", .Left = 2.6!, .Top = 1!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label27 = New AR.Label With {.Name = "Label27", .Left = 0!, .Top = 1.16!, .Width = 2.6!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label35 = New AR.Label With {.Name = "Label35", .Left = 2.6!, .Top = 1.16!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Line10 = New AR.Line With {.Name = "Line10", .Left = 0!, .Top = 1.36!, .Width = 7.1!, .Height = 0!, .X1 = 0!, .Y1 = 1.36!, .X2 = 7.1!, .Y2 = 1.36!}
+        Me.Label4 = New AR.Label With {.Name = "Label4", .Left = 0!, .Top = 1.45!, .Width = 7.1!, .Height = 0.16!, .Text = "Aizpilda Valsts ieņēmumu dienests", .Style = Ma1}
+        Me.Label5 = New AR.Label With {.Name = "Label5", .Left = 0!, .Top = 1.61!, .Width = 2.6!, .Height = 0.16!, .Text = "Saņemšanas datums:", .Style = Ma}
+        Me.Label6 = New AR.Label With {.Name = "Label6", .Left = 2.6!, .Top = 1.61!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label7 = New AR.Label With {.Name = "Label7", .Left = 0!, .Top = 1.77!, .Width = 2.6!, .Height = 0.16!, .Text = "Reģistrācijas numurs:", .Style = Ma}
+        Me.Label8 = New AR.Label With {.Name = "Label8", .Left = 2.6!, .Top = 1.77!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label9 = New AR.Label With {.Name = "Label9", .Left = 0!, .Top = 1.93!, .Width = 2.6!, .Height = 0.16!, .Text = "Pieņēma:", .Style = Ma}
+        Me.Label10 = New AR.Label With {.Name = "Label10", .Left = 2.6!, .Top = 1.93!, .Width = 4.5!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label11 = New AR.Label With {.Name = "Label11", .Left = 0!, .Top = 2.09!, .Width = 2.6!, .Height = 0.16!, .Text = "(vārds, uzvārds, paraksts)", .Style = Ma}
+        Me.TextBox1 = New AR.TextBox With {.Name = "TextBox1", .Left = 0!, .Top = 2.27!, .Width = 7.1!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label12 = New AR.Label With {.Name = "Label12", .Left = 0!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label13 = New AR.Label With {.Name = "Label13", .Left = 0.2!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label14 = New AR.Label With {.Name = "Label14", .Left = 0.4!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label15 = New AR.Label With {.Name = "Label15", .Left = 0.6!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label16 = New AR.Label With {.Name = "Label16", .Left = 0.8!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label17 = New AR.Label With {.Name = "Label17", .Left = 1!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label25 = New AR.Label With {.Name = "Label25", .Left = 1.2!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label28 = New AR.Label With {.Name = "Label28", .Left = 1.4!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label29 = New AR.Label With {.Name = "Label29", .Left = 1.6!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label30 = New AR.Label With {.Name = "Label30", .Left = 1.8!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label31 = New AR.Label With {.Name = "Label31", .Left = 2!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label32 = New AR.Label With {.Name = "Label32", .Left = 2.2!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label33 = New AR.Label With {.Name = "Label33", .Left = 2.4!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label36 = New AR.Label With {.Name = "Label36", .Left = 2.6!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label37 = New AR.Label With {.Name = "Label37", .Left = 2.8!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label86 = New AR.Label With {.Name = "Label86", .Left = 3!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label87 = New AR.Label With {.Name = "Label87", .Left = 3.2!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label91 = New AR.Label With {.Name = "Label91", .Left = 3.4!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label94 = New AR.Label With {.Name = "Label94", .Left = 3.6!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label101 = New AR.Label With {.Name = "Label101", .Left = 3.8!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label102 = New AR.Label With {.Name = "Label102", .Left = 4!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label103 = New AR.Label With {.Name = "Label103", .Left = 4.2!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label104 = New AR.Label With {.Name = "Label104", .Left = 4.4!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label105 = New AR.Label With {.Name = "Label105", .Left = 4.6!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label106 = New AR.Label With {.Name = "Label106", .Left = 4.8!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label107 = New AR.Label With {.Name = "Label107", .Left = 5!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label108 = New AR.Label With {.Name = "Label108", .Left = 5.2!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label109 = New AR.Label With {.Name = "Label109", .Left = 5.4!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label110 = New AR.Label With {.Name = "Label110", .Left = 5.6!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label111 = New AR.Label With {.Name = "Label111", .Left = 5.8!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label112 = New AR.Label With {.Name = "Label112", .Left = 6!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label113 = New AR.Label With {.Name = "Label113", .Left = 6.2!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label114 = New AR.Label With {.Name = "Label114", .Left = 6.4!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label115 = New AR.Label With {.Name = "Label115", .Left = 6.6!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
+        Me.Label116 = New AR.Label With {.Name = "Label116", .Left = 6.8!, .Top = 2.47!, .Width = 0.2!, .Height = 0.16!, .Text = "", .Style = Ma}
         Me.ReportHeader.Controls.AddRange(New AR.ARControl() {Me.Label1, Me.Label18, Me.Label34, Me.Label19, Me.Label20, Me.Label23, Me.Label21, Me.Label2, Me.Label26, Me.Label27, Me.Label35, Me.Line10, Me.Label4, Me.Label5, Me.Label6, Me.Label7, Me.Label8, Me.Label9, Me.Label10, Me.Label11, Me.TextBox1, Me.Label12, Me.Label13, Me.Label14, Me.Label15, Me.Label16, Me.Label17, Me.Label25, Me.Label28, Me.Label29, Me.Label30, Me.Label31, Me.Label32, Me.Label33, Me.Label36, Me.Label37, Me.Label86, Me.Label87, Me.Label91, Me.Label94, Me.Label101, Me.Label102, Me.Label103, Me.Label104, Me.Label105, Me.Label106, Me.Label107, Me.Label108, Me.Label109, Me.Label110, Me.Label111, Me.Label112, Me.Label113, Me.Label114, Me.Label115, Me.Label116})
         Me.Sections.Add(Me.ReportHeader)
         Me.PageHeader = New AR.PageHeader With {.Name = "PageHeader", .Height = 0.22!}

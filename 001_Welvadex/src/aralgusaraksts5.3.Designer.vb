@@ -151,7 +151,7 @@ Partial Public Class aralgusaraksts5
         Me.Sections.Add(Me.PageFooter)
         Me.ReportFooter = New AR.ReportFooter With {.Name = "ReportFooter", .Height = 0.5!}
         Me.Line37 = New AR.Line With {.Name = "Line37", .Left = 0!, .Top = 0!, .Width = 10.6299!, .Height = 0!, .X1 = 0!, .Y1 = 0!, .X2 = 10.6299!, .Y2 = 0!, .LineWeight = 2!}
-        Me.Label49 = New AR.Label With {.Name = "Label49", .Left = 0!, .Top = 0!, .Width = 1.1812!, .Height = 0.3937!, .Text = "Kopā gadā", .Style = Pa}
+        Me.Label49 = New AR.Label With {.Name = "Label49", .Left = 0!, .Top = 0!, .Width = 1.1812!, .Height = 0.3937!, .Text = "Kopā", .Style = Pa}
         Me.TextBox37 = New AR.TextBox With {.Name = "TextBox37", .Left = 1.0826!, .Top = 0!, .Width = 0.2951!, .Height = 0.1965!, .DataField = "4", .Style = Pa, .SummaryType = AR.SummaryType.GrandTotal, .SummaryRunning = AR.SummaryRunning.All}
         Me.Label51 = New AR.Label With {.Name = "Label51", .Left = 1.3778!, .Top = 0!, .Width = 0.0986!, .Height = 0.1965!, .Text = "/", .Style = Ma}
         Me.TextBox39 = New AR.TextBox With {.Name = "TextBox39", .Left = 1.3778!, .Top = 0!, .Width = 0.2951!, .Height = 0.1965!, .DataField = "5", .Style = Pa, .SummaryType = AR.SummaryType.GrandTotal, .SummaryRunning = AR.SummaryRunning.All}

@@ -17,7 +17,7 @@ Partial Public Class aralgusaraksts71
         Dim Ki As String = "font-family: Arial; font-size: 7pt"
         Dim Ma1 As String = "font-family: Arial; font-size: 11pt; font-weight: bold", Vi1 As String = Ma1 & "; text-align: center"
         Me.PageHeader = New AR.PageHeader With {.Name = "PageHeader", .Height = 4.99!}
-        Me.Label117 = New AR.Label With {.Name = "Label117", .Left = 0!, .Top = 0!, .Width = 3!, .Height = 0.17!, .Text = "Izsniedz ienākuma saņēmējam un Valsts ieņēmumu dienestam", .Style = Ma}
+        Me.Label117 = New AR.Label With {.Name = "Label117", .Left = 0!, .Top = 0!, .Width = 4.5!, .Height = 0.17!, .Text = "Izsniedz ienākuma saņēmējam un Valsts ieņēmumu dienestam", .Style = Ma}
         Me.Label118 = New AR.Label With {.Name = "Label118", .Left = 7.5!, .Top = 0!, .Width = 3.16!, .Height = 0.17!, .Text = "Veidlapa saskaņā ar MK noteikumiem", .Style = Pa}
         Me.Label8 = New AR.Label With {.Name = "Label8", .Left = 2.5!, .Top = 0.15!, .Width = 5.66!, .Height = 0.22!, .Text = "PAZIŅOJUMS PAR ALGAS NODOKLI", .Style = Vi1}
         Me.Label12 = New AR.Label With {.Name = "Label12", .Left = 2.5!, .Top = 0.35!, .Width = 5.66!, .Height = 0.15!, .Text = "(par ienākumiem no darba attiecībām)", .Style = Vi}

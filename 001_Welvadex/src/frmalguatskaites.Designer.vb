@@ -79,7 +79,7 @@ Partial Friend Class frmalguatskaites
         Me.DateTimePicker3.Size = New System.Drawing.Size(90, 22)
         Me.Label5.AutoSize = True
         Me.Label5.Location = New System.Drawing.Point(232, 271)
-        Me.Label5.Text = "Izmaksas mēnesis:"
+        Me.Label5.Text = "Izmaksas datums:"
         Me.DateTimePicker4.CustomFormat = "dd.MM.yyyy"
         Me.DateTimePicker4.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker4.Location = New System.Drawing.Point(347, 268)

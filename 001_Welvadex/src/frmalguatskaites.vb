@@ -42,10 +42,16 @@ ErrorHandler:
         If Grid.Rows.Count > 0 Then Grid.CurRow = Grid.Rows(0)
     End Sub
 
-    ''' <summary>The pay lists, newest first, and the years they fall in; the first list's rows show.</summary>
-    Private Sub ParaditSarakstus()
+    ''' <summary>
+    ''' The pay lists, newest first, and the years they fall in; the rows of list ID show, or of the
+    ''' newest.
+    ''' </summary>
+    Private Sub ParaditSarakstus(Optional ByVal ID As Integer = 0)
         Aizpildit(IGrid2, "SELECT AlgassarakstsID, Numurs, AprMenesis, IzmMenesis, Komentari FROM Algassaraksts ORDER BY AprMenesis DESC, AlgassarakstsID DESC", Nothing,
                   "ID", "Numurs", "Aprēķina mēnesis", "Izmaksas datums", "Komentāri")
+        For Each Rinda As iGRow In IGrid2.Rows
+            If CInt(Rinda.Cells(0).Value) = ID Then IGrid2.CurRow = Rinda
+        Next
         IGrid2.Cols(2).CellStyle.FormatString = "{0:MM.yyyy}"
         IGrid2.Cols(3).CellStyle.FormatString = "{0:dd.MM.yyyy}"
         Aizpildit(IGrid5, "SELECT DISTINCT YEAR(AprMenesis) AS Gads FROM Algassaraksts ORDER BY Gads DESC", Nothing, "Gads")
@@ -57,7 +63,7 @@ ErrorHandler:
         Aizpildit(IGrid1, "SELECT AlgaID, Vards + ' ' + Uzvards AS Darbinieks, Faktdiena, Plandiena, Faktstunda, " & Bruto & " AS Bruto, Socnem, Socdev, IIN, " & Izmaksa & " AS Izmaksa " &
                   "FROM Alga, Klients WHERE Alga.KlientsID = Klients.KlientsID AND AlgassarakstsID = @AlgassarakstsID ORDER BY AlgaID",
                   If(IGrid2.CurRow Is Nothing, -1, IGrid2.CurRow.Cells(0).Value),
-                  "ID", "Darbinieks", "Nostr. dienas", "Darba dienas", "Nostr. stundas", "Bruto", "VSAOI darba ņēmēja", "VSAOI darba devēja", "IIN", "Izmaksa")
+                  "ID", "Darbinieks", "Nostr. dienas", "Plānotās dienas", "Nostr. stundas", "Bruto", "VSAOI darba ņēmēja", "VSAOI darba devēja", "IIN", "Izmaksa")
         For i = 5 To 9
             IGrid1.Cols(i).CellStyle.FormatString = "{0:0.00}"
         Next
@@ -70,13 +76,14 @@ ErrorHandler:
 
     ''' <summary>
     ''' A new pay list for the month of DateTimePicker3, paid out on DateTimePicker4's date, with the
-    ''' month's working days. AddAlgassaraksts refuses a month in the closed period.
+    ''' month's working days; it becomes the current list. AddAlgassaraksts refuses a month in the
+    ''' closed period.
     ''' </summary>
     Private Sub Command1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command1.Click
 10:     On Error GoTo ErrorHandler
 20:     Dim ID As Integer = 0
-30:     If AddAlgassaraksts(Me.Name, ID, Text1.Text, DarbaDienas(DateTimePicker3.Value), Text2.Text, DateTimePicker3.Value, DateTimePicker4.Value) = -1 Then Exit Sub
-40:     ParaditSarakstus()
+30:     ID = AddAlgassaraksts(Me.Name, ID, Text1.Text, DarbaDienas(DateTimePicker3.Value), Text2.Text, DateTimePicker3.Value, DateTimePicker4.Value)
+40:     If ID <> -1 Then ParaditSarakstus(ID)
 9000:   Exit Sub
 ErrorHandler:
 9030:   Kluda(Me.Name, "Command1_Click", Erl, Err.Number, Err.Source, Err.Description)

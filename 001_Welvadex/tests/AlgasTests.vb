@@ -192,9 +192,15 @@ Public Class AlgasTests
             Assert.All(d.Teksti, Sub(t) Assert.Contains("Nav iespējams iegrāmatojums noblokētā laika periodā.", t))
             Assert.Single(Rindas(frm.IGrid2))
             Assert.Equal(2, CInt(Zalktis_DAL.DAL.SelectScalar("Tests", "SELECT COUNT(*) FROM Alga")))
+            ' March is open: its new list becomes the current one, with no rows yet; clicking
+            ' February's list shows its rows again.
             frm.DateTimePicker3.Value = #3/1/2025#
             frm.Command1.PerformClick()
             Assert.Equal(2, Rindas(frm.IGrid2).Length)
+            Assert.Equal("03.2025", frm.IGrid2.CurRow.Cells(2).Text)
+            Assert.Empty(Rindas(frm.IGrid1))
+            frm.GetType().GetMethod("IGrid2_CellMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.IGrid2, New iGCellMouseDownEventArgs(1, 1)})
+            Assert.Equal(2, Rindas(frm.IGrid1).Length)
         End Using
     End Sub
 

@@ -143,8 +143,9 @@ Namespace GrapeCity.ActiveReports.Document.Section
             End If
             Dim c = TryCast(Control, TextControl)
             If c Is Nothing Then Return
-            If StyleOf("background-color") <> "" Then
-                Using brush As New SolidBrush(ColorTranslator.FromHtml(StyleOf("background-color")))
+            Dim back = StyleOf("background-color"), rgb = System.Text.RegularExpressions.Regex.Match(back, "^rgb\((\d+),(\d+),(\d+)\)$")
+            If back <> "" Then
+                Using brush As New SolidBrush(If(rgb.Success, Color.FromArgb(CInt(rgb.Groups(1).Value), CInt(rgb.Groups(2).Value), CInt(rgb.Groups(3).Value)), ColorTranslator.FromHtml(back)))
                     g.FillRectangle(brush, r)
                 End Using
             End If
