@@ -88,54 +88,13 @@ Partial Public Class aralgusaraksts22
         Me.ReportFooter = New AR.ReportFooter With {.Name = "ReportFooter", .Height = 3.2!}
         Me.Line7 = New AR.Line With {.Name = "Line7", .Left = 0!, .Top = 0!, .Width = 7.1!, .Height = 0!, .X1 = 0!, .Y1 = 0!, .X2 = 7.1!, .Y2 = 0!}
         Me.Label95 = New AR.Label With {.Name = "Label95", .Left = 0!, .Top = 0.05!, .Width = 7.1!, .Height = 0.16!, .Text = "Darba ņēmēju statusa kodi:", .Style = Ma}
-        Me.Label38 = New AR.Label With {.Name = "Label38", .Left = 0!, .Top = 0.25!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(0)}
-        Me.Label39 = New AR.Label With {.Name = "Label39", .Left = 0.4!, .Top = 0.25!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(1)}
-        Me.Label40 = New AR.Label With {.Name = "Label40", .Left = 0!, .Top = 0.4!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(2)}
-        Me.Label41 = New AR.Label With {.Name = "Label41", .Left = 0.4!, .Top = 0.4!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(3)}
-        Me.Label42 = New AR.Label With {.Name = "Label42", .Left = 0!, .Top = 0.55!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(4)}
-        Me.Label43 = New AR.Label With {.Name = "Label43", .Left = 0.4!, .Top = 0.55!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(5)}
-        Me.Label44 = New AR.Label With {.Name = "Label44", .Left = 0!, .Top = 0.7!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(6)}
-        Me.Label45 = New AR.Label With {.Name = "Label45", .Left = 0.4!, .Top = 0.7!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(7)}
-        Me.Label46 = New AR.Label With {.Name = "Label46", .Left = 0!, .Top = 0.85!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(8)}
-        Me.Label47 = New AR.Label With {.Name = "Label47", .Left = 0.4!, .Top = 0.85!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(9)}
-        Me.Label48 = New AR.Label With {.Name = "Label48", .Left = 0!, .Top = 1!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(10)}
-        Me.Label49 = New AR.Label With {.Name = "Label49", .Left = 0.4!, .Top = 1!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(11)}
-        Me.Label50 = New AR.Label With {.Name = "Label50", .Left = 0!, .Top = 1.15!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(12)}
-        Me.Label51 = New AR.Label With {.Name = "Label51", .Left = 0.4!, .Top = 1.15!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(13)}
-        Me.Label52 = New AR.Label With {.Name = "Label52", .Left = 0!, .Top = 1.3!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(14)}
-        Me.Label53 = New AR.Label With {.Name = "Label53", .Left = 0.4!, .Top = 1.3!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(15)}
-        Me.Label54 = New AR.Label With {.Name = "Label54", .Left = 0!, .Top = 1.45!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(16)}
-        Me.Label55 = New AR.Label With {.Name = "Label55", .Left = 0.4!, .Top = 1.45!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(17)}
-        Me.Label56 = New AR.Label With {.Name = "Label56", .Left = 0!, .Top = 1.6!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(18)}
-        Me.Label57 = New AR.Label With {.Name = "Label57", .Left = 0.4!, .Top = 1.6!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(19)}
-        Me.Label58 = New AR.Label With {.Name = "Label58", .Left = 0!, .Top = 1.75!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(20)}
-        Me.Label59 = New AR.Label With {.Name = "Label59", .Left = 0.4!, .Top = 1.75!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(21)}
-        Me.Label60 = New AR.Label With {.Name = "Label60", .Left = 0!, .Top = 1.9!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(22)}
-        Me.Label61 = New AR.Label With {.Name = "Label61", .Left = 0.4!, .Top = 1.9!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(23)}
-        Me.Label62 = New AR.Label With {.Name = "Label62", .Left = 3.55!, .Top = 0.25!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(24)}
-        Me.Label63 = New AR.Label With {.Name = "Label63", .Left = 3.95!, .Top = 0.25!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(25)}
-        Me.Label64 = New AR.Label With {.Name = "Label64", .Left = 3.55!, .Top = 0.4!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(26)}
-        Me.Label65 = New AR.Label With {.Name = "Label65", .Left = 3.95!, .Top = 0.4!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(27)}
-        Me.Label66 = New AR.Label With {.Name = "Label66", .Left = 3.55!, .Top = 0.55!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(28)}
-        Me.Label67 = New AR.Label With {.Name = "Label67", .Left = 3.95!, .Top = 0.55!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(29)}
-        Me.Label68 = New AR.Label With {.Name = "Label68", .Left = 3.55!, .Top = 0.7!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(30)}
-        Me.Label69 = New AR.Label With {.Name = "Label69", .Left = 3.95!, .Top = 0.7!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(31)}
-        Me.Label70 = New AR.Label With {.Name = "Label70", .Left = 3.55!, .Top = 0.85!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(32)}
-        Me.Label71 = New AR.Label With {.Name = "Label71", .Left = 3.95!, .Top = 0.85!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(33)}
-        Me.Label72 = New AR.Label With {.Name = "Label72", .Left = 3.55!, .Top = 1!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(34)}
-        Me.Label73 = New AR.Label With {.Name = "Label73", .Left = 3.95!, .Top = 1!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(35)}
-        Me.Label74 = New AR.Label With {.Name = "Label74", .Left = 3.55!, .Top = 1.15!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(36)}
-        Me.Label75 = New AR.Label With {.Name = "Label75", .Left = 3.95!, .Top = 1.15!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(37)}
-        Me.Label76 = New AR.Label With {.Name = "Label76", .Left = 3.55!, .Top = 1.3!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(38)}
-        Me.Label77 = New AR.Label With {.Name = "Label77", .Left = 3.95!, .Top = 1.3!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(39)}
-        Me.Label78 = New AR.Label With {.Name = "Label78", .Left = 3.55!, .Top = 1.45!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(40)}
-        Me.Label79 = New AR.Label With {.Name = "Label79", .Left = 3.95!, .Top = 1.45!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(41)}
-        Me.Label80 = New AR.Label With {.Name = "Label80", .Left = 3.55!, .Top = 1.6!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(42)}
-        Me.Label81 = New AR.Label With {.Name = "Label81", .Left = 3.95!, .Top = 1.6!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(43)}
-        Me.Label82 = New AR.Label With {.Name = "Label82", .Left = 3.55!, .Top = 1.75!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(44)}
-        Me.Label83 = New AR.Label With {.Name = "Label83", .Left = 3.95!, .Top = 1.75!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(45)}
-        Me.Label84 = New AR.Label With {.Name = "Label84", .Left = 3.55!, .Top = 1.9!, .Width = 0.4!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(46)}
-        Me.Label85 = New AR.Label With {.Name = "Label85", .Left = 3.95!, .Top = 1.9!, .Width = 3.15!, .Height = 0.15!, .Style = Ki, .Text = aralgusaraksts21.StatusaKodi(47)}
+        Dim Kodi As AR.Label() = aralgusaraksts21.Legenda(Ki)
+        Me.Label38 = Kodi(0) : Me.Label39 = Kodi(1) : Me.Label40 = Kodi(2) : Me.Label41 = Kodi(3) : Me.Label42 = Kodi(4) : Me.Label43 = Kodi(5) : Me.Label44 = Kodi(6) : Me.Label45 = Kodi(7)
+        Me.Label46 = Kodi(8) : Me.Label47 = Kodi(9) : Me.Label48 = Kodi(10) : Me.Label49 = Kodi(11) : Me.Label50 = Kodi(12) : Me.Label51 = Kodi(13) : Me.Label52 = Kodi(14) : Me.Label53 = Kodi(15)
+        Me.Label54 = Kodi(16) : Me.Label55 = Kodi(17) : Me.Label56 = Kodi(18) : Me.Label57 = Kodi(19) : Me.Label58 = Kodi(20) : Me.Label59 = Kodi(21) : Me.Label60 = Kodi(22) : Me.Label61 = Kodi(23)
+        Me.Label62 = Kodi(24) : Me.Label63 = Kodi(25) : Me.Label64 = Kodi(26) : Me.Label65 = Kodi(27) : Me.Label66 = Kodi(28) : Me.Label67 = Kodi(29) : Me.Label68 = Kodi(30) : Me.Label69 = Kodi(31)
+        Me.Label70 = Kodi(32) : Me.Label71 = Kodi(33) : Me.Label72 = Kodi(34) : Me.Label73 = Kodi(35) : Me.Label74 = Kodi(36) : Me.Label75 = Kodi(37) : Me.Label76 = Kodi(38) : Me.Label77 = Kodi(39)
+        Me.Label78 = Kodi(40) : Me.Label79 = Kodi(41) : Me.Label80 = Kodi(42) : Me.Label81 = Kodi(43) : Me.Label82 = Kodi(44) : Me.Label83 = Kodi(45) : Me.Label84 = Kodi(46) : Me.Label85 = Kodi(47)
         Me.Label90 = New AR.Label With {.Name = "Label90", .Left = 0!, .Top = 2.3!, .Width = 0.8!, .Height = 0.16!, .Text = "Vadītājs:", .Style = Ma}
         Me.Line12 = New AR.Line With {.Name = "Line12", .Left = 0.8!, .Top = 2.45!, .Width = 2.5!, .Height = 0!, .X1 = 0.8!, .Y1 = 2.45!, .X2 = 3.3!, .Y2 = 2.45!}
         Me.Label96 = New AR.Label With {.Name = "Label96", .Left = 0.8!, .Top = 2.47!, .Width = 2.5!, .Height = 0.16!, .Text = "(paraksts)", .Style = Vi}
