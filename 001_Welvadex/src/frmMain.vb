@@ -36,6 +36,7 @@ Public Class frmMain
         mnuDokumenti.DropDownItems.Add("Rēķins", Nothing, Sub() ParaditF(frmrekins))
         mnuAlgas.DropDownItems.Add("Darba laika uzskaites tabeles", Nothing, Sub() ParaditF(frmalgastabele))
         mnuAlgas.DropDownItems.Add("Algu aprēķins", Nothing, Sub() ParaditF(frmalguatskaites))
+        mnuAlgas.DropDownItems.Add("Darba devēja ziņojums", Nothing, Sub() ParaditF(frmalguatskaitesVSAOI))
         mnuPamatlidzekli.DropDownItems.Add("Pamatlīdzekļu grupas", Nothing, Sub() ParaditF(frmplgrupa))
         mnuPamatlidzekli.DropDownItems.Add("Pamatlīdzekļu kartītes", Nothing, Sub() ParaditF(frmplsaraksts))
         mnuPamatlidzekli.DropDownItems.Add("Nolietojuma aprēķins", Nothing, Sub() ParaditF(frmplnol))

@@ -5,7 +5,7 @@ Imports DataTable = System.Data.DataTable
 Partial Friend Class frmalguatskaitesVSAOI
     Inherits System.Windows.Forms.Form
 
-    Private Sub EksportsUzVIDEDSToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub EksportsUzVIDEDSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EksportsUzVIDEDSToolStripMenuItem.Click
         If DateTimePicker1.Value.Year >= 2009 And DateTimePicker1.Value.Year <= 2016 Then
             Eksport_To_VIDEDS_2009_2016()
         ElseIf DateTimePicker1.Value.Year >= 2018 And (DateTimePicker1.Value.ToString("yyyyMM") <= "202206") Then

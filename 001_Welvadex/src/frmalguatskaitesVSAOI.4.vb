@@ -61,7 +61,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 2170:	If GetAtslega("NMR").Length > 0 Then
 			' Right keeps the last 11 characters. A 13-character value loses its first two, and a
 			' shorter value passes unchanged.
-			writer.WriteElementString("NmrKods", Right(xmlTekstaParbaude(GetAtslega("NMR")), 11))
+			writer.WriteElementString("NmrKods", Strings.Right(xmlTekstaParbaude(GetAtslega("NMR")), 11))
 		Else
 			' The export goes on after this warning, and the file is produced without NmrKods.
 			MessageBox.Show("Galvenajos parametros nav ievadīts uzņēmuma nodokļu maksātāja numurs!" & vbCrLf & _
@@ -88,7 +88,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 2220:	If GetAtslega("Phone").Length > 0 Then
 			' The 20-character cut is applied to the result of xmlTekstaParbaude, not to the raw
 			' parameter.
-			writer.WriteElementString("Talrunis", Left(xmlTekstaParbaude(GetAtslega("Phone")), 20))
+			writer.WriteElementString("Talrunis", Strings.Left(xmlTekstaParbaude(GetAtslega("Phone")), 20))
 		Else
 			' As with the tax number, a missing phone only warns, and the Talrunis element is left
 			' out.
@@ -103,7 +103,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 2320:	For I = 0 To IGrid1.Rows.Count - 1
 2330:		writer.WriteStartElement("R")
 2350:		writer.WriteElementString("PersonasKods", Trim(Replace(IGrid1.Cells(I, "PK").Value, "-", "")))
-2360:		writer.WriteElementString("VardsUzvards", Left(xmlTekstaParbaude(IGrid1.Cells(I, "VU").Value), 120))
+2360:		writer.WriteElementString("VardsUzvards", Strings.Left(xmlTekstaParbaude(IGrid1.Cells(I, "VU").Value), 120))
 2370:		writer.WriteElementString("Statuss", "DN")
 2380:		writer.WriteElementString("Ienakumi", xmlCiparuParbaude(IGrid1.Cells(I, "2").Value))
 2390:		writer.WriteElementString("Iemaksas", xmlCiparuParbaude(IGrid1.Cells(I, "3").Value))
@@ -153,7 +153,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 2700:	For I = 0 To IGrid2.Rows.Count - 1
 2710:		writer.WriteStartElement("R")
 2730:		writer.WriteElementString("PersonasKods", Trim(Replace(IGrid2.Cells(I, "PK").Value, "-", "")))
-2740:		writer.WriteElementString("VardsUzvards", Left(xmlTekstaParbaude(IGrid2.Cells(I, "VU").Value), 120))
+2740:		writer.WriteElementString("VardsUzvards", Strings.Left(xmlTekstaParbaude(IGrid2.Cells(I, "VU").Value), 120))
 2750:		writer.WriteElementString("Statuss", "DI")
 2760:		writer.WriteElementString("Ienakumi", xmlCiparuParbaude(IGrid2.Cells(I, "2").Value))
 2770:		writer.WriteElementString("Iemaksas", xmlCiparuParbaude(IGrid2.Cells(I, "3").Value))
@@ -188,7 +188,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 3030:	For I = 0 To IGrid3.Rows.Count - 1
 3040:		writer.WriteStartElement("R")
 3060:		writer.WriteElementString("PersonasKods", Trim(Replace(IGrid3.Cells(I, "PK").Value, "-", "")))
-3070:		writer.WriteElementString("VardsUzvards", Left(xmlTekstaParbaude(IGrid3.Cells(I, "VU").Value), 120))
+3070:		writer.WriteElementString("VardsUzvards", Strings.Left(xmlTekstaParbaude(IGrid3.Cells(I, "VU").Value), 120))
 3080:		writer.WriteElementString("Statuss", "DP")
 3090:		writer.WriteElementString("Ienakumi", xmlCiparuParbaude(IGrid3.Cells(I, "2").Value))
 3100:		writer.WriteElementString("Iemaksas", xmlCiparuParbaude(IGrid3.Cells(I, "3").Value))
@@ -223,7 +223,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 3360:	For I = 0 To IGrid4.Rows.Count - 1
 3370:		writer.WriteStartElement("R")
 3390:		writer.WriteElementString("PersonasKods", Trim(Replace(IGrid4.Cells(I, "PK").Value, "-", "")))
-3400:		writer.WriteElementString("VardsUzvards", Left(xmlTekstaParbaude(IGrid4.Cells(I, "VU").Value), 120))
+3400:		writer.WriteElementString("VardsUzvards", Strings.Left(xmlTekstaParbaude(IGrid4.Cells(I, "VU").Value), 120))
 3410:		writer.WriteElementString("Statuss", "DN")
 3460:		writer.WriteElementString("IeturetaisNodoklis", xmlCiparuParbaude(IGrid4.Cells(I, "6").Value))
 3470:		writer.WriteElementString("DarbaVeids", xmlTekstaParbaude(IGrid4.Cells(I, "DarbaVeids").Value))
@@ -259,7 +259,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 3720:	For I = 0 To IGrid5.Rows.Count - 1
 3730:		writer.WriteStartElement("R")
 3750:		writer.WriteElementString("PersonasKods", Trim(Replace(IGrid5.Cells(I, "PK").Value, "-", "")))
-3760:		writer.WriteElementString("VardsUzvards", Left(xmlTekstaParbaude(IGrid5.Cells(I, "VU").Value), 120))
+3760:		writer.WriteElementString("VardsUzvards", Strings.Left(xmlTekstaParbaude(IGrid5.Cells(I, "VU").Value), 120))
 3770:		writer.WriteElementString("Statuss", "CN")
 3780:		writer.WriteElementString("Ienakumi", xmlCiparuParbaude(IGrid5.Cells(I, "2").Value))
 3790:		writer.WriteElementString("Iemaksas", xmlCiparuParbaude(IGrid5.Cells(I, "3").Value))
@@ -306,7 +306,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 4320:	For I = 0 To IGrid6.Rows.Count - 1
 4330:		writer.WriteStartElement("R")
 4350:		writer.WriteElementString("PersonasKods", Trim(Replace(IGrid6.Cells(I, "PK").Value, "-", "")))
-4360:		writer.WriteElementString("VardsUzvards", Left(xmlTekstaParbaude(IGrid6.Cells(I, "VU").Value), 120))
+4360:		writer.WriteElementString("VardsUzvards", Strings.Left(xmlTekstaParbaude(IGrid6.Cells(I, "VU").Value), 120))
 4370:		writer.WriteElementString("Statuss", "CP")
 4380:		writer.WriteElementString("Ienakumi", xmlCiparuParbaude(IGrid6.Cells(I, "2").Value))
 4390:		writer.WriteElementString("Iemaksas", xmlCiparuParbaude(IGrid6.Cells(I, "3").Value))
@@ -352,7 +352,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 4620:	For I = 0 To IGrid7.Rows.Count - 1
 4630:		writer.WriteStartElement("R")
 4650:		writer.WriteElementString("PersonasKods", Trim(Replace(IGrid7.Cells(I, "PK").Value, "-", "")))
-4660:		writer.WriteElementString("VardsUzvards", Left(xmlTekstaParbaude(IGrid7.Cells(I, "VU").Value), 120))
+4660:		writer.WriteElementString("VardsUzvards", Strings.Left(xmlTekstaParbaude(IGrid7.Cells(I, "VU").Value), 120))
 4670:		writer.WriteElementString("Statuss", "VL")
 4680:		writer.WriteElementString("Ienakumi", xmlCiparuParbaude(IGrid7.Cells(I, "2").Value))
 4690:		writer.WriteElementString("Iemaksas", xmlCiparuParbaude(IGrid7.Cells(I, "3").Value))
@@ -399,7 +399,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 5020:	For I = 0 To IGrid8.Rows.Count - 1
 5030:		writer.WriteStartElement("R")
 5050:		writer.WriteElementString("PersonasKods", Trim(Replace(IGrid8.Cells(I, "PK").Value, "-", "")))
-5060:		writer.WriteElementString("VardsUzvards", Left(xmlTekstaParbaude(IGrid8.Cells(I, "VU").Value), 120))
+5060:		writer.WriteElementString("VardsUzvards", Strings.Left(xmlTekstaParbaude(IGrid8.Cells(I, "VU").Value), 120))
 5070:		writer.WriteElementString("Statuss", "DN")
 5080:		writer.WriteElementString("Ienakumi", xmlCiparuParbaude(IGrid8.Cells(I, "2").Value))
 5090:		writer.WriteElementString("Iemaksas", xmlCiparuParbaude(IGrid8.Cells(I, "3").Value))

@@ -8,7 +8,7 @@ Partial Friend Class frmalguatskaitesVSAOI
     ''' numeric labels feed Erl in the handler, so removing them loses the failing step in the error
     ''' report.
     ''' </summary>
-    Private Sub frmpar15_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmpar15_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 10:     On Error GoTo ErrHandler
 
         ' Columns are rebuilt from empty, so running this setup again never duplicates keys.
@@ -399,7 +399,7 @@ ErrHandler:
 9030:   Kluda(Me.Name, "Form_Load", Erl, Err.Number, Err.Source, Err.Description)
 9040:   Err.Clear()
     End Sub
-    Private Sub IzietToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IzietToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles IzietToolStripMenuItem.Click
         ' Closing ends the form. Grid contents are not kept anywhere by this handler.
         Me.Close()
     End Sub
@@ -408,7 +408,7 @@ ErrHandler:
     ''' 2009 use the first layout, 2009 and 2010 the second, and 2011 onward the third. The three
     ''' branches cover every year, so the viewer always gets a document.
     ''' </summary>
-    Private Sub DrukātToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DrukātToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DrukātToolStripMenuItem.Click
 10:     On Error GoTo ErrHandler
 20:     Cursor.Current = Cursors.WaitCursor
 100:    Dim frmPar As New PrePrintForm
@@ -438,56 +438,56 @@ ErrHandler:
     ''' <summary>
     ''' Widens or narrows the edited column to fit the committed value.
     ''' </summary>
-    Private Sub IGrid1_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGrid1_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGrid1.AfterCommitEdit
         IGrid1.Cols.Item(e.ColIndex).AutoWidth()
         Exit Sub
     End Sub
     ''' <summary>
     ''' Same as IGrid1.
     ''' </summary>
-    Private Sub IGrid2_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGrid2_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGrid2.AfterCommitEdit
         IGrid2.Cols.Item(e.ColIndex).AutoWidth()
         Exit Sub
     End Sub
     ''' <summary>
     ''' Same as IGrid1.
     ''' </summary>
-    Private Sub IGrid3_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGrid3_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGrid3.AfterCommitEdit
         IGrid3.Cols.Item(e.ColIndex).AutoWidth()
         Exit Sub
     End Sub
     ''' <summary>
     ''' Same as IGrid1. This also applies to the DarbaVeids column.
     ''' </summary>
-    Private Sub IGrid4_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGrid4_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGrid4.AfterCommitEdit
         IGrid4.Cols.Item(e.ColIndex).AutoWidth()
         Exit Sub
     End Sub
     ''' <summary>
     ''' Same as IGrid1.
     ''' </summary>
-    Private Sub IGrid5_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGrid5_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGrid5.AfterCommitEdit
         IGrid5.Cols.Item(e.ColIndex).AutoWidth()
         Exit Sub
     End Sub
     ''' <summary>
     ''' Same as IGrid1.
     ''' </summary>
-    Private Sub IGrid6_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGrid6_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGrid6.AfterCommitEdit
         IGrid6.Cols.Item(e.ColIndex).AutoWidth()
         Exit Sub
     End Sub
     ''' <summary>
     ''' Same as IGrid1.
     ''' </summary>
-    Private Sub IGrid7_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGrid7_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGrid7.AfterCommitEdit
         IGrid7.Cols.Item(e.ColIndex).AutoWidth()
         Exit Sub
     End Sub
     ''' <summary>
     ''' Same as IGrid1.
     ''' </summary>
-    Private Sub IGrid8_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs)
+    Private Sub IGrid8_AfterCommitEdit1(ByVal sender As System.Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGrid8.AfterCommitEdit
         IGrid8.Cols.Item(e.ColIndex).AutoWidth()
         Exit Sub
     End Sub

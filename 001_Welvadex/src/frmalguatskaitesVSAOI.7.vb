@@ -10,7 +10,7 @@ Partial Friend Class frmalguatskaitesVSAOI
     ''' Val reads only the leading number, so "12abc" commits as 12 and "abc" as 0. A blank PK or VU
     ''' cell becomes "?", and an unreadable OivDatums falls back to the picker's date.
     ''' </summary>
-    Private Sub IGrid8_BeforeCommitEdit1(sender As Object, e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs)
+    Private Sub IGrid8_BeforeCommitEdit1(sender As Object, e As TenTec.Windows.iGridLib.iGBeforeCommitEditEventArgs) Handles IGrid8.BeforeCommitEdit
 10:     On Error GoTo ErrorHandler
 100:    If IGrid8.Cols(e.ColIndex).Key = "PK" Or IGrid8.Cols(e.ColIndex).Key = "VU" Then
 110:        If Len(Trim(e.NewText)) = 0 Then
@@ -51,7 +51,7 @@ ErrorHandler:
     ''' The year picks the layout: before 2009, 2009 to 2010, or 2011 and later. All three reports
     ''' are created, but only the matching one runs.
     ''' </summary>
-    Private Sub AtriDrukatToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AtriDrukatToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ĀtriDrukātToolStripMenuItem.Click
 10:     On Error GoTo ErrorHandler
 110:    Dim r As New aralguatskaitesVSAOI
 111:    Dim r1 As New aralguatskaitesVSAOI1
