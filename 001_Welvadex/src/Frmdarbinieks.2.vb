@@ -19,6 +19,16 @@ Partial Friend Class Frmdarbinieks
     Public WithEvents CBIesniegumsAtbrNo20 As System.Windows.Forms.ComboBox
 
     ''' <summary>
+    ''' Saves the tab last shown for the employee shown (none before the first), then shows the
+    ''' employee selected in List1 on the tab now open.
+    ''' </summary>
+    Friend Sub paradit()
+        If KlientsID <> -1 Then SaglabāšanasOperācijas()
+        KlientsID = If(List1.SelectedIndex = -1, -1, Compatibility.VB6.Support.GetItemData(List1, List1.SelectedIndex))
+        ParādīšanasOperācijas()
+    End Sub
+
+    ''' <summary>
     ''' Saves only the fields of the tab named by PedejaisAizpildesTabID. Each field becomes an
     ''' event with its code and the current time. Any error jumps to ErrorHandler, so events after
     ''' the failing one are not written.

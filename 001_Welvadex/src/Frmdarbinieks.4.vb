@@ -4,7 +4,7 @@ Imports System.Drawing.Printing
 Partial Friend Class Frmdarbinieks
 	Inherits System.Windows.Forms.Form
 	'======================================================================================================================
-	Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command4.Click
 10:         On Error GoTo Kluda
 100:        If IsNothing(IGrid2.CurRow) Then
 110:            Exit Sub
@@ -27,7 +27,7 @@ Kluda:
 9240:       Err.Clear()
 	End Sub
 	'---------------------------------------------------------------------------------------------------------------------
-	Private Sub Command5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Command5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command5.Click
 10:         On Error GoTo Kluda
 100:        If IsNothing(IGrid2.CurRow) Then
 110:            Exit Sub
@@ -39,7 +39,7 @@ Kluda:
 9240:       Err.Clear()
 	End Sub
 	'---------------------------------------------------------------------------------------------------------------------
-	Private Sub frmdarbinieks_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub frmdarbinieks_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 10:         On Error GoTo Kluda
             ' Runs on every activation, including each return from another screen.
             Call paradit()
@@ -48,7 +48,7 @@ Kluda:
 230:        Call Kluda(Name, "Form_Activate", Erl, Err.Number, Err.Source, Err.Description)
 	End Sub
 	'---------------------------------------------------------------------------------------------------------------------
-	Private Sub frmdarbinieks_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub frmdarbinieks_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
 		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 10:		On Error GoTo Kluda
 20:		If KeyAscii = System.Windows.Forms.Keys.Escape Then Me.Close()

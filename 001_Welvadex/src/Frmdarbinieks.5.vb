@@ -11,7 +11,7 @@ Partial Friend Class Frmdarbinieks
 	''' labels are there for Erl: the error handler can report only the last label passed, so a
 	''' statement without its own label is reported under the label before it.
 	''' </summary>
-	Private Sub frmdarbinieks_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub frmdarbinieks_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
 		' The same text is reused for the client query and the territory query. Each reader runs
 		' its own command on its own connection.

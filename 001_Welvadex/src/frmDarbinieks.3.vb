@@ -408,7 +408,7 @@ ErrorHandler:
     ''' Tag is set to -1 before the dialog is shown. Command3 does the same for IGrid2 and its
     ''' dialog.
     ''' </summary>
-    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
 10:     On Error GoTo ErrorHandler
 1000:   IGrid1.Tag = -1
 1010:   ParaditF(frmAlgaNotikumiJauns)
@@ -420,7 +420,7 @@ ErrorHandler:
     ''' Deletes the selected event after a lock check and a user confirmation. With no current row
     ''' nothing happens.
     ''' </summary>
-    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
 110:    On Error GoTo ErrorHandler
 
 120:    If IsNothing(IGrid1.CurRow) Then
@@ -451,7 +451,7 @@ ErrorHandler:
     ''' <summary>
     ''' Opens the new-vacation dialog only when an employee is set.
     ''' </summary>
-    Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command3.Click
 10:     On Error GoTo ErrorHandler
 
 50:     If KlientsID = -1 Then

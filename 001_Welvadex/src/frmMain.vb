@@ -25,6 +25,7 @@ Public Class frmMain
         mnuDatubaze.DropDownItems.Add("Eksportēt vaicājumu uz XLS", Nothing, Sub() EksportsXLS())
         mnuDatubaze.DropDownItems.Add(New ToolStripSeparator)
         mnuDatubaze.DropDownItems.Add("Iziet", Nothing, Sub() Close())
+        mnuAlgas.DropDownItems.Add("Darbinieki", Nothing, Sub() ParaditF(Frmdarbinieks))
         mnuUzstadijumi.DropDownItems.Add("Tekstu sagatves", Nothing, Sub() ParaditF(frmtekstusagatves))
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)

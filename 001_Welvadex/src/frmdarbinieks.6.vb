@@ -6,7 +6,7 @@ Partial Friend Class Frmdarbinieks
 
     Public WithEvents List1 As System.Windows.Forms.ListBox
 
-    Private Sub frmdarbinieks_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmdarbinieks_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 10:     On Error GoTo Kludas
 20:     Call paradit()
 9000:   Exit Sub
@@ -19,7 +19,7 @@ Kludas:
     ''' List1 is disabled while paradit runs, so the user cannot change the selection again until it
     ''' returns.
     ''' </summary>
-    Private Sub List1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub List1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles List1.SelectedIndexChanged
 10:     On Error GoTo Kludas
 20:     List1.Enabled = False
 30:     Call paradit()
@@ -29,7 +29,7 @@ Kludas:
 7030:    Kluda(Me.Name, "List1_Click", Erl(), Err.Number, Err.Source, Err.Description)
     End Sub
 
-    Private Sub IzietToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub IzietToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles IzietToolStripMenuItem.Click
         Me.Close()
     End Sub
 
@@ -38,7 +38,7 @@ Kludas:
     ''' decimal separator. A second separator is rejected while the text already contains one.
     ''' Char.IsNumber also accepts Unicode numeric characters outside 0-9.
     ''' </summary>
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
 10:     On Error GoTo Kludas
 100:    Dim numericInput As String = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator
 110:    If e.KeyChar = numericInput Then ' Allow only one numeric separator
@@ -57,7 +57,7 @@ Kludas:
     ''' <summary>
     ''' This uses the same filter as TextBox1_KeyPress, applied to TextBox2.
     ''' </summary>
-    Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
 10:     On Error GoTo Kludas
 100:    Dim numericInput As String = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator
 110:    If e.KeyChar = numericInput Then ' Allow only one numeric separator
@@ -130,7 +130,7 @@ Kludas:
 9040:    Err.Clear()
     End Sub
 
-    Private Sub SSTab1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSTab1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SSTab1.SelectedIndexChanged
         Call paradit()
     End Sub
 
@@ -138,7 +138,7 @@ Kludas:
     ''' Tag = -1 marks the add case. The edit buttons put the selected row's ID in the same Tag
     ''' before opening the same editor form.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 10:     On Error GoTo Kludas
 1000:   Me.IGridAlgaNodGramatina.Tag = -1
 1010:   Call ParaditF(frmAlgaNodGramatinaJauns)
@@ -151,7 +151,7 @@ Kludas:
     ''' <summary>
     ''' This uses the same Tag convention as Button1: -1 for a new VSAOI status record.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 10:     On Error GoTo Kludas
 1000:   Me.IGridVSAOIStatuss.Tag = -1
 1010:   Call ParaditF(frmAlgaVSAOIStatussJauns)
@@ -164,7 +164,7 @@ Kludas:
     ''' <summary>
     ''' Editing needs a current row. Its ID cell goes into Tag before the editor opens.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 10:     On Error GoTo Kludas
         If IsNothing(IGridVSAOIStatuss.CurRow) Then
 30:         MessageBox.Show("Nav iezīmēts konkrēts ieraksts labošanai!" & vbCrLf & "Iezīmē konkrētu labojamu ierakstu un atver labošanai!", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -183,7 +183,7 @@ Kludas:
     ''' handler jumps to Kludas and the row stays visible. CInt turns the ID cell into an integer
     ''' before it is joined into the SQL text.
     ''' </summary>
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
 10:     On Error GoTo Kludas
 100:    If IsNothing(IGridVSAOIStatuss.CurRow) Then
 110:        Exit Sub
@@ -199,7 +199,7 @@ Kludas:
     End Sub
 
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 10:     On Error GoTo Kludas
 1000:   Me.IGridPrognNeapliekMinimums.Tag = -1
 1010:   Call ParaditF(frmAlgaPrognNeaapliekMinJauns)
@@ -213,7 +213,7 @@ Kludas:
     ''' This follows the same order as Button7: empty selection or a "No" answer exits, then the
     ''' database row is deleted, then the grid row.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 10:     On Error GoTo Kludas
 100:    If IsNothing(IGridAlgaNodGramatina.CurRow) Then
 110:        Exit Sub
@@ -232,7 +232,7 @@ Kludas:
     ''' This follows the same order as Button7: confirm first, delete from AlgaNeapliekMin by ID,
     ''' then remove the grid row.
     ''' </summary>
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
 10:     On Error GoTo Kludas
 100:    If IsNothing(IGridPrognNeapliekMinimums.CurRow) Then
 110:        Exit Sub
@@ -251,7 +251,7 @@ Kludas:
     ''' IGrid2 and IGrid1 read the record key from the column keyed "0", not "ID" as the other grids
     ''' do.
     ''' </summary>
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
 10:     On Error GoTo Kludas
 50:     If KlientsID = -1 Then Exit Sub
         If IsNothing(IGrid2.CurRow) Then
@@ -266,7 +266,7 @@ Kludas:
 9240:   Err.Clear()
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
 10:     On Error GoTo Kludas
 50:     If KlientsID = -1 Then Exit Sub
         If IsNothing(IGrid1.CurRow) Then
@@ -282,7 +282,7 @@ Kludas:
 9240:   Err.Clear()
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
 10:     On Error GoTo Kludas
 50:     If KlientsID = -1 Then Exit Sub
 
@@ -509,7 +509,7 @@ Kludas:
 
     End Class
 
-    Private Sub Frmdarbinieks_HandleCreated(sender As Object, e As EventArgs)
+    Private Sub Frmdarbinieks_HandleCreated(sender As Object, e As EventArgs) Handles MyBase.HandleCreated
 
     End Sub
 End Class
