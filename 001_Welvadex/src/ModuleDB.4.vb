@@ -31,7 +31,7 @@ Partial Module ModuleDB
             cmm2.Parameters("@KlientaNotikumaTips").Value = CInt(KN.KlientaNotikumaKods)
 
 1030:       Dim rs2 As VistaDBDataReader = cmm2.ExecuteReader()
-1100:       If rs2.HasRows = True Then
+1100:       If rs2.Read() Then
 1110:           r = CType(rs2.Item("KlientaNotikumsID"), Integer)
 1120:           KN.KlientaNotikumsID = CType(rs2.Item("KlientaNotikumsID"), Integer)
 1130:           KN.KlientsID = CType(rs2.Item("KlientsID"), Integer)

@@ -220,7 +220,7 @@ Namespace TenTec.Windows.iGridLib
             fSyncing = True
             Try
                 Do While View.Columns.Count < Cols.Count
-                    View.Columns.Add(New DataGridViewTextBoxColumn With {.SortMode = DataGridViewColumnSortMode.NotSortable})
+                    View.Columns.Add(New DataGridViewTextBoxColumn With {.SortMode = DataGridViewColumnSortMode.NotSortable, .MinimumWidth = 2})
                 Loop
                 Do While View.Columns.Count > Cols.Count
                     View.Columns.RemoveAt(View.Columns.Count - 1)
