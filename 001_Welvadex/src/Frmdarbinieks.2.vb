@@ -20,10 +20,12 @@ Partial Friend Class Frmdarbinieks
 
     ''' <summary>
     ''' Saves the tab last shown for the employee shown (none before the first), then shows the
-    ''' employee selected in List1 on the tab now open.
+    ''' employee selected in List1 on the tab now open; a closed card (Mono disposes an MDI child
+    ''' before its FormClosed) only saves.
     ''' </summary>
     Friend Sub paradit()
         If KlientsID <> -1 Then SaglabāšanasOperācijas()
+        If IsDisposed Then Exit Sub
         KlientsID = If(List1.SelectedIndex = -1, -1, Compatibility.VB6.Support.GetItemData(List1, List1.SelectedIndex))
         ParādīšanasOperācijas()
     End Sub

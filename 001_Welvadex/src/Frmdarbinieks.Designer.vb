@@ -62,6 +62,7 @@ Partial Friend Class Frmdarbinieks
         Me.Button7 = New System.Windows.Forms.Button()
         Me.IGridVSAOIStatuss = New TenTec.Windows.iGridLib.iGrid()
         Me.Button5 = New System.Windows.Forms.Button()
+        Me.Button11 = New System.Windows.Forms.Button()
         Me.Button6 = New System.Windows.Forms.Button()
         Me.IGridPrognNeapliekMinimums = New TenTec.Windows.iGridLib.iGrid()
         Me.MenuStrip1.SuspendLayout()
@@ -92,7 +93,7 @@ Partial Friend Class Frmdarbinieks
         Me.VSAOIstatuss.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1, Me.Combo4, Me.Button3, Me.Button4, Me.Button7, Me.IGridVSAOIStatuss})
         Me.VSAOIstatuss.Name = "VSAOIstatuss"
         Me.VSAOIstatuss.Text = "VSAOI statuss"
-        Me.Neapliekminimums.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button5, Me.Button6, Me.IGridPrognNeapliekMinimums})
+        Me.Neapliekminimums.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button5, Me.Button11, Me.Button6, Me.IGridPrognNeapliekMinimums})
         Me.Neapliekminimums.Name = "Neapliekminimums"
         Me.Neapliekminimums.Text = "Neapliek. minimums"
         Me.Label2.AutoSize = True
@@ -278,7 +279,11 @@ Partial Friend Class Frmdarbinieks
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(110, 26)
         Me.Button5.Text = "Jauns"
-        Me.Button6.Location = New System.Drawing.Point(122, 6)
+        Me.Button11.Location = New System.Drawing.Point(122, 6)
+        Me.Button11.Name = "Button11"
+        Me.Button11.Size = New System.Drawing.Size(110, 26)
+        Me.Button11.Text = "Labot"
+        Me.Button6.Location = New System.Drawing.Point(238, 6)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(110, 26)
         Me.Button6.Text = "Dzēst"
@@ -299,4 +304,7 @@ Partial Friend Class Frmdarbinieks
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
+
+    ' The edit button of the non-taxable minimum periods, beside their new and delete buttons.
+    Friend WithEvents Button11 As System.Windows.Forms.Button
 End Class

@@ -248,6 +248,23 @@ Kludas:
     End Sub
 
     ''' <summary>
+    ''' Opens the selected non-taxable minimum period for editing, as Button4 does a VSAOI status.
+    ''' </summary>
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+10:     On Error GoTo Kludas
+        If IsNothing(IGridPrognNeapliekMinimums.CurRow) Then
+30:         MessageBox.Show("Nav iezīmēts konkrēts ieraksts labošanai!" & vbCrLf & "Iezīmē konkrētu labojamu ierakstu un atver labošanai!", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+40:     Else
+50:         Me.IGridPrognNeapliekMinimums.Tag = CInt(IGridPrognNeapliekMinimums.Cells(IGridPrognNeapliekMinimums.CurRow.Index, "ID").Value)
+60:         Call ParaditF(frmAlgaPrognNeaapliekMinJauns)
+80:     End If
+9200:   Exit Sub
+Kludas:
+9230:   Kluda(Me.Name, "Button11_Click", Erl(), Err.Number, Err.Source, Err.Description)
+9240:   Err.Clear()
+    End Sub
+
+    ''' <summary>
     ''' IGrid2 and IGrid1 read the record key from the column keyed "0", not "ID" as the other grids
     ''' do.
     ''' </summary>
