@@ -19,7 +19,7 @@ Partial Public Class DataListReport
     ''' The field names "1" to "8" must match the names FetchData assigns. The column captions
     ''' change only for EUR and otherwise keep their designed text.
     ''' </summary>
-    Private Sub arpvn37_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub arpvn37_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo Err_Renamed
 20:
 50:     If BilancesValuta = "EUR" Then
@@ -109,7 +109,7 @@ Err_Renamed:
     ''' columns "Summa" and "PVN" feed fields 4 and 5, and the other fields read the grid columns
     ''' with the same name.
     ''' </summary>
-    Private Sub arpvn37_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub arpvn37_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 10:     On Error GoTo Err_Renamed
 20:
         ' Kept between FetchData calls as the index of the next grid row to print; it starts at 0
@@ -118,20 +118,20 @@ Err_Renamed:
 
 30:     eArgs.EOF = False
 
-50:     If RecNr1 > VatEntryForm.IGridPVN1III.Rows.Count - 1 Then
+50:     If RecNr1 > VatEntryForm.PersonalLinesGrid.Rows.Count - 1 Then
 60:         eArgs.EOF = True
 70:         Exit Sub
         End If
 
 100:
-110:    Fields("1").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "1").Value
-120:    Fields("2").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "2").Value
-130:    Fields("3").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "3").Value
-140:    Fields("4").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "Summa").Value
-150:    Fields("5").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "PVN").Value
-160:    Fields("6").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "6").Value
-170:    Fields("7").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "7").Value
-180:    Fields("8").Value = VatEntryForm.IGridPVN1III.Cells(RecNr1, "8").Value
+110:    Fields("1").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "1").Value
+120:    Fields("2").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "2").Value
+130:    Fields("3").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "3").Value
+140:    Fields("4").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "Summa").Value
+150:    Fields("5").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "PVN").Value
+160:    Fields("6").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "6").Value
+170:    Fields("7").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "7").Value
+180:    Fields("8").Value = VatEntryForm.PersonalLinesGrid.Cells(RecNr1, "8").Value
 
 190:    RecNr1 = RecNr1 + 1
 
@@ -145,7 +145,7 @@ Err_Renamed:
 9060:   eArgs.EOF = True
     End Sub
 
-    Private Sub arpvn_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub arpvn_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 10:     On Error GoTo Err_Renamed
 100:    arSetAinava(Me)
 9000:   Exit Sub

@@ -23,7 +23,7 @@ Partial Public Class ListingReport
     ''' Sets up the page header and the field list before any row is fetched. Any error is logged
     ''' and cleared, so the report still prints with whatever labels were already filled.
     ''' </summary>
-    Private Sub arpvn36_DataInitialize(sender As Object, e As EventArgs)
+    Private Sub arpvn36_DataInitialize(sender As Object, e As EventArgs) Handles Me.DataInitialize
 10:     On Error GoTo ErrorHandler
 
 50:     If BilancesValuta = "EUR" Then
@@ -112,26 +112,26 @@ ErrorHandler:
     ''' under the same names as the grid column keys. Static keeps the row index between calls on
     ''' this report instance, and nothing here resets it.
     ''' </summary>
-    Private Sub arpvn36_FetchData(sender As Object, eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs)
+    Private Sub arpvn36_FetchData(sender As Object, eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 10:     On Error GoTo ErrorHandler
 20:     Static _initStage As Integer = 0
 30:     eArgs.EOF = False
 
-50:     If _initStage > VatEntryForm.IGridPVN1II.Rows.Count - 1 Then
+50:     If _initStage > VatEntryForm.ServicesGrid.Rows.Count - 1 Then
 60:         eArgs.EOF = True
 70:         Exit Sub
         End If
 
 
-110:    Me.Fields("1").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "1").Value
-120:    Me.Fields("2").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "2").Value
-130:    Me.Fields("3").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "3").Value
-140:    Me.Fields("4").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "4").Value
-150:    Me.Fields("5").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "5").Value
-160:    Me.Fields("6").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "6").Value
-170:    Me.Fields("7").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "7").Value
-180:    Me.Fields("8").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "8").Value
-181:    Me.Fields("9").Value = VatEntryForm.IGridPVN1II.Cells(_initStage, "9").Value
+110:    Me.Fields("1").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "1").Value
+120:    Me.Fields("2").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "2").Value
+130:    Me.Fields("3").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "3").Value
+140:    Me.Fields("4").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "4").Value
+150:    Me.Fields("5").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "5").Value
+160:    Me.Fields("6").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "6").Value
+170:    Me.Fields("7").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "7").Value
+180:    Me.Fields("8").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "8").Value
+181:    Me.Fields("9").Value = VatEntryForm.ServicesGrid.Cells(_initStage, "9").Value
 
 
 190:    _initStage = _initStage + 1
@@ -149,7 +149,7 @@ ErrorHandler:
     ''' <summary>
     ''' The layout is applied in ReportStart so it is in place before rendering begins.
     ''' </summary>
-    Private Sub arpvn36_ReportStart(sender As Object, e As EventArgs)
+    Private Sub arpvn36_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
 10:     On Error GoTo ErrorHandler
 
 100:    Module1.arSetAinava(Me)

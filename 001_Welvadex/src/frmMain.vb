@@ -23,9 +23,36 @@ Public Class frmMain
         mnuDatubaze.DropDownItems.Add("Pārbaudīt datubāzi", Nothing, Sub() DBkontrole(Sistēmdati.DBFails))
         mnuDatubaze.DropDownItems.Add("Pakot datubāzi", Nothing, Sub() Pakot())
         mnuDatubaze.DropDownItems.Add("Eksportēt vaicājumu uz XLS", Nothing, Sub() EksportsXLS())
+        mnuDatubaze.DropDownItems.Add("Lietotāji", Nothing, Sub() ParaditF(frmDBUsers))
         mnuDatubaze.DropDownItems.Add(New ToolStripSeparator)
         mnuDatubaze.DropDownItems.Add("Iziet", Nothing, Sub() Close())
+        mnuDokumenti.DropDownItems.Add("Klienti", Nothing, Sub() ParaditF(frmKlientu_sar))
+        mnuDokumenti.DropDownItems.Add("Jauns klients", Nothing, Sub()
+                                                                    frmklients.Atvert(0)
+                                                                    ParaditF(frmklients)
+                                                                End Sub)
+        mnuDokumenti.DropDownItems.Add("Kases ieņēmumu orderis", Nothing, Sub() ParaditF(frmienemieraksts))
+        mnuDokumenti.DropDownItems.Add("Kases izdevumu orderis", Nothing, Sub() ParaditF(frmizdevieraksts))
+        mnuDokumenti.DropDownItems.Add("Rēķins", Nothing, Sub() ParaditF(frmrekins))
+        mnuAlgas.DropDownItems.Add("Darba laika uzskaites tabeles", Nothing, Sub() ParaditF(frmalgastabele))
+        mnuAlgas.DropDownItems.Add("Algu aprēķins", Nothing, Sub() ParaditF(frmalguatskaites))
         mnuAlgas.DropDownItems.Add("Darbinieki", Nothing, Sub() ParaditF(Frmdarbinieks))
+        mnuPamatlidzekli.DropDownItems.Add("Pamatlīdzekļu grupas", Nothing, Sub() ParaditF(frmplgrupa))
+        mnuPamatlidzekli.DropDownItems.Add("Pamatlīdzekļu kartītes", Nothing, Sub() ParaditF(frmplsaraksts))
+        mnuPamatlidzekli.DropDownItems.Add("Nolietojuma aprēķins", Nothing, Sub() ParaditF(frmplnol))
+        mnuPamatlidzekli.DropDownItems.Add("Pamatlīdzekļu atskaites", Nothing, Sub() ParaditF(frmplatskaites))
+        mnuPVN.DropDownItems.Add("PVN deklarācija (no 2022)", Nothing, Sub() ParaditF(Frmpvn09))
+        mnuPVN.DropDownItems.Add("PVN deklarācija (2018-2022)", Nothing, Sub() ParaditF(VatInputForm))
+        mnuPVN.DropDownItems.Add("PVN deklarācija (2013-2017)", Nothing, Sub() ParaditF(VatEntryForm))
+        mnuPVN.DropDownItems.Add(New ToolStripMenuItem("Vecākās deklarācijas", Nothing,
+            New ToolStripMenuItem("PVN deklarācija", Nothing, Sub() ParaditF(frmpvn05)),
+            New ToolStripMenuItem("PVN deklarācija ar 41¹ rindu", Nothing, Sub() ParaditF(frmpvn06)),
+            New ToolStripMenuItem("PVN1 I daļa", Nothing, Sub() ParaditF(frmpvn35)),
+            New ToolStripMenuItem("PVN1 I daļa (2. veidlapa)", Nothing, Sub() ParaditF(frmpvn35_1)),
+            New ToolStripMenuItem("PVN1 II daļa", Nothing, Sub() ParaditF(frmpvn36)),
+            New ToolStripMenuItem("PVN1 III daļa", Nothing, Sub() ParaditF(frmpvn37)),
+            New ToolStripMenuItem("PVN1 III daļa (2. veidlapa)", Nothing, Sub() ParaditF(frmpvn37_1)),
+            New ToolStripMenuItem("PVN2", Nothing, Sub() ParaditF(frmpvn2v01))))
         mnuUzstadijumi.DropDownItems.Add("Tekstu sagatves", Nothing, Sub() ParaditF(frmtekstusagatves))
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)

@@ -1,8 +1,9 @@
 ''' <summary>
 ''' Answers the modal dialogs that the program's code opens while a test runs, in order: an answer
 ''' that names a DialogResult ("OK", "Yes", "No", "Cancel") presses that button; any other answer is
-''' typed into the dialog's text box (or picked in its list) and then OK is pressed. The texts of
-''' every dialog answered are kept in Teksti.
+''' typed into the dialog's text box (or picked in its list, or typed into an editable list that lacks
+''' it, as a file dialog's name) and then OK (or, where no button gives OK, the dialog's accept button)
+''' is pressed. The texts of every dialog answered are kept in Teksti.
 ''' </summary>
 Friend Class Dialogi
     Implements IDisposable
@@ -20,18 +21,24 @@ Friend Class Dialogi
         Dim Dialogs As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If Dialogs Is Nothing Then Exit Sub
         Dim Zinojums = Dialogs.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Teksti.Add(Dialogs.Text & ": " & If(Zinojums?.GetValue(Dialogs), String.Join(" ", Dialogs.Controls.OfType(Of Label).Select(Function(l) l.Text))))
+        Teksti.Add(Dialogs.Text & ": " & If(Zinojums?.GetValue(Dialogs), String.Join(" ", Dialogs.Controls.Cast(Of Control).Where(Function(c) TypeOf c Is Label OrElse TypeOf c Is TextBox).Select(Function(c) c.Text))))
         Dim Atbilde As String = If(Atbildes.Count > 0, Atbildes.Dequeue(), "Cancel")
         Dim Rezultats As DialogResult = DialogResult.OK
         If [Enum].GetNames(GetType(DialogResult)).Contains(Atbilde) Then
             Rezultats = [Enum].Parse(GetType(DialogResult), Atbilde)
         Else
             For Each c As Control In Dialogs.Controls
-                If TypeOf c Is ComboBox Then DirectCast(c, ComboBox).SelectedIndex = DirectCast(c, ComboBox).FindStringExact(Atbilde)
+                Dim Saraksts = TryCast(c, ComboBox)
+                If Saraksts IsNot Nothing AndAlso Saraksts.FindStringExact(Atbilde) >= 0 Then
+                    Saraksts.SelectedIndex = Saraksts.FindStringExact(Atbilde)
+                ElseIf Saraksts IsNot Nothing AndAlso Saraksts.DropDownStyle <> ComboBoxStyle.DropDownList Then
+                    Saraksts.Text = Atbilde
+                End If
                 If TypeOf c Is TextBox Then c.Text = Atbilde
             Next
         End If
         Dim Poga As Button = Dialogs.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Rezultats)
+        If Poga Is Nothing AndAlso Not [Enum].GetNames(GetType(DialogResult)).Contains(Atbilde) Then Poga = TryCast(Dialogs.AcceptButton, Button)
         If Poga IsNot Nothing Then Poga.PerformClick() Else Dialogs.DialogResult = Rezultats
     End Sub
 
