@@ -230,7 +230,7 @@ Partial Friend Class Frmdarbinieks
         Me.Label16.AutoSize = True
         Me.Label16.Location = New System.Drawing.Point(8, 195)
         Me.Label16.Name = "Label16"
-        Me.Label16.Text = "Iesniegums atbrīvošanai (> 20 000):"
+        Me.Label16.Text = "Iesniegums par > 20 000:"
         Me.CBIesniegumsAtbrNo20.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CBIesniegumsAtbrNo20.Location = New System.Drawing.Point(200, 192)
         Me.CBIesniegumsAtbrNo20.Name = "CBIesniegumsAtbrNo20"
