@@ -34,6 +34,10 @@ Public Class frmMain
         mnuDokumenti.DropDownItems.Add("Kases ieņēmumu orderis", Nothing, Sub() ParaditF(frmienemieraksts))
         mnuDokumenti.DropDownItems.Add("Kases izdevumu orderis", Nothing, Sub() ParaditF(frmizdevieraksts))
         mnuDokumenti.DropDownItems.Add("Rēķins", Nothing, Sub() ParaditF(frmrekins))
+        mnuDokumenti.DropDownItems.Add("Hronoloģiskais žurnāls", Nothing, Sub() ParaditF(frmhrono))
+        mnuDokumenti.DropDownItems.Add("Norēķinu žurnāls", Nothing, Sub() ParaditF(frmnorekinuzurnals))
+        mnuDokumenti.DropDownItems.Add("Saimnieciskās darbības žurnāls", Nothing, Sub() ParaditF(frmsaimnd))
+        mnuDokumenti.DropDownItems.Add("Rēķinu saraksts", Nothing, Sub() ParaditF(frmreksaraksti))
         mnuUzstadijumi.DropDownItems.Add("Tekstu sagatves", Nothing, Sub() ParaditF(frmtekstusagatves))
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)
