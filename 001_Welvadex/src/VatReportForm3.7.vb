@@ -1,10 +1,10 @@
-Partial Friend Class VatReportForm3
+Partial Friend Class VatEntryForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Deletes the current row; with no current row, only an error box is shown.
     ''' </summary>
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
 10:       On Error GoTo ers
 20:       If IsNothing(IGridPVN2.CurRow) Then
 30:           MessageBox.Show("Nav izvēlēta rinda nodzēšanai !", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
