@@ -30,7 +30,7 @@ Friend Class Dialogi
             For Each c As Control In Dialogs.Controls
                 Dim Saraksts = TryCast(c, ComboBox)
                 If Saraksts IsNot Nothing Then Saraksts.SelectedIndex = Saraksts.FindStringExact(Atbilde)
-                If Saraksts?.SelectedIndex < 0 AndAlso Saraksts.DropDownStyle <> ComboBoxStyle.DropDownList Then Saraksts.Text = Atbilde
+                If Saraksts IsNot Nothing AndAlso Saraksts.SelectedIndex < 0 AndAlso Saraksts.DropDownStyle <> ComboBoxStyle.DropDownList Then Saraksts.Text = Atbilde
                 If TypeOf c Is TextBox Then c.Text = Atbilde
             Next
         End If
