@@ -8,7 +8,7 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 ''' arhrono prints them. A row opens its document's screen; Command4 reverses it through Storno.
 ''' </summary>
 Public Class frmhrono
-    Inherits System.Windows.Forms.Form
+    Inherits ZurnalaForma
 
     ''' <summary>Hronopaligs.Dokumentaveids of each Combo3 item (0: all).</summary>
     Private ReadOnly Veidi As Integer() = {0, IenemumuOrderis, IzdevumuOrderis, Rekins}
@@ -17,21 +17,15 @@ Public Class frmhrono
     Friend WithEvents Combo1 As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
     Friend WithEvents Combo3 As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
     Friend WithEvents TextBox1 As New TextBox
-    Friend WithEvents IGrid1 As New iGrid With {.Dock = DockStyle.Fill, .RowMode = True, .ReadOnly = True}
     Friend WithEvents Kopsumma As New Label
-    Friend WithEvents Command1 As New Button With {.Text = "Atlasīt"}
-    Friend WithEvents Command2 As New Button With {.Text = "Drukāt"}
     Friend WithEvents Command3 As New Button With {.Text = "Atvērt"}
     Friend WithEvents Command4 As New Button With {.Text = "Stornēt"}
 
     Public Sub New()
-        Me.Text = "Hronoloģiskais žurnāls"
+        MyBase.New("Hronoloģiskais žurnāls", {"HronoID|Nr.|50", "1|Datums|75", "7|Dokuments|150", "Serija|Sērija|50", "Numurs|Numurs|60", "Pamatojums|Pamatojums|160",
+                   "5|Saimn. d. ieņ./izdev.|160", "6|PVN režīms|160", "SummaValutaa|Summa|80", "Valuta|Valūta|50", "3|Klients|150", "Veids|Veids|40", "Kontets|Kontets|40"})
         Combo3.Items.AddRange({"<visi>", "Kases ieņēmumu orderi", "Kases izdevumu orderi", "Rēķini"})
         Combo3.SelectedIndex = 0
-        For Each k In {"HronoID|Nr.|50", "1|Datums|75", "7|Dokuments|150", "Serija|Sērija|50", "Numurs|Numurs|60", "Pamatojums|Pamatojums|160", "5|Saimn. d. ieņ./izdev.|160",
-                       "6|PVN režīms|160", "SummaValutaa|Summa|80", "Valuta|Valūta|50", "3|Klients|150", "Veids|Veids|40", "Kontets|Kontets|40"}
-            IGrid1.Cols.Add(k.Split("|"c)(0), k.Split("|"c)(1), k.Split("|"c)(2))
-        Next
         IGrid1.Cols("1").CellStyle.FormatString = "{0:dd.MM.yyyy}"
         IGrid1.Cols("SummaValutaa").CellStyle.FormatString = "{0:0.00}"
         IGrid1.Cols("5").CellStyle.DropDownControl = ZurnalaAilas(True)
@@ -47,7 +41,6 @@ Public Class frmhrono
 
     Private Sub frmhrono_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Combo1_DropDown(Combo1, EventArgs.Empty)
-        Atlasit()
     End Sub
 
     ''' <summary>The clients, after "&lt;visi&gt;" (no ItemData: every client).</summary>
@@ -59,7 +52,7 @@ Public Class frmhrono
     End Sub
 
     ''' <summary>Reads the chosen documents into IGrid1, by date, and their total into Kopsumma.</summary>
-    Friend Sub Atlasit()
+    Friend Overrides Sub Atlasit()
         Dim Nosacijumi As String = "", Vardi As New List(Of String), Vertibas As New List(Of Object)
         Dim Pievienot = Sub(Nosacijums As String, Vards As String, Vertiba As Object)
                             Nosacijumi &= " AND " & Nosacijums
@@ -94,13 +87,9 @@ Public Class frmhrono
         Kopsumma.Text = Summa.ToString("0.00")
     End Sub
 
-    Private Sub Command1_Click(sender As Object, e As EventArgs) Handles Command1.Click
-        Atlasit()
-    End Sub
-
-    Private Sub Command2_Click(sender As Object, e As EventArgs) Handles Command2.Click
-        Drukat(New arhrono)
-    End Sub
+    Protected Overrides Function Atskaite() As GrapeCity.ActiveReports.SectionReport
+        Return New arhrono
+    End Function
 
     ''' <summary>Shows the current row's document on its own screen.</summary>
     Private Sub Command3_Click(sender As Object, e As EventArgs) Handles Command3.Click, IGrid1.DoubleClick

@@ -7,32 +7,26 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 ''' balance before the period in TextBox1 and after it in TextBox2, as arnorekinuzurnals prints them.
 ''' </summary>
 Public Class frmnorekinuzurnals
-    Inherits System.Windows.Forms.Form
+    Inherits ZurnalaForma
 
     Friend WithEvents DateTimePicker1 As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = New Date(Today.Year, 1, 1)}
     Friend WithEvents DateTimePicker2 As New DateTimePicker With {.Format = DateTimePickerFormat.Short}
     Friend WithEvents ComboBox1 As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
     Friend WithEvents TextBox1 As New TextBox With {.ReadOnly = True}
     Friend WithEvents TextBox2 As New TextBox With {.ReadOnly = True}
-    Friend WithEvents IGrid1 As New iGrid With {.Dock = DockStyle.Fill, .RowMode = True, .ReadOnly = True}
-    Friend WithEvents Command1 As New Button With {.Text = "Atlasīt"}
-    Friend WithEvents Command2 As New Button With {.Text = "Drukāt"}
 
     Public Sub New()
-        Me.Text = "Norēķinu žurnāls"
-        For Each k In {"HronoID|Nr.|50", "Datums|Datums|75", "Klients|Klients|160", "Numurs|Sērija, numurs|90", "Pamatojums|Pamatojums|200", "Ienemums|Ieņēmums|90", "Izdevums|Izdevums|90"}
-            IGrid1.Cols.Add(k.Split("|"c)(0), k.Split("|"c)(1), k.Split("|"c)(2))
-        Next
+        MyBase.New("Norēķinu žurnāls", {"HronoID|Nr.|50", "Datums|Datums|75", "Klients|Klients|160", "Numurs|Sērija, numurs|90", "Pamatojums|Pamatojums|200",
+                   "Ienemums|Ieņēmums|90", "Izdevums|Izdevums|90"})
         IGrid1.Cols("Datums").CellStyle.FormatString = "{0:dd.MM.yyyy}"
         IGrid1.Cols("Ienemums").CellStyle.FormatString = "{0:0.00}"
         IGrid1.Cols("Izdevums").CellStyle.FormatString = "{0:0.00}"
-        Izkartot(Me, {"No:", DateTimePicker1, "Līdz:", DateTimePicker2, "Klients:", ComboBox1, "Sākuma atlikums:", TextBox1, "Beigu atlikums:", TextBox2},
+        Izkartot(Me, {"No:", DateTimePicker1, "Līdz:", DateTimePicker2, "Sākuma atlikums:", TextBox1, "Beigu atlikums:", TextBox2, "Klients:", ComboBox1},
                  {Command1, Command2}, IGrid1)
     End Sub
 
     Private Sub frmnorekinuzurnals_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         PilditKlientus(ComboBox1)
-        Atlasit()
     End Sub
 
     Private Sub ComboBox1_DropDown(sender As Object, e As EventArgs) Handles ComboBox1.DropDown
@@ -43,7 +37,7 @@ Public Class frmnorekinuzurnals
     ''' Reads the cash documents up to the period's end: those before it make the opening balance,
     ''' those in it the rows; the closing balance adds the rows' receipts and takes their payments.
     ''' </summary>
-    Friend Sub Atlasit()
+    Friend Overrides Sub Atlasit()
         Dim KlientsID As Integer = VB6.GetItemData(ComboBox1, ComboBox1.SelectedIndex)
         Dim Atlikums As Decimal = 0
         IGrid1.BeginUpdate()
@@ -73,11 +67,7 @@ Public Class frmnorekinuzurnals
         TextBox2.Text = Atlikums.ToString("0.00")
     End Sub
 
-    Private Sub Command1_Click(sender As Object, e As EventArgs) Handles Command1.Click
-        Atlasit()
-    End Sub
-
-    Private Sub Command2_Click(sender As Object, e As EventArgs) Handles Command2.Click
-        Drukat(New arnorekinuzurnals)
-    End Sub
+    Protected Overrides Function Atskaite() As GrapeCity.ActiveReports.SectionReport
+        Return New arnorekinuzurnals
+    End Function
 End Class

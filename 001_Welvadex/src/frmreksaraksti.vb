@@ -8,23 +8,18 @@ Imports TenTec.Windows.iGridLib
 ''' prints the sold items of the same choice (arrekstatistika).
 ''' </summary>
 Public Class frmreksaraksti
-    Inherits System.Windows.Forms.Form
+    Inherits ZurnalaForma
 
     Friend WithEvents DateTimePicker1 As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = New Date(Today.Year, 1, 1)}
     Friend WithEvents DateTimePicker2 As New DateTimePicker With {.Format = DateTimePickerFormat.Short}
     Friend WithEvents ComboBox1 As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
-    Friend WithEvents IGrid1 As New iGrid With {.Dock = DockStyle.Fill, .RowMode = True, .ReadOnly = True}
     Friend WithEvents Kopsumma As New Label
-    Friend WithEvents Command1 As New Button With {.Text = "Atlasīt"}
-    Friend WithEvents Command2 As New Button With {.Text = "Drukāt sarakstu"}
     Friend WithEvents Command3 As New Button With {.Text = "Drukāt statistiku"}
 
     Public Sub New()
-        Me.Text = "Rēķinu saraksts"
-        For Each k In {"HronoID|Nr.|50", "GadaID|Gada nr.|60", "Datums|Datums|75", "Nosaukums|Dokuments|100", "Serija|Sērija|50", "Numurs|Numurs|60", "Klients|Klients|160",
-                       "Neto|Neto|80", "PVN|PVN|80", "Kopa|Kopā|80"}
-            IGrid1.Cols.Add(k.Split("|"c)(0), k.Split("|"c)(1), k.Split("|"c)(2))
-        Next
+        MyBase.New("Rēķinu saraksts", {"HronoID|Nr.|50", "GadaID|Gada nr.|60", "Datums|Datums|75", "Nosaukums|Dokuments|100", "Serija|Sērija|50", "Numurs|Numurs|60",
+                   "Klients|Klients|160", "Neto|Neto|80", "PVN|PVN|80", "Kopa|Kopā|80"})
+        Command2.Text = "Drukāt sarakstu"
         IGrid1.Cols("Datums").CellStyle.FormatString = "{0:dd.MM.yyyy}"
         For Each k In {"Neto", "PVN", "Kopa"}
             IGrid1.Cols(k).CellStyle.FormatString = "{0:0.00}"
@@ -34,7 +29,6 @@ Public Class frmreksaraksti
 
     Private Sub frmreksaraksti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ComboBox1_DropDown(ComboBox1, EventArgs.Empty)
-        Atlasit()
     End Sub
 
     ''' <summary>"&lt;visi&gt;" and the clients; the one chosen before stays chosen.</summary>
@@ -49,7 +43,7 @@ Public Class frmreksaraksti
     End Sub
 
     ''' <summary>Reads the chosen invoices into IGrid1, by date, and their total into Kopsumma.</summary>
-    Friend Sub Atlasit()
+    Friend Overrides Sub Atlasit()
         Dim Summa As Decimal = 0
         IGrid1.BeginUpdate()
         IGrid1.Rows.Clear()
@@ -75,13 +69,9 @@ Public Class frmreksaraksti
         Kopsumma.Text = Summa.ToString("0.00")
     End Sub
 
-    Private Sub Command1_Click(sender As Object, e As EventArgs) Handles Command1.Click
-        Atlasit()
-    End Sub
-
-    Private Sub Command2_Click(sender As Object, e As EventArgs) Handles Command2.Click
-        Drukat(New arreksaraksti)
-    End Sub
+    Protected Overrides Function Atskaite() As GrapeCity.ActiveReports.SectionReport
+        Return New arreksaraksti
+    End Function
 
     Private Sub Command3_Click(sender As Object, e As EventArgs) Handles Command3.Click
         Drukat(New arrekstatistika)

@@ -8,29 +8,22 @@ Imports TenTec.Windows.iGridLib
 ''' expense total in "23" (column 24), and a last row with the year's totals.
 ''' </summary>
 Public Class frmsaimnd
-    Inherits System.Windows.Forms.Form
+    Inherits ZurnalaForma
 
     Private ReadOnly Ienemumi As String() = {"12", "13", "14", "15", "16"}, Izdevumi As String() = {"18", "181", "19", "191", "20", "201", "21", "22"}
     Friend WithEvents DateTimePicker1 As New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = "yyyy", .ShowUpDown = True}
-    Friend WithEvents IGrid1 As New iGrid With {.Dock = DockStyle.Fill, .RowMode = True, .ReadOnly = True}
-    Friend WithEvents Command1 As New Button With {.Text = "Atlasīt"}
-    Friend WithEvents Command2 As New Button With {.Text = "Drukāt"}
 
     Public Sub New()
-        Me.Text = "Saimnieciskās darbības ieņēmumu un izdevumu žurnāls"
-        For Each k In {"0|Nr.|40", "1|Datums|75", "2|Dokuments|130", "3|Numurs|60", "4|Partneris|140", "5|Reģ. nr.|90", "6|Apraksts|160", "7||40", "8||40", "9||40", "10||40", "11||40",
-                       "12|13|60", "13|14|60", "14|15|60", "15|16|60", "16|17|60", "17|18 kopā|70", "18|19|60", "181|19¹|60", "19|20|60", "191|20¹|60", "20|21|60", "201|21¹|60",
-                       "21|22|60", "22|23|60", "23|24 kopā|70"}
-            Dim Kolonna As iGCol = IGrid1.Cols.Add(k.Split("|"c)(0), k.Split("|"c)(1), k.Split("|"c)(2))
+        MyBase.New("Saimnieciskās darbības ieņēmumu un izdevumu žurnāls",
+                   {"0|Nr.|40", "1|Datums|75", "2|Dokuments|130", "3|Numurs|60", "4|Partneris|140", "5|Reģ. nr.|90", "6|Apraksts|160", "7||40", "8||40", "9||40", "10||40", "11||40",
+                    "12|13|60", "13|14|60", "14|15|60", "15|16|60", "16|17|60", "17|18 kopā|70", "18|19|60", "181|19¹|60", "19|20|60", "191|20¹|60", "20|21|60", "201|21¹|60",
+                    "21|22|60", "22|23|60", "23|24 kopā|70"})
+        For Each Kolonna As iGCol In IGrid1.Cols
             Kolonna.Visible = Kolonna.Text <> ""
             If Kolonna.Index >= 12 Then Kolonna.CellStyle.FormatString = "{0:0.00}"
         Next
         IGrid1.Cols("1").CellStyle.FormatString = "{0:dd.MM.yyyy}"
         Izkartot(Me, {"Gads:", DateTimePicker1}, {Command1, Command2}, IGrid1)
-    End Sub
-
-    Private Sub frmsaimnd_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Atlasit()
     End Sub
 
     ''' <summary>The column key of a journal column number: 13 to 24 one below it, 191, 201, 211 ten below.</summary>
@@ -39,7 +32,7 @@ Public Class frmsaimnd
     End Function
 
     ''' <summary>Reads the year's posting rows into IGrid1, a row a document, by date, and the totals row.</summary>
-    Friend Sub Atlasit()
+    Friend Overrides Sub Atlasit()
         Dim Gads As Integer = DateTimePicker1.Value.Year
         Dim Rinda As iGRow = Nothing
         IGrid1.BeginUpdate()
@@ -75,11 +68,7 @@ Public Class frmsaimnd
         IGrid1.EndUpdate()
     End Sub
 
-    Private Sub Command1_Click(sender As Object, e As EventArgs) Handles Command1.Click
-        Atlasit()
-    End Sub
-
-    Private Sub Command2_Click(sender As Object, e As EventArgs) Handles Command2.Click
-        Drukat(New arsaimnd2_2018)
-    End Sub
+    Protected Overrides Function Atskaite() As GrapeCity.ActiveReports.SectionReport
+        Return New arsaimnd2_2018
+    End Function
 End Class

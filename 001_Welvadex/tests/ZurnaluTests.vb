@@ -32,9 +32,10 @@ Public Class ZurnaluTests
         Rekinu(#3/20/2024#, Egle, "2", "Piegāde|10|0.8")
     End Sub
 
+    ''' <summary>Ends the screens, the document screens that a journal opened among them, so that the next test gets new ones.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Close()
+        For Each frm In Application.OpenForms.Cast(Of Form).Concat(Formas.frmMain.MdiChildren).Distinct().ToList()
+            frm.Dispose()
         Next
     End Sub
 
@@ -83,13 +84,18 @@ Public Class ZurnaluTests
         Return Grid.Rows.Cast(Of iGRow).Select(Function(r) r.Cells(Kol).Text).ToArray()
     End Function
 
+    ''' <summary>frmhrono with February and March 2024 chosen.</summary>
+    Private Function Hronologiskais() As frmhrono
+        Hronologiskais = Formas.frmhrono
+        Hronologiskais.Show()
+        Hronologiskais.DateTimePicker1.Value = #2/1/2024#
+        Hronologiskais.DateTimePicker2.Value = #3/31/2024#
+        Hronologiskais.Command1.PerformClick()
+    End Function
+
     <Fact>
     Public Sub HronologiskaisZurnalsAtlasaSummeUnDruka()
-        Dim frm As frmhrono = Formas.frmhrono
-        frm.Show()
-        frm.DateTimePicker1.Value = #2/1/2024#
-        frm.DateTimePicker2.Value = #3/31/2024#
-        frm.Command1.PerformClick()
+        Dim frm As frmhrono = Hronologiskais()
         Assert.Equal({"01.02.2024 14 110 100.00 SIA Koks", "01.02.2024 14 210 21.00 SIA Koks", "03.02.2024 20 0 40.00 SIA Koks", "03.02.2024 201 0 10.00 SIA Koks",
                       "05.02.2024 16 0 7.00 SIA Egle", "15.03.2024 0 110 150.00 SIA Koks", "15.03.2024 0 210 31.50 SIA Koks", "20.03.2024 0 110 8.00 SIA Egle", "20.03.2024 0 210 1.68 SIA Egle"},
                      frm.IGrid1.Rows.Cast(Of iGRow).Select(Function(r) String.Join(" ", r.Cells("1").Text, r.Cells("5").Value, r.Cells("6").Value, r.Cells("SummaValutaa").Text, r.Cells("3").Text)))
@@ -114,11 +120,7 @@ Public Class ZurnaluTests
 
     <Fact>
     Public Sub HronologiskaisZurnalsAtverDokumentuUnStorne()
-        Dim frm As frmhrono = Formas.frmhrono
-        frm.Show()
-        frm.DateTimePicker1.Value = #2/1/2024#
-        frm.DateTimePicker2.Value = #3/31/2024#
-        frm.Command1.PerformClick()
+        Dim frm As frmhrono = Hronologiskais()
         frm.IGrid1.CurRow = frm.IGrid1.Rows(5)
         frm.Command3.PerformClick()
         Assert.Equal(Rekins, Formas.frmrekins.HronoID)
