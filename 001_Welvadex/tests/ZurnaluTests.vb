@@ -208,6 +208,12 @@ Public Class ZurnaluTests
 
     <Fact>
     Public Sub TuksaPeriodaZurnaliIrTuksiUnDrukajas()
+        ' The Dokumenti menu opens the four screens in frmMain (which loads them only while it is shown).
+        For Each Izvele In {"Hronoloģiskais žurnāls", "Norēķinu žurnāls", "Saimnieciskās darbības žurnāls", "Rēķinu saraksts"}
+            Formas.frmMain.mnuDokumenti.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = Izvele).PerformClick()
+        Next
+        Assert.Equal(New Form() {Formas.frmhrono, Formas.frmnorekinuzurnals, Formas.frmsaimnd, Formas.frmreksaraksti}.OrderBy(Function(f) f.Text), Formas.frmMain.MdiChildren.OrderBy(Function(f) f.Text))
+        Dispose()
         Dim Kludas As New List(Of String)
         Dim Hrono As frmhrono = Formas.frmhrono, Norekini As frmnorekinuzurnals = Formas.frmnorekinuzurnals, Saimn As frmsaimnd = Formas.frmsaimnd, Rekini As frmreksaraksti = Formas.frmreksaraksti
         For Each frm As Form In {Hrono, Norekini, Saimn, Rekini}
