@@ -11,14 +11,20 @@ Public Class AlgasTests
     Private Shared ReadOnly Formas As Global.Welvadex.My.MyProject.MyForms = Global.Welvadex.My.MyProject.Forms
     Private Ozola, Berzins As Integer
 
+    ''' <summary>The screens open in frmMain, which shows its MDI children only while it is shown; its first showing logs in.</summary>
     Public Sub New()
-        TestaDatubaze.Jauna()
+        TestaDatubaze.Pieslegt()
+        Using d As New Dialogi("OK", TestaDatubaze.AdminEpasts, TestaDatubaze.AdminParole)
+            Formas.frmMain.Show()
+        End Using
     End Sub
 
+    ''' <summary>Closes the screen and the previews, so that the next test gets new ones, and hides frmMain again.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).Concat(Formas.frmMain.MdiChildren).Where(Function(f) f IsNot Formas.frmMain).Distinct().ToList()
-            frm.Dispose()
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Formas.frmMain).ToList()
+            frm.Close()
         Next
+        Formas.frmMain.Hide()
     End Sub
 
     ''' <summary>An employee (a client of Tips 3) with the settings given as code/text pairs.</summary>
@@ -73,16 +79,9 @@ Public Class AlgasTests
         Tabele(#2/15/2025#, Berzins, "", "", "8", "8", "8", "8", "6", "", "", "A")
     End Sub
 
-    ''' <summary>
-    ''' Opens the payroll screen from the Algas menu. Mono shows an MDI child only while its parent is
-    ''' visible, and frmMain stays hidden here (its Load asks for a database), so a new default
-    ''' instance, the one that the prints read, is shown on its own.
-    ''' </summary>
+    ''' <summary>Opens the payroll screen from the Algas menu.</summary>
     Private Shared Function Ekrans() As frmalguatskaites
         Formas.frmMain.mnuAlgas.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Algu aprēķins").PerformClick()
-        Assert.Same(Formas.frmMain, Formas.frmalguatskaites.MdiParent)
-        Formas.frmalguatskaites.Dispose()
-        Formas.frmalguatskaites.Show()
         Return Formas.frmalguatskaites
     End Function
 
@@ -105,7 +104,7 @@ Public Class AlgasTests
     ''' <summary>The page texts of the print that a button shows in the preview (an MDI child of frmMain).</summary>
     Private Shared Function Druka(ByVal Poga As Button) As String
         For Each f In Formas.frmMain.MdiChildren.OfType(Of PrePrintForm).ToList()
-            f.Dispose()
+            f.Close()
         Next
         Poga.PerformClick()
         Return String.Join("|", Formas.frmMain.MdiChildren.OfType(Of PrePrintForm).Single().Viewer1.Document.Pages.SelectMany(Function(p) p.Items).Select(Function(i) i.Text).Where(Function(t) t <> ""))
