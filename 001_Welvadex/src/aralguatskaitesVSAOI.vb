@@ -60,7 +60,7 @@ Public Class aralguatskaitesVSAOI
             Dim Rezgis = Rezgi(g)
             If Rezgis.Rows.Count = 0 Then Continue For
             Rindas.Add({Nothing, Nothing, frm.TabControl1.TabPages(g).Text})
-            Dim Summas(5) As Decimal, Stundas As Decimal
+            Dim Summas(5) As Decimal, Stundas As Decimal = 0
             For r = 0 To Rezgis.Rows.Count - 1
                 Dim Vertibas As New List(Of Object) From {r + 1, Rezgis.Cells(r, "PK").Value, Rezgis.Cells(r, "VU").Value}
                 For k = 0 To 5

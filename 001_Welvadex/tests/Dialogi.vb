@@ -39,7 +39,13 @@ Friend Class Dialogi
         End If
         Dim Poga As Button = Dialogs.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Rezultats)
         If Poga Is Nothing AndAlso Not [Enum].GetNames(GetType(DialogResult)).Contains(Atbilde) Then Poga = TryCast(Dialogs.AcceptButton, Button)
-        If Poga IsNot Nothing Then Poga.PerformClick() Else Dialogs.DialogResult = Rezultats
+        ' Pressed once this tick is over, so that a dialog that the press opens (a file dialog's question
+        ' whether to overwrite) is answered by the next ticks.
+        Taimeris.Stop()
+        Dialogs.BeginInvoke(Sub()
+                                Taimeris.Start()
+                                If Poga IsNot Nothing Then Poga.PerformClick() Else Dialogs.DialogResult = Rezultats
+                            End Sub)
     End Sub
 
     Friend Sub Dispose() Implements IDisposable.Dispose

@@ -76,8 +76,9 @@ Namespace VistaDB.Provider
         ''' <summary>
         ''' The expression forms of the dialect, outside string literals: + beside a string joins
         ''' text, #M/d/yyyy h:mm:ss AM# and 'yyyy-MM-ddThh:mm:ss' are dates, @@IDENTITY, GetDate(),
-        ''' YEAR(), LEN(), a number run into the keyword after it (2AND) and the [database schema]
-        ''' system table.
+        ''' YEAR(), MONTH(), LEN(), a number run into the keyword after it (2AND), the [database schema]
+        ''' system table, and a sum of two columns tested with IN, which the engine adds as decimals
+        ''' (21.94 + 9.76 IN (31.70)) and SQLite as doubles, rounded.
         ''' </summary>
         Private Function Expressions(ByVal statement As String) As String
             Dim parts As String() = Regex.Split(statement, "('(?:[^']|'')*')")
@@ -93,6 +94,8 @@ Namespace VistaDB.Provider
                 p = Regex.Replace(p, "@@IDENTITY\b", "last_insert_rowid()", RegexOptions.IgnoreCase)
                 p = Regex.Replace(p, "\bGetDate\s*\(\s*\)", Now.ToString("\'" & DateFormat & "\'", CultureInfo.InvariantCulture), RegexOptions.IgnoreCase)
                 p = Regex.Replace(p, "\bYEAR\s*\(\s*([\w.\[\]]+)\s*\)", "CAST(strftime('%Y', $1) AS INTEGER)", RegexOptions.IgnoreCase)
+                p = Regex.Replace(p, "\bMONTH\s*\(\s*([\w.\[\]]+)\s*\)", "CAST(strftime('%m', $1) AS INTEGER)", RegexOptions.IgnoreCase)
+                p = Regex.Replace(p, "\(\s*([A-Za-z_][\w.]*)\s*\+\s*([A-Za-z_][\w.]*)\s*\)(?=\s*IN\b)", "ROUND($1 + $2, 6)", RegexOptions.IgnoreCase)
                 p = Regex.Replace(p, "\bLEN\s*\(", "length(", RegexOptions.IgnoreCase)
                 p = Regex.Replace(p, "(?<![\w.@])(\d+)(?=[A-Za-z])", "$1 ")
                 parts(i) = Regex.Replace(p, "\[database schema\]", SchemaTable, RegexOptions.IgnoreCase)
