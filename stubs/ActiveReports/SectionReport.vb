@@ -132,7 +132,7 @@ Namespace GrapeCity.ActiveReports
 
         ''' <summary>
         ''' Runs the report: ReportStart, DataInitialize, then FetchData until it sets EOF (a report with
-        ''' no FetchData handler prints its Detail once), laying out the report header, the detail rows
+        ''' no FetchData handler prints its Detail once), laying out the report header (above the first page header), the detail rows
         ''' and the report footer between page headers and footers; ReportEnd last.
         ''' </summary>
         Public Sub Run()
@@ -140,8 +140,7 @@ Namespace GrapeCity.ActiveReports
             _totals.Clear() : _pageCounts.Clear() : _full = False
             RaiseEvent ReportStart(Me, EventArgs.Empty)
             RaiseEvent DataInitialize(Me, EventArgs.Empty)
-            NewPage()
-            PrintAll(Of ReportHeader)()
+            NewPage(True)
             PrintAll(Of GroupHeader)()
             If FetchDataEvent Is Nothing Then
                 PrintAll(Of Detail)()
@@ -169,7 +168,8 @@ Namespace GrapeCity.ActiveReports
             End With
         End Function
 
-        Private Sub NewPage()
+        ''' <summary>Starts a page with its page headers; the first page has the report header above them.</summary>
+        Private Sub NewPage(Optional ByVal first As Boolean = False)
             If MaxPages > 0 AndAlso Document.Pages.Count >= MaxPages Then _full = True : Return
             _page = New Page(Document.Pages.Count + 1, PaperSize(), If(PageSettings.Orientation = PageOrientation.Landscape, PageOrientation.Landscape, PageOrientation.Portrait)) With {.Watermark = Watermark}
             Document.Pages.Add(_page)
@@ -177,6 +177,7 @@ Namespace GrapeCity.ActiveReports
                 t.Value.Clear()
             Next
             _y = PageSettings.Margins.Top
+            If first Then PrintAll(Of ReportHeader)()
             For Each s In Sections.OfType(Of PageHeader)().Where(Function(h) h.Visible)
                 Place(s, 0, Single.MaxValue) : _y += s.Height
             Next
