@@ -132,8 +132,9 @@ Namespace GrapeCity.ActiveReports
 
         ''' <summary>
         ''' Runs the report: ReportStart, DataInitialize, then FetchData until it sets EOF (a report with
-        ''' no FetchData handler prints its Detail once), laying out the report header (above the first page header), the detail rows
-        ''' and the report footer between page headers and footers; ReportEnd last.
+        ''' no FetchData handler prints its Detail once), laying out the report header (above the first
+        ''' page header), the detail rows and the report footer between page headers and footers;
+        ''' ReportEnd last.
         ''' </summary>
         Public Sub Run()
             Document.Pages.Clear()
