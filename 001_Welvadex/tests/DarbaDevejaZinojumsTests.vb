@@ -40,11 +40,12 @@ Public Class DarbaDevejaZinojumsTests
         Return ID
     End Function
 
-    ''' <summary>A timesheet of the month saved in its editor: for each employee, in the editor's order, the hours of days 1, 2, ….</summary>
+    ''' <summary>A new timesheet saved in its editor for the month: for each employee, in the editor's order, the hours of days 1, 2, ….</summary>
     Private Shared Sub Tabele(ByVal Menesis As Date, ByVal ParamArray Stundas As String()())
-        SQLizpilde("INSERT INTO Darbatabelessaraksts (Numurs, Komentari, AprMenesis, Izversts) VALUES ('1', '', '" & Menesis.ToString("yyyy-MM-dd") & "T15:00:00', 0)", "Tests")
+        SQLizpilde("INSERT INTO Darbatabelessaraksts (Numurs, Komentari, AprMenesis, Izversts) VALUES ('1', '', GetDate(), 0)", "Tests")
         Using frm As New frmalgastabelej1 With {.TabulaID = CInt(Zalktis_DAL.DAL.SelectScalar("Tests", "SELECT MAX(DarbatabelessarakstsID) FROM Darbatabelessaraksts"))}
             frm.Show()
+            frm.DateTimePicker1.Value = Menesis
             For d = 0 To Stundas.Length - 1
                 For i = 0 To Stundas(d).Length - 1
                     frm.IGrid1.Cells(d * 5, CStr(i + 1)).Value = Stundas(d)(i)
