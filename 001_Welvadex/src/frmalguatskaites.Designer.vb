@@ -160,6 +160,7 @@ Partial Friend Class frmalguatskaites
         Me.Command10.Size = New System.Drawing.Size(210, 25)
         Me.Command10.Text = "Ziņas (VID veidlapa)"
         Me.ClientSize = New System.Drawing.Size(904, 597)
+        Me.AutoScroll = True
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1, Me.IGrid2, Me.Label2, Me.Text1, Me.Label3, Me.Text2, Me.Label4, Me.DateTimePicker3, Me.Label5, Me.DateTimePicker4, Me.Command1, Me.Command2, Me.IGrid1, Me.Command3, Me.Command4, Me.Label6, Me.IGrid4, Me.Label7, Me.IGrid5, Me.Command5, Me.Command6, Me.Command7, Me.Command8, Me.Label8, Me.DateTimePicker1, Me.Label9, Me.DateTimePicker2, Me.Command9, Me.Command10})
         Me.Name = "frmalguatskaites"
         Me.Text = "Algu aprēķins"
