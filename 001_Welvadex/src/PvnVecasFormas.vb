@@ -31,7 +31,7 @@ Friend MustInherit Class PvnVecaForma
         For Each Atskaite In Atskaites
             Dim Jauna = Atskaite.Jauna
             Dim Poga As New Button With {.Text = Atskaite.Teksts, .AutoSize = True}
-            AddHandler Poga.Click, Sub() Izdrukat(Jauna())
+            AddHandler Poga.Click, Sub() Dokumenti.Drukat(Jauna())
             Drukat.Add(Poga)
         Next
         Josla.Controls.AddRange(Drukat.ToArray())
@@ -47,13 +47,6 @@ Friend MustInherit Class PvnVecaForma
                 IGrid1.Cols(Kolonna.Key).CellStyle.FormatString = If(Kolonna.Tips Is GetType(Decimal), "{0:0.00}", "{0:dd.MM.yyyy}")
             End If
         Next
-    End Sub
-
-    Private Shared Sub Izdrukat(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport)
-        Dim frm As New PrePrintForm
-        Atskaite.Run()
-        frm.Viewer1.Document = Atskaite.Document
-        ParaditF(frm)
     End Sub
 End Class
 

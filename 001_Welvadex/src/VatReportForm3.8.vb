@@ -112,7 +112,7 @@ ErrorHandler:
     ''' <summary>Prints the open tab as its twins do: the return, PVN1 parts I to III, PVN2.</summary>
     Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2.Click
 10:     On Error GoTo ErrorHandler
-100:    Dim frmv As New PrePrintForm, Atskaite As GrapeCity.ActiveReports.SectionReport
+100:    Dim Atskaite As GrapeCity.ActiveReports.SectionReport
 110:    Select Case TabControl1.SelectedIndex
             Case 0 : Atskaite = New DataSectionReport
             Case 1 : Atskaite = New DataSectionReport2
@@ -121,9 +121,7 @@ ErrorHandler:
             Case 4 : Atskaite = New Pvn2Report(IGridPVN2, ComboBox1, ComboBox2)
             Case Else : Exit Sub
         End Select
-200:    Atskaite.Run()
-210:    frmv.Viewer1.Document = Atskaite.Document
-400:    ParaditF(frmv)
+200:    Drukat(Atskaite)
 9000:   Exit Sub
 ErrorHandler:
 9010:   Kluda(Me.Name, "ToolStripButton2_Click", Erl, Err.Number, Err.Source, Err.Description)

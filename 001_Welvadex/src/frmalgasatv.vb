@@ -75,11 +75,7 @@ ErrorHandler:
 
     Private Sub Command1_Click(sender As Object, e As EventArgs) Handles Command1.Click
 10:     On Error GoTo ErrorHandler
-20:     Dim frm As New PrePrintForm
-30:     Dim rpt As New aralgasatvalin
-40:     rpt.Run()
-50:     frm.Viewer1.Document = rpt.Document
-60:     ParaditF(frm)
+20:     Drukat(New aralgasatvalin)
 9999:   Exit Sub
 ErrorHandler:
 10020:  Kluda(Me.Name, "Command1_Click", Erl, Err.Number, Err.Source, Err.Description)

@@ -159,10 +159,7 @@ Kluda:
 
     Private Sub Drukat(ByVal rpt As GrapeCity.ActiveReports.SectionReport)
 10:     On Error GoTo Kluda
-20:     Dim frm As New PrePrintForm
-30:     rpt.Run()
-40:     frm.Viewer1.Document = rpt.Document
-50:     ParaditF(frm)
+20:     Dokumenti.Drukat(rpt)
 9000:   Exit Sub
 Kluda:
 9030:   Kluda(Me.Name, "Drukat " & rpt.Name, Erl(), Err.Number, Err.Source, Err.Description)

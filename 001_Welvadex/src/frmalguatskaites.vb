@@ -192,11 +192,8 @@ ErrorHandler:
     Private Sub Drukat(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport)
 10:     On Error GoTo ErrorHandler
 20:     Windows.Forms.Cursor.Current = Cursors.WaitCursor
-100:    Dim forma1 As New PrePrintForm
-120:    Atskaite.Run()
-140:    forma1.Viewer1.Document = Atskaite.Document
+100:    Dokumenti.Drukat(Atskaite)
 150:    Windows.Forms.Cursor.Current = Cursors.Default
-170:    ParaditF(forma1)
 9000:   Exit Sub
 ErrorHandler:
 9020:   Windows.Forms.Cursor.Current = Cursors.Default
