@@ -1,4 +1,3 @@
-Imports VistaDB.Provider
 Imports TenTec.Windows.iGridLib
 
 ''' <summary>
@@ -28,13 +27,7 @@ ErrorHandler:
 
     ''' <summary>Fills a grid with a query's rows under the given headers and makes its first row current.</summary>
     Private Sub Aizpildit(ByVal Grid As iGrid, ByVal Sql As String, ByVal AlgassarakstsID As Object, ByVal ParamArray Virsraksti() As String)
-        Using cnn As New VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite), cmd As New VistaDBCommand(Sql, cnn)
-            cmd.Parameters.AddWithValue("@AlgassarakstsID", AlgassarakstsID)
-            cnn.Open()
-            Using rdr As VistaDBDataReader = cmd.ExecuteReader()
-                Grid.FillWithData(rdr, False)
-            End Using
-        End Using
+        Grid.FillWithData(Zalktis_DAL.DAL.GetDataTable(Name, Sql, {"@AlgassarakstsID"}, {AlgassarakstsID}).CreateDataReader(), False)
         For i = 0 To Virsraksti.Length - 1
             Grid.Cols(i).Text = Virsraksti(i)
         Next
@@ -103,7 +96,7 @@ ErrorHandler:
 100:    For Each Rinda As iGRow In IGrid4.Rows
 110:        Dim a As TabulaAlga = AprekinatAlgu(CInt(Rinda.Cells(0).Value), AprMenesis)
 120:        If a.Planalgasdiena = 0 And a.Planalgasstunda = 0 Then Continue For
-130:        a.AlgaID = CInt(Zalktis_DAL.DAL.SelectScalar(Me.Name, "SELECT COALESCE(MIN(AlgaID), 0) FROM Alga WHERE AlgassarakstsID = " & SarakstsID & " AND KlientsID = " & a.KlientsID))
+130:        a.AlgaID = CInt(Zalktis_DAL.DAL.SelectScalar(Me.Name, "SELECT COALESCE(MIN(AlgaID), 0) FROM Alga WHERE AlgassarakstsID = @S AND KlientsID = @K", {"@S", "@K"}, {SarakstsID, a.KlientsID}))
 150:        AddAlga(Me.Name, a.AlgaID, SarakstsID, a.KlientsID, a.Faktdiena, a.Plandiena, a.Faktalgasdiena, a.Planalgasdiena, a.Faktstunda, a.Faktalgasstunda, a.Planalgasstunda,
                     a.Piemaksa, a.Piemaksanakts, a.Piemaksavirsst, a.Atvalin, a.Slimiba, a.Neapliekmin, a.Neapliekinval, a.neapliekapg, a.Socnemlikme, a.Socdevlikme, a.Socnem, a.Socdev,
                     a.Iin, a.Atvilkumi, a.Avanss, a.Neapliekien, a.Iinlikme, a.Neapliekpolrep, a.Neaplieknacpretkd, a.Attaisnotieizdev, a.Iempensijuf, a.Neapliekiempensijuf,
@@ -143,23 +136,16 @@ ErrorHandler:
         a.Plandiena = DarbaDienas(AprMenesis)
         a.Faktdiena = a.Plandiena
         a.Faktstunda = a.Plandiena * 8
-        Using cnn As New VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite),
-              cmd As New VistaDBCommand("SELECT Darbatabele.* FROM Darbatabele INNER JOIN Darbatabelessaraksts ON Darbatabelessaraksts.DarbatabelessarakstsID = Darbatabele.DarbatabelessarakstsID " &
-                                        "WHERE Darbatabele.Numurs = '0' AND KlientsID = @KlientsID AND AprMenesis >= @No AND AprMenesis < @Lidz", cnn)
-            cmd.Parameters.AddWithValue("@KlientsID", KlientsID)
-            cmd.Parameters.AddWithValue("@No", DateSerial(AprMenesis.Year, AprMenesis.Month, 1))
-            cmd.Parameters.AddWithValue("@Lidz", DateSerial(AprMenesis.Year, AprMenesis.Month + 1, 1))
-            cnn.Open()
-            Using rdr As VistaDBDataReader = cmd.ExecuteReader()
-                If rdr.HasRows Then a.Faktdiena = 0 : a.Faktstunda = 0
-                Do While rdr.Read()
-                    For d = 1 To Dienas
-                        Dim Stundas As String = CStr(rdr("D" & d))
-                        If IsNumeric(Stundas) AndAlso CDec(Stundas) > 0 Then a.Faktdiena += 1 : a.Faktstunda += CDec(Stundas)
-                    Next
-                Loop
-            End Using
-        End Using
+        Dim Tabeles As DataTable = Zalktis_DAL.DAL.GetDataTable("frmalguatskaites", "SELECT Darbatabele.* FROM Darbatabele INNER JOIN Darbatabelessaraksts ON Darbatabelessaraksts.DarbatabelessarakstsID = Darbatabele.DarbatabelessarakstsID " &
+            "WHERE Darbatabele.Numurs = '0' AND KlientsID = @KlientsID AND AprMenesis >= @No AND AprMenesis < @Lidz",
+            {"@KlientsID", "@No", "@Lidz"}, {KlientsID, DateSerial(AprMenesis.Year, AprMenesis.Month, 1), DateSerial(AprMenesis.Year, AprMenesis.Month + 1, 1)})
+        If Tabeles.Rows.Count > 0 Then a.Faktdiena = 0 : a.Faktstunda = 0
+        For Each r As DataRow In Tabeles.Rows
+            For d = 1 To Dienas
+                Dim Stundas As String = CStr(r("D" & d))
+                If IsNumeric(Stundas) AndAlso CDec(Stundas) > 0 Then a.Faktdiena += 1 : a.Faktstunda += CDec(Stundas)
+            Next
+        Next
         If Alga > 0 Then
             a.Planalgasdiena = Alga
             a.Faktalgasdiena = If(a.Plandiena = 0, 0, Apalot(Alga * a.Faktdiena / a.Plandiena))
