@@ -127,7 +127,7 @@ ErrorHandler:
 120:                If IrBloketsDatums(CDate(r("PLdatidatums", DataRowVersion.Original))) Then
 130:                    MessageBox.Show("Nav iespējams dzēst ierakstu noblokētā laika periodā.", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Else
-140:                    Zalktis_DAL.DAL.CRUD(Me.Name, "DELETE FROM PLdati WHERE PLdatiID = @ID", {"@ID"}, {r("PLdatiID", DataRowVersion.Original)})
+140:                    DELrindaIDtabulaa(r("PLdatiID", DataRowVersion.Original), "PLdati")
                     End If
 150:            Case DataRowState.Added, DataRowState.Modified
 160:                AddPLdati(r("PLdatiID"), PLsarakstsID, r("PLdatidatums"), r("PLsumplus"), r("PLsumminus"), CInt(Val(r("Operacija"))), r("PLpiezime") & "")
