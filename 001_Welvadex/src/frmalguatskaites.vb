@@ -186,35 +186,17 @@ ErrorHandler:
 9030:   Kluda(Me.Name, "Drukat " & Atskaite.Name, Erl, Err.Number, Err.Source, Err.Description)
     End Sub
 
-    Private Sub Command3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command3.Click
-        Drukat(New aralgusaraksts)
-    End Sub
-
-    Private Sub Command4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command4.Click
-        Drukat(New aralgusaraksts1)
-    End Sub
-
-    Private Sub Command5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command5.Click
-        Drukat(New aralgusaraksts5)
-    End Sub
-
-    Private Sub Command6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command6.Click
-        Drukat(New aralgusaraksts6)
-    End Sub
-
-    Private Sub Command7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command7.Click
-        Drukat(New aralgusaraksts7)
-    End Sub
-
-    Private Sub Command8_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command8.Click
-        Drukat(New aralgusaraksts71)
-    End Sub
-
-    Private Sub Command9_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command9.Click
-        Drukat(New aralgusaraksts21)
-    End Sub
-
-    Private Sub Command10_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command10.Click
-        Drukat(New aralgusaraksts22)
+    ''' <summary>Command3 to Command10: the payroll prints, in the order of their buttons.</summary>
+    Private Sub Command3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command3.Click, Command4.Click, Command5.Click, Command6.Click, Command7.Click, Command8.Click, Command9.Click, Command10.Click
+        Select Case True
+            Case sender Is Command3 : Drukat(New aralgusaraksts)
+            Case sender Is Command4 : Drukat(New aralgusaraksts1)
+            Case sender Is Command5 : Drukat(New aralgusaraksts5)
+            Case sender Is Command6 : Drukat(New aralgusaraksts6)
+            Case sender Is Command7 : Drukat(New aralgusaraksts7)
+            Case sender Is Command8 : Drukat(New aralgusaraksts71)
+            Case sender Is Command9 : Drukat(New aralgusaraksts21)
+            Case sender Is Command10 : Drukat(New aralgusaraksts22)
+        End Select
     End Sub
 End Class
