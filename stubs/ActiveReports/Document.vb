@@ -28,22 +28,17 @@ End Namespace
 Namespace GrapeCity.ActiveReports.Document.Section
 
     Public Enum PageOrientation
-        [Default]
         Portrait
         Landscape
     End Enum
 
     Public Enum TextAlignment
         Left
-        Right
         Center
-        Justify
     End Enum
 
-    <Flags>
     Public Enum DrawOptions
-        None = 0
-        All = -1
+        All
     End Enum
 
     Public Class PagesCollection
@@ -74,16 +69,11 @@ Namespace GrapeCity.ActiveReports.Document.Section
                 Select(Function(g) g.OrderBy(Function(i) i.Bounds.Left).Select(Function(i) i.Text).ToArray()).ToList()
         End Function
 
-        Public Sub Draw(g As Graphics, bounds As RectangleF)
-            Draw(g, bounds, System.Drawing.Text.TextRenderingHint.AntiAlias, 1, 1, DrawOptions.All)
-        End Sub
-
         ''' <summary>
         ''' Draws the page into bounds, given in inches, scaled once more by scaleX and scaleY. It
         ''' draws in pixels with no transform, because libgdiplus places text wrongly in inch units.
         ''' </summary>
-        Public Sub Draw(g As Graphics, bounds As RectangleF, hint As System.Drawing.Text.TextRenderingHint, scaleX As Single, scaleY As Single, options As DrawOptions)
-            If options = DrawOptions.None Then Return
+        Public Sub Draw(g As Graphics, bounds As RectangleF, Optional hint As System.Drawing.Text.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias, Optional scaleX As Single = 1, Optional scaleY As Single = 1, Optional options As DrawOptions = DrawOptions.All)
             Dim state = g.Save()
             g.PageUnit = GraphicsUnit.Pixel
             g.TextRenderingHint = hint
@@ -193,7 +183,6 @@ Namespace GrapeCity.ActiveReports.Document.Drawing
     Public Enum FontStyle
         Regular = 0
         Bold = 1
-        Italic = 2
     End Enum
 
     Public Enum GraphicsUnit
@@ -219,7 +208,6 @@ End Namespace
 Namespace GrapeCity.ActiveReports.Printing
 
     Public Enum PaperKind
-        Custom = 0
         A4 = 9
         DLEnvelope = 27
     End Enum
@@ -228,11 +216,9 @@ End Namespace
 
 Namespace GrapeCity.ActiveReports.Controls
 
+    ''' <summary>A shape's rounded corners; this stand-in draws them square.</summary>
     Public Class CornersRadius
-        Public ReadOnly Property Radius As Single?
-
         Public Sub New(radius As Single?)
-            Me.Radius = radius
         End Sub
     End Class
 
@@ -240,14 +226,10 @@ End Namespace
 
 Namespace DDCssLib
 
-    ''' <summary>A named style of the report's style sheet, optionally based on another.</summary>
+    ''' <summary>A named style of the report's style sheet, optionally based on another; this stand-in
+    ''' reads the controls' own Style only.</summary>
     Public Class StyleSheetRule
-        Public ReadOnly Property Text As String
-        Public ReadOnly Property Name As String
-        Public ReadOnly Property BasedOn As String
-
         Public Sub New(text As String, name As String, Optional basedOn As String = "")
-            Me.Text = text : Me.Name = name : Me.BasedOn = basedOn
         End Sub
     End Class
 

@@ -24,7 +24,6 @@ End Namespace
 Namespace GrapeCity.ActiveReports.Export.Excel.Section
 
     Public Enum FileFormat
-        Xls95
         Xls97Plus
     End Enum
 

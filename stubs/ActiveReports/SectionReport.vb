@@ -172,11 +172,8 @@ Namespace GrapeCity.ActiveReports
         ''' <summary>Starts a page with its page headers; the first page has the report header above them.</summary>
         Private Sub NewPage(Optional ByVal first As Boolean = False)
             If MaxPages > 0 AndAlso Document.Pages.Count >= MaxPages Then _full = True : Return
-            _page = New Page(Document.Pages.Count + 1, PaperSize(), If(PageSettings.Orientation = PageOrientation.Landscape, PageOrientation.Landscape, PageOrientation.Portrait)) With {.Watermark = Watermark}
+            _page = New Page(Document.Pages.Count + 1, PaperSize(), PageSettings.Orientation) With {.Watermark = Watermark}
             Document.Pages.Add(_page)
-            For Each t In _totals.Where(Function(kv) kv.Key.SummaryType = SummaryType.PageTotal)
-                t.Value.Clear()
-            Next
             _y = PageSettings.Margins.Top
             If first Then PrintAll(Of ReportHeader)()
             For Each s In Sections.OfType(Of PageHeader)().Where(Function(h) h.Visible)
@@ -272,8 +269,6 @@ Namespace GrapeCity.ActiveReports
             Select Case box.SummaryFunc
                 Case SummaryFunc.Count : Return values.Count
                 Case SummaryFunc.Avg : Return If(numbers.Count = 0, Nothing, CObj(numbers.Average()))
-                Case SummaryFunc.Min : Return If(numbers.Count = 0, Nothing, CObj(numbers.Min()))
-                Case SummaryFunc.Max : Return If(numbers.Count = 0, Nothing, CObj(numbers.Max()))
                 Case Else : Return numbers.Sum()
             End Select
         End Function
@@ -296,24 +291,20 @@ Namespace GrapeCity.ActiveReports
                     End Using
                 End If
                 If Not showPrintProgressDialog Then pd.PrintController = New Drawing.Printing.StandardPrintController
-                Print(document, pd)
+                ' One printed page a page.
+                Dim index = 0
+                AddHandler pd.QueryPageSettings, Sub(s, e) e.PageSettings.Landscape = document.Pages(index).Orientation = PageOrientation.Landscape
+                AddHandler pd.PrintPage,
+                    Sub(s, e)
+                        Dim page = document.Pages(index)
+                        page.Draw(e.Graphics, New RectangleF(PointF.Empty, page.Size))
+                        index += 1
+                        e.HasMorePages = index < document.Pages.Count
+                    End Sub
+                If document.Pages.Count > 0 Then pd.Print()
             End Using
             Return True
         End Function
-
-        ''' <summary>Sends the pages to the PrintDocument, one printed page each.</summary>
-        Friend Sub Print(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, pd As Drawing.Printing.PrintDocument)
-            Dim index = 0
-            AddHandler pd.QueryPageSettings, Sub(s, e) e.PageSettings.Landscape = document.Pages(index).Orientation = PageOrientation.Landscape
-            AddHandler pd.PrintPage,
-                Sub(s, e)
-                    Dim page = document.Pages(index)
-                    page.Draw(e.Graphics, New RectangleF(PointF.Empty, page.Size))
-                    index += 1
-                    e.HasMorePages = index < document.Pages.Count
-                End Sub
-            If document.Pages.Count > 0 Then pd.Print()
-        End Sub
     End Module
 
 End Namespace

@@ -9,14 +9,12 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
     Public Enum SummaryType
         None
         GrandTotal
-        PageTotal
         SubTotal
         PageCount
     End Enum
 
     Public Enum SummaryRunning
         None
-        Group
         All
     End Enum
 
@@ -24,19 +22,14 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         Sum
         Avg
         Count
-        Min
-        Max
     End Enum
 
     Public Enum PictureAlignment
         Center
-        TopLeft
     End Enum
 
     Public Enum SizeModes
         Clip
-        Stretch
-        Zoom
     End Enum
 
     ''' <summary>The four sides of a control's frame.</summary>
