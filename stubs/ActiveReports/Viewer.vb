@@ -32,33 +32,22 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
         Private _document As SectionDocument
         Private _zoom As Single = 1
         Private ReadOnly _pane As New PagePane With {.Viewer = Me}
-        Private ReadOnly _pageLabel As New ToolStripLabel
 
         Public ReadOnly Property Toolbar As New Toolbar
         Public ReadOnly Property Sidebar As New Sidebar
         Public Property PreviewPages As Integer
         Public Property AnnotationDropDownVisible As Boolean
+        Public Property CurrentPage As Integer
 
         ''' <summary>
-        ''' The stock toolbar: 0 design (no use here), 2 print, 4-8 page moves, 10-13 zoom; items 14 to
-        ''' 37 hold the places of stock items this stand-in lacks and stay hidden.
+        ''' The stock toolbar: 0 design (no use here), 2 print; items 3 to 37 hold the places of stock
+        ''' items this stand-in lacks and stay hidden.
         ''' </summary>
         Public Sub New()
             Dim items = Toolbar.ToolStrip.Items
             items.Add(New ToolStripButton("Design") With {.Enabled = False})
             items.Add(New ToolStripSeparator)
             items.Add("Print", Nothing, Sub() PrintExtension.Print(Document, True, True, False))
-            items.Add(New ToolStripSeparator)
-            items.Add("|<", Nothing, Sub() CurrentPage = 1)
-            items.Add("<", Nothing, Sub() CurrentPage -= 1)
-            items.Add(_pageLabel)
-            items.Add(">", Nothing, Sub() CurrentPage += 1)
-            items.Add(">|", Nothing, Sub() CurrentPage = Integer.MaxValue)
-            items.Add(New ToolStripSeparator)
-            items.Add("Zoom out", Nothing, Sub() Zoom = ActualZoom() / 1.25F)
-            items.Add("Zoom in", Nothing, Sub() Zoom = ActualZoom() * 1.25F)
-            items.Add("Page width", Nothing, Sub() Zoom = -3)
-            items.Add("Whole page", Nothing, Sub() Zoom = -2)
             While items.Count < 38
                 items.Add(New ToolStripSeparator With {.Visible = False})
             End While
@@ -68,7 +57,7 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             Controls.Add(Toolbar.ToolStrip)
         End Sub
 
-        ''' <summary>Zoom factor; -1 and -3 fit the page width, -2 the whole page.</summary>
+        ''' <summary>Zoom factor of the pages.</summary>
         Public Property Zoom As Single
             Get
                 Return _zoom
@@ -92,38 +81,15 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             End Get
             Set(value As SectionDocument)
                 _document = value
-                CurrentPage = 1
                 _pane.Relayout()
             End Set
         End Property
-
-        ''' <summary>The page shown at the top, from 1; it scrolls the pane there.</summary>
-        Public Property CurrentPage As Integer
-            Get
-                Return _pane.Current
-            End Get
-            Set(value As Integer)
-                Dim count = If(_document?.Pages.Count, 0)
-                _pane.Current = Math.Max(Math.Min(value, count), If(count = 0, 0, 1))
-                _pageLabel.Text = _pane.Current & " / " & count
-                _pane.ShowCurrent()
-            End Set
-        End Property
-
-        Friend Function ActualZoom() As Single
-            Dim page = _document?.Pages.FirstOrDefault()
-            If _zoom > 0 OrElse page Is Nothing Then Return Math.Max(_zoom, 0.1F)
-            Dim fitWidth = (_pane.ClientSize.Width - 20 - SystemInformation.VerticalScrollBarWidth) / (page.Size.Width * _pane.ScreenDpi)
-            If _zoom = -2 Then Return Math.Max(Math.Min(fitWidth, (_pane.ClientSize.Height - 20) / (page.Size.Height * _pane.ScreenDpi)), 0.1F)
-            Return Math.Max(fitWidth, 0.1F)
-        End Function
 
         ''' <summary>Draws the pages one under another on a grey ground.</summary>
         Private Class PagePane
             Inherits Panel
 
             Friend Viewer As Viewer
-            Friend Current As Integer
 
             Public Sub New()
                 DoubleBuffered = True : AutoScroll = True : ResizeRedraw = True : BackColor = Color.Gray
@@ -141,7 +107,7 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             Private Function PageRects() As List(Of RectangleF)
                 Dim rects As New List(Of RectangleF)
                 If Viewer?.Document Is Nothing Then Return rects
-                Dim z = Viewer.ActualZoom() * ScreenDpi, y = 10.0F
+                Dim z = Viewer.Zoom * ScreenDpi, y = 10.0F
                 For Each p In Viewer.Document.Pages
                     rects.Add(New RectangleF(10, y, p.Size.Width * z, p.Size.Height * z))
                     y += p.Size.Height * z + 10
@@ -153,17 +119,6 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
                 Dim rects = PageRects()
                 AutoScrollMinSize = If(rects.Count = 0, Size.Empty, New Size(CInt(rects.Max(Function(r) r.Right)) + 10, CInt(rects.Last().Bottom) + 10))
                 Invalidate()
-            End Sub
-
-            Friend Sub ShowCurrent()
-                Dim rects = PageRects()
-                If Current > 0 AndAlso Current <= rects.Count Then AutoScrollPosition = New Point(-AutoScrollPosition.X, CInt(rects(Current - 1).Top) - 10)
-                Invalidate()
-            End Sub
-
-            Protected Overrides Sub OnResize(e As EventArgs)
-                MyBase.OnResize(e)
-                If Viewer IsNot Nothing AndAlso Viewer.Zoom <= 0 Then Relayout()
             End Sub
 
             Protected Overrides Sub OnPaint(e As PaintEventArgs)
