@@ -30,9 +30,7 @@ namespace GrapeCity.ActiveReports.Export.Image.Win.Internal
 					for (int x = 0; x < width; x++)
 					{
 						Color c = Color.FromArgb(row[x]);
-						// Transparent pixels count as white paper.
-						float alpha = c.A / 255f;
-						light[y * width + x] = (0.299f * c.R + 0.587f * c.G + 0.114f * c.B) * alpha + 255f * (1 - alpha);
+						light[y * width + x] = 0.299f * c.R + 0.587f * c.G + 0.114f * c.B;
 					}
 				}
 			}
