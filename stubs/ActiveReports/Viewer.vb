@@ -57,7 +57,7 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             Controls.Add(Toolbar.ToolStrip)
         End Sub
 
-        ''' <summary>Zoom factor of the pages.</summary>
+        ''' <summary>Zoom factor; -1 and -3 fit the page width, -2 the whole page.</summary>
         Public Property Zoom As Single
             Get
                 Return _zoom
@@ -85,6 +85,14 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             End Set
         End Property
 
+        Friend Function ActualZoom() As Single
+            Dim page = _document?.Pages.FirstOrDefault()
+            If _zoom > 0 OrElse page Is Nothing Then Return Math.Max(_zoom, 0.1F)
+            Dim fitWidth = (_pane.ClientSize.Width - 20 - SystemInformation.VerticalScrollBarWidth) / (page.Size.Width * _pane.ScreenDpi)
+            If _zoom = -2 Then Return Math.Max(Math.Min(fitWidth, (_pane.ClientSize.Height - 20) / (page.Size.Height * _pane.ScreenDpi)), 0.1F)
+            Return Math.Max(fitWidth, 0.1F)
+        End Function
+
         ''' <summary>Draws the pages one under another on a grey ground.</summary>
         Private Class PagePane
             Inherits Panel
@@ -107,7 +115,7 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             Private Function PageRects() As List(Of RectangleF)
                 Dim rects As New List(Of RectangleF)
                 If Viewer?.Document Is Nothing Then Return rects
-                Dim z = Viewer.Zoom * ScreenDpi, y = 10.0F
+                Dim z = Viewer.ActualZoom() * ScreenDpi, y = 10.0F
                 For Each p In Viewer.Document.Pages
                     rects.Add(New RectangleF(10, y, p.Size.Width * z, p.Size.Height * z))
                     y += p.Size.Height * z + 10
@@ -119,6 +127,11 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
                 Dim rects = PageRects()
                 AutoScrollMinSize = If(rects.Count = 0, Size.Empty, New Size(CInt(rects.Max(Function(r) r.Right)) + 10, CInt(rects.Last().Bottom) + 10))
                 Invalidate()
+            End Sub
+
+            Protected Overrides Sub OnResize(e As EventArgs)
+                MyBase.OnResize(e)
+                If Viewer IsNot Nothing AndAlso Viewer.Zoom <= 0 Then Relayout()
             End Sub
 
             Protected Overrides Sub OnPaint(e As PaintEventArgs)
