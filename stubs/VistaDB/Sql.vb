@@ -8,19 +8,24 @@ Namespace VistaDB.Provider
     Friend Module Sql
         Private Const DateFormat As String = "yyyy-MM-dd HH:mm:ss"
 
-        ''' <summary>The statements of a command text, split at semicolons outside quotes and brackets.</summary>
-        Friend Function Split(ByVal text As String) As List(Of String)
+        ''' <summary>
+        ''' The statements of a command text (with ","c: the items of a comma list), split outside quotes,
+        ''' brackets and parentheses; empty ones left out.
+        ''' </summary>
+        Friend Function Split(ByVal text As String, Optional ByVal separator As Char = ";"c) As List(Of String)
             Dim list As New List(Of String)
-            Dim start As Integer = 0, quote As Char = Nothing
+            Dim start As Integer = 0, depth As Integer = 0, quote As Char = Nothing
             For i As Integer = 0 To text.Length
-                Dim c As Char = If(i < text.Length, text(i), ";"c)
+                Dim c As Char = If(i < text.Length, text(i), separator)
                 If quote <> Nothing Then
                     If c = quote Then quote = Nothing
                 ElseIf c = "'"c OrElse c = """"c Then
                     quote = c
                 ElseIf c = "["c Then
                     quote = "]"c
-                ElseIf c = ";"c Then
+                ElseIf c = "("c OrElse c = ")"c Then
+                    depth += If(c = "("c, 1, -1)
+                ElseIf c = separator AndAlso (depth = 0 OrElse i = text.Length) Then
                     If text.Substring(start, i - start).Trim <> "" Then list.Add(text.Substring(start, i - start).Trim)
                     start = i + 1
                 End If
@@ -41,7 +46,7 @@ Namespace VistaDB.Provider
             m = Regex.Match(statement, "^ALTER\s+TABLE\s+\[?(\w+)\]?\s+ALTER\s+COLUMN\s+\[?(\w+)\]?\s+(.+)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             If m.Success Then Return AlterColumn(m.Groups(1).Value, m.Groups(2).Value, Columns(Expressions(m.Groups(3).Value)), db)
             m = Regex.Match(statement, "^ALTER\s+TABLE\s+(\[?\w+\]?)\s+ADD\s+(.+)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
-            If m.Success Then Return SplitList(Columns(Expressions(m.Groups(2).Value))).ConvertAll(Function(c) "ALTER TABLE " & m.Groups(1).Value & " ADD COLUMN " & c)
+            If m.Success Then Return Split(Columns(Expressions(m.Groups(2).Value)), ","c).ConvertAll(Function(c) "ALTER TABLE " & m.Groups(1).Value & " ADD COLUMN " & c)
             statement = Expressions(statement)
             If Regex.IsMatch(statement, "^CREATE\s+TABLE\b", RegexOptions.IgnoreCase) Then statement = Columns(statement)
             m = Regex.Match(statement, "^SELECT\s+TOP\s+(\d+)\s+(.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
@@ -115,24 +120,6 @@ Namespace VistaDB.Provider
         Private Const SchemaTable As String = "(SELECT m.rowid AS objectid, CASE m.type WHEN 'table' THEN 1 WHEN 'index' THEN 2 ELSE 0 END AS typeid, " &
             "m.name COLLATE NOCASE AS name, CASE m.type WHEN 'index' THEN (SELECT t.rowid FROM sqlite_master t WHERE t.type = 'table' AND t.name = m.tbl_name) END AS foreignReference FROM sqlite_master m)"
 
-        ''' <summary>The items of a comma list, split outside parentheses and quotes.</summary>
-        Private Function SplitList(ByVal text As String) As List(Of String)
-            Dim list As New List(Of String)
-            Dim depth As Integer = 0, start As Integer = 0, quoted As Boolean = False
-            For i As Integer = 0 To text.Length
-                Dim c As Char = If(i < text.Length, text(i), ","c)
-                If c = "'"c Then quoted = Not quoted
-                If quoted Then Continue For
-                If c = "("c Then depth += 1
-                If c = ")"c Then depth -= 1
-                If c = ","c AndAlso depth = 0 Then
-                    list.Add(text.Substring(start, i - start).Trim)
-                    start = i + 1
-                End If
-            Next
-            Return list
-        End Function
-
         ''' <summary>
         ''' ALTER COLUMN, which SQLite lacks: the table is made again with the new column definition,
         ''' its rows copied over and its indexes made again.
@@ -150,7 +137,7 @@ Namespace VistaDB.Provider
             End Using
             If create Is Nothing Then Throw New InvalidOperationException("Table not found: " & table)
             Dim open As Integer = create.IndexOf("("c)
-            Dim items As List(Of String) = SplitList(create.Substring(open + 1, create.LastIndexOf(")"c) - open - 1))
+            Dim items As List(Of String) = Split(create.Substring(open + 1, create.LastIndexOf(")"c) - open - 1), ","c)
             Dim k As Integer = items.FindIndex(Function(d) String.Equals(Regex.Match(d, "^[\[""]?(\w+)").Groups(1).Value, column, StringComparison.OrdinalIgnoreCase))
             If k < 0 Then Throw New InvalidOperationException("Column not found: " & table & "." & column)
             items(k) = "[" & column & "] " & definition
