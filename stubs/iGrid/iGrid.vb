@@ -15,8 +15,6 @@ Namespace TenTec.Windows.iGridLib
         Private fSyncing As Boolean
         Private fCurRow As Integer = -1
         Private fCurCol As Integer = -1
-        Private fReadOnly As Boolean
-        Private fRowMode As Boolean
         ' The open drop-down, its control, and the cell it edits.
         Private fDropDown As IiGDropDownControl
         Private fDropDownCtl As Control
@@ -88,21 +86,13 @@ Namespace TenTec.Windows.iGridLib
         End Property
 
         Public Property [ReadOnly] As Boolean
-            Get
-                Return fReadOnly
-            End Get
-            Set(ByVal value As Boolean)
-                fReadOnly = value
-            End Set
-        End Property
 
         ''' <summary>True: a click selects the whole row.</summary>
         Public Property RowMode As Boolean
             Get
-                Return fRowMode
+                Return View.SelectionMode = DataGridViewSelectionMode.FullRowSelect
             End Get
             Set(ByVal value As Boolean)
-                fRowMode = value
                 View.SelectionMode = If(value, DataGridViewSelectionMode.FullRowSelect, DataGridViewSelectionMode.CellSelect)
             End Set
         End Property
@@ -300,7 +290,7 @@ Namespace TenTec.Windows.iGridLib
         ''' <summary>Editing starts when RequestEdit lets it; a column with a drop-down control opens it instead of a text box.</summary>
         Private Sub View_CellBeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
             Dim style = Cols(e.ColumnIndex).CellStyle
-            If fReadOnly OrElse style?.ReadOnly = iGBool.True Then
+            If [ReadOnly] OrElse style?.ReadOnly = iGBool.True Then
                 e.Cancel = True
                 Return
             End If
