@@ -7,10 +7,11 @@
 Friend Module PvnAtskaites
 
     ''' <summary>
-    ''' The return's rows from 2013 with the labels of their values (a pair for the two columns of
-    ''' 67/57 and P/S); Ar5 adds the rows of the 5% rate and 45' of the returns from 2018.
+    ''' The return from 2013: its rows with the labels of their values (a pair for the two columns of
+    ''' 67/57 and P/S) and Label9 for the overpaid sum; Ar5 adds the rows of the 5% rate and 45' of
+    ''' the returns from 2018.
     ''' </summary>
-    Friend Function PvnRindas(ByVal Ar5 As Boolean) As (Rindas As List(Of (Kods As String, Teksts As String, Kolonna As Integer)), Vertibas As String)
+    Friend Sub PvnDeklaracija13(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Ar5 As Boolean)
         Dim Visas = {("40", "KOPĒJĀ DARĪJUMU VĒRTĪBA (euro), no tās:", 2, "Label161", False), ("41", "Ar PVN standartlikmi apliekamie darījumi", 2, "Label164", False),
             ("41'", "Iekšzemē veiktie darījumi, par kuriem nodokli maksā preču vai pakalpojumu saņēmējs", 2, "Label6", False),
             ("42", "Ar PVN samazināto likmi apliekamie darījumi", 2, "Label169", False), ("42'", "Ar PVN samazināto likmi 5% apliekamie darījumi", 2, "Label13", True),
@@ -34,41 +35,28 @@ Friend Module PvnAtskaites
             ("P / S", "KOPSUMMA (atskaitāmais priekšnodoklis un aprēķinātais nodoklis)", 46, "Label308,Label309", False),
             ("70", "No budžeta atmaksājamā vai uz nākamo periodu attiecināmā nodokļa summa, ja P>S", 4, "Label310", False),
             ("80", "Budžetā maksājamā nodokļa summa, ja P<S", 6, "Label311", False)}.Where(Function(r) Ar5 OrElse Not r.Item5).ToList()
-        Return (Visas.Select(Function(r) (r.Item1, r.Item2, r.Item3)).ToList(), String.Join(" ", Visas.Select(Function(r) r.Item4)))
-    End Function
-
-    Friend Const PvnPielikumaIIVirsraksts As String = "PVN1 II daļa. Nodokļa summas par precēm un pakalpojumiem, kas saņemti no Eiropas Savienības dalībvalstīm"
-
-    ''' <summary>The boxes of the fields "1" on, named Prieksvards and the numbers 2, 5, 6 and on, then TextBox1 for a ninth.</summary>
-    Friend Function PvnLauki(ByVal Prieksvards As String, ByVal Pedejais As Integer, ByVal ArTextBox1 As Boolean) As String
-        Return String.Join(" ", {2}.Concat(Enumerable.Range(5, Pedejais - 4)).Select(Function(n) Prieksvards & n)) & If(ArTextBox1, " TextBox1", "")
-    End Function
+        PvnDeklaracija(Atskaite, Visas.Select(Function(r) (r.Item1, r.Item2, r.Item3)).ToList(), String.Join(" ", Visas.Select(Function(r) r.Item4)), "Label9")
+    End Sub
 End Module
 
 Partial Public Class DataSectionReport3
     ''' <summary>The return of VatInputForm (2018-2022).</summary>
     Private Sub InitializeComponent()
-        With PvnRindas(True)
-            PvnDeklaracija(Me, .Rindas, .Vertibas, "Label9")
-        End With
+        PvnDeklaracija13(Me, True)
     End Sub
 End Class
 
 Partial Public Class LabelReport2
     ''' <summary>The return of Frmpvn09 (2022+).</summary>
     Private Sub InitializeComponent()
-        With PvnRindas(True)
-            PvnDeklaracija(Me, .Rindas, .Vertibas, "Label9")
-        End With
+        PvnDeklaracija13(Me, True)
     End Sub
 End Class
 
 Partial Public Class DataSectionReport
     ''' <summary>The return of VatEntryForm (2013-2017).</summary>
     Private Sub InitializeComponent()
-        With PvnRindas(False)
-            PvnDeklaracija(Me, .Rindas, .Vertibas, "Label9")
-        End With
+        PvnDeklaracija13(Me, False)
     End Sub
 End Class
 

@@ -38,14 +38,13 @@ Friend Module PvnVecasAtskaites
 
     ''' <summary>The report's member of that name, where the report declares one, gets the control.</summary>
     Private Function Nosaukt(Of T)(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Vards As String, ByVal Kontrole As T) As T
-        Dim Lauks As PropertyInfo = Atskaite.GetType().GetProperty(Vards, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        If Lauks IsNot Nothing Then Lauks.SetValue(Atskaite, Kontrole)
+        Lauks(Atskaite, Vards)?.SetValue(Atskaite, Kontrole)
         If TypeOf CObj(Kontrole) Is ARControl Then DirectCast(CObj(Kontrole), ARControl).Name = Vards
         Return Kontrole
     End Function
 
-    Private Function Ir(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Vards As String) As Boolean
-        Return Atskaite.GetType().GetProperty(Vards, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic) IsNot Nothing
+    Private Function Lauks(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Vards As String) As PropertyInfo
+        Return Atskaite.GetType().GetProperty(Vards, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
     End Function
 
     Private Function L(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Vards As String, ByVal Sadala As Section, ByVal X As Single, ByVal Y As Single, ByVal Platums As Single, ByVal Augstums As Single,
@@ -107,7 +106,7 @@ Friend Module PvnVecasAtskaites
     Friend Sub PvnDeklaracija(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Rindas As List(Of (Kods As String, Teksts As String, Kolonna As Integer)), ByVal Vertibas As String,
                               Optional ByVal Parmaksa As String = "Label6")
         Papirs(Atskaite, 7.3)
-        Dim Galva = Nosaukt(Atskaite, "PageHeader", ArSadala(Of PageHeader)(Atskaite, 0))
+        Nosaukt(Atskaite, "PageHeader", ArSadala(Of PageHeader)(Atskaite, 0))
         Dim D = Nosaukt(Atskaite, "Detail", ArSadala(Of Detail)(Atskaite, 14))
         Dim Kaja = Nosaukt(Atskaite, "PageFooter", ArSadala(Of PageFooter)(Atskaite, 0.25))
         L(Atskaite, "Label17", D, 0, 0, 7.3, 0.3, "Pievienotās vērtības nodokļa deklarācija", False, "font-size: 12pt; font-weight: bold; text-align: center")
@@ -136,7 +135,7 @@ Friend Module PvnVecasAtskaites
             Y += 0.22!
         Next
         Y += 0.15!
-        If Ir(Atskaite, "Label319") Then
+        If Lauks(Atskaite, "Label319") IsNot Nothing Then
             L(Atskaite, "Label337", D, 0, Y, 0.2, 0.2)
             L(Atskaite, "Label338", D, 0.25, Y, 6, 0.2, "Pārmaksāto nodokļa summu novirzīt citu nodokļu maksājumiem", False, "font-size: 8pt")
             Y += 0.25!
@@ -156,7 +155,7 @@ Friend Module PvnVecasAtskaites
         L(Atskaite, "Label347", D, 0, Y + 0.5!, 1.2, 0.2, "Konts:", False, "font-size: 8pt")
         Rutinas(Atskaite, D, 1.2, Y + 0.5!, 0.2, No(348, 368))
         Y += 0.8!
-        If Ir(Atskaite, Parmaksa) Then
+        If Lauks(Atskaite, Parmaksa) IsNot Nothing Then
             L(Atskaite, "Label7", D, 0, Y, 5.35, 0.2, "Iepriekšējos taksācijas periodos pārmaksātā nodokļa summa", True, "font-size: 7pt")
             L(Atskaite, Parmaksa, D, 5.35, Y, 1, 0.2, "", True, "font-size: 8pt; text-align: right")
             Y += 0.3!
@@ -209,7 +208,13 @@ Friend Module PvnVecasAtskaites
         Nosaukt(Atskaite, Lappuses(1), ArLappuse(Kaja, 5.6, True))
     End Sub
 
+    ''' <summary>The boxes of the fields "1" on, named Prieksvards and the numbers 2, 5, 6 and on, then TextBox1 for a ninth.</summary>
+    Friend Function PvnLauki(ByVal Prieksvards As String, ByVal Pedejais As Integer, ByVal ArTextBox1 As Boolean) As String
+        Return String.Join(" ", {2}.Concat(Enumerable.Range(5, Pedejais - 4)).Select(Function(n) Prieksvards & n)) & If(ArTextBox1, " TextBox1", "")
+    End Function
+
     Friend Const PvnPielikumaIVirsraksts As String = "PVN1 I daļa. Nodokļa summas par iekšzemē iegādātajām precēm un saņemtajiem pakalpojumiem"
+    Friend Const PvnPielikumaIIVirsraksts As String = "PVN1 II daļa. Nodokļa summas par precēm un pakalpojumiem, kas saņemti no Eiropas Savienības dalībvalstīm"
     Friend Const PvnPielikumaIIIVirsraksts As String = "PVN1 III daļa. Nodokļa summas par iekšzemē piegādātajām precēm un sniegtajiem pakalpojumiem"
 
     ''' <summary>The columns of the PVN1 annex parts: I (purchases at home), II (from the EU), III (sales at home).</summary>
@@ -266,29 +271,28 @@ End Class
 Partial Public Class DataReport
     ''' <summary>PVN1 part I of frmpvn35_1.</summary>
     Private Sub InitializeComponent()
-        PvnPielikums(Me, PvnPielikumaIVirsraksts, PvnPielikumaI, "ValueBox2 ValueBox5 ValueBox6 ValueBox7 ValueBox8 ValueBox9 ValueBox10 ValueBox11", "TextBox2 TextBox1", "ValueBox3 ValueBox4")
+        PvnPielikums(Me, PvnPielikumaIVirsraksts, PvnPielikumaI, PvnLauki("ValueBox", 11, False), "TextBox2 TextBox1", "ValueBox3 ValueBox4")
     End Sub
 End Class
 
 Partial Public Class DataSectionReport4
     ''' <summary>PVN1 part I of frmpvn35.</summary>
     Private Sub InitializeComponent()
-        PvnPielikums(Me, PvnPielikumaIVirsraksts, PvnPielikumaI, "DetailField2 DetailField5 DetailField6 DetailField7 DetailField8 DetailField9 DetailField10 DetailField11", "TextBox2 TextBox1", "DetailField3 DetailField4")
+        PvnPielikums(Me, PvnPielikumaIVirsraksts, PvnPielikumaI, PvnLauki("DetailField", 11, False), "TextBox2 TextBox1", "DetailField3 DetailField4")
     End Sub
 End Class
 
 Partial Public Class DataSectionReport5
     ''' <summary>PVN1 part II of frmpvn36.</summary>
     Private Sub InitializeComponent()
-        PvnPielikums(Me, "PVN1 II daļa. Nodokļa summas par precēm un pakalpojumiem, kas saņemti no Eiropas Savienības dalībvalstīm", PvnPielikumaII,
-                     "DataBoxTwo DataBoxFive DataBoxSix DataBoxSeven DataBoxEight DataBoxNine DataBoxTen DataBoxEleven TextBox1", "TextBox2 TextBox3", "DataBoxThree DataBoxFour")
+        PvnPielikums(Me, PvnPielikumaIIVirsraksts, PvnPielikumaII, "DataBoxTwo DataBoxFive DataBoxSix DataBoxSeven DataBoxEight DataBoxNine DataBoxTen DataBoxEleven TextBox1", "TextBox2 TextBox3", "DataBoxThree DataBoxFour")
     End Sub
 End Class
 
 Partial Public Class DataSectionReport6
     ''' <summary>PVN1 part III of frmpvn37_1.</summary>
     Private Sub InitializeComponent()
-        PvnPielikums(Me, PvnPielikumaIIIVirsraksts, PvnPielikumaIII, "FieldTextBox2 FieldTextBox5 FieldTextBox6 FieldTextBox7 FieldTextBox8 FieldTextBox9 FieldTextBox10 TextBox1", "TextBox2 TextBox3", "FieldTextBox3 FieldTextBox4")
+        PvnPielikums(Me, PvnPielikumaIIIVirsraksts, PvnPielikumaIII, PvnLauki("FieldTextBox", 10, True), "TextBox2 TextBox3", "FieldTextBox3 FieldTextBox4")
     End Sub
 End Class
 
@@ -299,6 +303,6 @@ Partial Public Class SummaryReport
 
     ''' <summary>PVN1 part III of frmpvn37.</summary>
     Private Sub InitializeComponent()
-        PvnPielikums(Me, PvnPielikumaIIIVirsraksts, PvnPielikumaIII, "Field2 Field5 Field6 Field7 Field8 Field9 Field10 TextBox1", "TextBox2 TextBox3", "Field3 Field4")
+        PvnPielikums(Me, PvnPielikumaIIIVirsraksts, PvnPielikumaIII, PvnLauki("Field", 10, True), "TextBox2 TextBox3", "Field3 Field4")
     End Sub
 End Class
