@@ -15,12 +15,7 @@ Partial Public Class ActiveSectionReport
     End Sub
 
     Private Sub ActiveSectionReport_FetchData(ByVal sender As Object, ByVal eArgs As FetchEventArgs) Handles Me.FetchData
-        eArgs.EOF = Rinda >= VatInputForm.PvnSummaryGrid.Rows.Count
-        If eArgs.EOF Then Exit Sub
-        For Nr As Integer = 1 To 9
-            Fields(CStr(Nr)).Value = VatInputForm.PvnSummaryGrid.Cells(Rinda, CStr(Nr)).Value
-        Next
-        Rinda += 1
+        ArRinda(Me, VatInputForm.PvnSummaryGrid, Rinda, eArgs, "1 2 3 4 5 6 7 8 9")
     End Sub
 
     Private Sub ActiveSectionReport_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart

@@ -56,6 +56,21 @@ Friend Module ArIzkartojums
         Next
     End Sub
 
+    ''' <summary>
+    ''' Hands a report the next row of a form's grid as the reports' FetchData do: the grid's columns
+    ''' named in Kolonnas (by spaces) into the fields "1" on; the data ends after the last row.
+    ''' </summary>
+    Friend Sub ArRinda(ByVal Atskaite As GrapeCity.ActiveReports.SectionReport, ByVal Rezgis As TenTec.Windows.iGridLib.iGrid, ByRef Rinda As Integer,
+                       ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs, ByVal Kolonnas As String)
+        eArgs.EOF = Rinda >= Rezgis.Rows.Count
+        If eArgs.EOF Then Exit Sub
+        Dim Vardi = Kolonnas.Split(" "c)
+        For Nr As Integer = 1 To Vardi.Length
+            Atskaite.Fields(CStr(Nr)).Value = Rezgis.Cells(Rinda, Vardi(Nr - 1)).Value
+        Next
+        Rinda += 1
+    End Sub
+
     ''' <summary>The responsible person as the prints sign: the director or, if so set, the accountant.</summary>
     Friend Function ArAtbildigais() As String
         If CInt(Val(GetAtslega("atbildigapersona"))) = 0 Then Return "/" & GetAtslega("DirektorsAmats") & " " & GetAtslega("Direktors") & "/"

@@ -15,13 +15,7 @@ Partial Public Class DesignedSectionReport2
     End Sub
 
     Private Sub DesignedSectionReport2_FetchData(ByVal sender As Object, ByVal eArgs As FetchEventArgs) Handles Me.FetchData
-        eArgs.EOF = Rinda >= Frmpvn09.IGridPVN1I.Rows.Count
-        If eArgs.EOF Then Exit Sub
-        Dim Kolonnas() As String = {"1", "2", "DarVeids", "Summa", "PVN", "6", "7", "8"}
-        For Nr As Integer = 1 To 8
-            Fields(CStr(Nr)).Value = Frmpvn09.IGridPVN1I.Cells(Rinda, Kolonnas(Nr - 1)).Value
-        Next
-        Rinda += 1
+        ArRinda(Me, Frmpvn09.IGridPVN1I, Rinda, eArgs, "1 2 DarVeids Summa PVN 6 7 8")
     End Sub
 
     Private Sub DesignedSectionReport2_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart

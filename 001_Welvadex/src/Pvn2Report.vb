@@ -45,15 +45,8 @@ Public Class Pvn2Report
         Persona.Text = ArAtbildigais()
     End Sub
 
-    ''' <summary>One grid row a call; the data ends after the last row.</summary>
     Private Sub Pvn2Report_FetchData(ByVal sender As Object, ByVal eArgs As FetchEventArgs) Handles Me.FetchData
-        eArgs.EOF = Rinda >= Rezgis.Rows.Count
-        If eArgs.EOF Then Exit Sub
-        Fields("1").Value = Rezgis.Cells(Rinda, "ValstsKods").Value
-        Fields("2").Value = Rezgis.Cells(Rinda, "PVNNr").Value
-        Fields("3").Value = Rezgis.Cells(Rinda, "Summa").Value
-        Fields("4").Value = Rezgis.Cells(Rinda, "K").Value
-        Rinda += 1
+        ArRinda(Me, Rezgis, Rinda, eArgs, "ValstsKods PVNNr Summa K")
     End Sub
 End Class
 
