@@ -55,8 +55,17 @@ Public MustInherit Class PLatskaite
     End Sub
 
     Private Function Teksts(Sekcija As GrapeCity.ActiveReports.SectionReportModel.Section, x As Single, y As Single, w As Single, h As Single, Stils As String, Optional Text As String = "") As GrapeCity.ActiveReports.SectionReportModel.Label
-        Teksts = New GrapeCity.ActiveReports.SectionReportModel.Label With {.Left = x, .Top = y, .Width = w, .Height = h, .Style = Stils & "; ddo-char-set: 186", .Text = Text}
-        Sekcija.Controls.Add(Teksts)
+        Return ArUzraksts(Sekcija, x, y, w, h, Text, False, Stils & "; ddo-char-set: 186")
+    End Function
+
+    ''' <summary>
+    ''' The SQL sums of an asset's entries: its value (codes 0 to 4) as Vertiba, then for each
+    ''' depreciation code given (10 financial, 11 tax) the depreciation and what remains of the value.
+    ''' </summary>
+    Protected Shared Function Summas(ParamArray Nolietojumi() As (Kods As Integer, Nolietojums As String, Atlikums As String)) As String
+        Const Vertiba As String = "IIF(PLdatikods >= 0 AND PLdatikods <= 4, PLsumplus, 0)"
+        Return "SUM(" & Vertiba & ") AS Vertiba" & String.Concat(Nolietojumi.Select(Function(n) ", SUM(IIF(PLdatikods = " & n.Kods & ", PLsumminus, 0)) AS " & n.Nolietojums &
+            ", SUM(" & Vertiba & " - IIF(PLdatikods = " & n.Kods & ", PLsumminus, 0)) AS " & n.Atlikums)) & " "
     End Function
 
     Private Sub PLatskaite_DataInitialize(sender As Object, e As EventArgs) Handles Me.DataInitialize

@@ -20,9 +20,7 @@ Public Class arpl1
         Nosaukums.Text = frmplatskaites.Text1.Text & " (stāvoklis uz " & Lidz.ToString("dd.MM.yyyy") & ")"
         Atlase.Text = "Atlases nosacījumi: PL grupa: " & frmplatskaites.Combo1.Text & "; atrašanās vieta: " & frmplatskaites.Combo2.Text &
             "; atbildīgais darbinieks: " & frmplatskaites.Combo3.Text & "; pamatlīdzeklis: " & frmplatskaites.Combo4.Text
-        Dim SQL As String = "SELECT PLgrupakods, PLinvnr, PLkartnr, PLnosaukums, SUM(IIF(PLdatikods >= 0 AND PLdatikods <= 4, PLsumplus, 0)) AS Vertiba, " &
-            "SUM(IIF(PLdatikods = 10, PLsumminus, 0)) AS FinNolietojums, SUM(IIF(PLdatikods >= 0 AND PLdatikods <= 4, PLsumplus, 0) - IIF(PLdatikods = 10, PLsumminus, 0)) AS FinAtlikums, " &
-            "SUM(IIF(PLdatikods = 11, PLsumminus, 0)) AS NodNolietojums, SUM(IIF(PLdatikods >= 0 AND PLdatikods <= 4, PLsumplus, 0) - IIF(PLdatikods = 11, PLsumminus, 0)) AS NodAtlikums " &
+        Dim SQL As String = "SELECT PLgrupakods, PLinvnr, PLkartnr, PLnosaukums, " & Summas((10, "FinNolietojums", "FinAtlikums"), (11, "NodNolietojums", "NodAtlikums")) &
             "FROM PLgrupa, PLsaraksts, PLdati WHERE PLgrupa.PLgrupaID = PLsaraksts.PLgrupaID AND PLdati.PLsarakstsID = PLsaraksts.PLsarakstsID AND PLdatidatums < @Lidz "
         If frmplatskaites.Check1.Checked Then SQL &= "AND PLsaraksts.PLsarakstsID NOT IN (SELECT PLsarakstsID FROM PLdati WHERE PLdatikods = 3 AND PLdatidatums < @Lidz) "
         SQL &= frmplatskaites.Atlasebezdatuma() & "GROUP BY PLsaraksts.PLsarakstsID, PLgrupakods, PLinvnr, PLkartnr, PLnosaukums ORDER BY PLgrupakods, PLinvnr"

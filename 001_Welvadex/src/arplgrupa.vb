@@ -13,9 +13,7 @@ Public Class arplgrupa
     End Sub
 
     Protected Overrides Function Dati() As DataTable
-        Return Zalktis_DAL.DAL.GetDataTable(Me.Name, "SELECT PLgrupakods, PLgrupanosaukums, COUNT(DISTINCT PLsaraksts.PLsarakstsID) AS Skaits, " &
-            "SUM(IIF(PLdatikods >= 0 AND PLdatikods <= 4, PLsumplus, 0)) AS Vertiba, SUM(IIF(PLdatikods = 10, PLsumminus, 0)) AS Nolietojums, " &
-            "SUM(IIF(PLdatikods >= 0 AND PLdatikods <= 4, PLsumplus, 0) - IIF(PLdatikods = 10, PLsumminus, 0)) AS Atlikums " &
+        Return Zalktis_DAL.DAL.GetDataTable(Me.Name, "SELECT PLgrupakods, PLgrupanosaukums, COUNT(DISTINCT PLsaraksts.PLsarakstsID) AS Skaits, " & Summas((10, "Nolietojums", "Atlikums")) &
             "FROM PLgrupa LEFT JOIN PLsaraksts ON PLsaraksts.PLgrupaID = PLgrupa.PLgrupaID LEFT JOIN PLdati ON PLdati.PLsarakstsID = PLsaraksts.PLsarakstsID " &
             "GROUP BY PLgrupa.PLgrupaID, PLgrupakods, PLgrupanosaukums ORDER BY PLgrupakods")
     End Function

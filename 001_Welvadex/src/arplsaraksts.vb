@@ -16,9 +16,7 @@ Public Class arplsaraksts
     End Sub
 
     Protected Overrides Function Dati() As DataTable
-        Return Zalktis_DAL.DAL.GetDataTable(Me.Name, "SELECT PLinvnr, PLkartnr, PLnosaukums, PLgrupakods, PLsakdatums, PLfinnoliet, PLnodnoliet, " &
-            "SUM(IIF(PLdatikods >= 0 AND PLdatikods <= 4, PLsumplus, 0)) AS Vertiba, SUM(IIF(PLdatikods = 10, PLsumminus, 0)) AS Nolietojums, " &
-            "SUM(IIF(PLdatikods >= 0 AND PLdatikods <= 4, PLsumplus, 0) - IIF(PLdatikods = 10, PLsumminus, 0)) AS Atlikums " &
+        Return Zalktis_DAL.DAL.GetDataTable(Me.Name, "SELECT PLinvnr, PLkartnr, PLnosaukums, PLgrupakods, PLsakdatums, PLfinnoliet, PLnodnoliet, " & Summas((10, "Nolietojums", "Atlikums")) &
             "FROM PLsaraksts LEFT JOIN PLgrupa ON PLgrupa.PLgrupaID = PLsaraksts.PLgrupaID LEFT JOIN PLdati ON PLdati.PLsarakstsID = PLsaraksts.PLsarakstsID " &
             "GROUP BY PLsaraksts.PLsarakstsID, PLinvnr, PLkartnr, PLnosaukums, PLgrupakods, PLsakdatums, PLfinnoliet, PLnodnoliet ORDER BY PLinvnr")
     End Function
