@@ -11,7 +11,7 @@ Public Class aralguatskaitesVSAOI
     Inherits GrapeCity.ActiveReports.SectionReport
 
     Private ReadOnly Grupas As Integer
-    Private ReadOnly Virsraksts, Uznemums, Persona As Label
+    Private ReadOnly Uznemums, Persona As Label
     Private ReadOnly Kopa As New List(Of Label)
     Private ReadOnly Rindas As New List(Of Object())
     Private Rinda As Integer
@@ -24,7 +24,7 @@ Public Class aralguatskaitesVSAOI
     Protected Sub New(ByVal Nosaukums As String, ByVal Grupas As Integer, ByVal ArStundam As Boolean)
         Me.Grupas = Grupas
         Dim Galva = ArSadala(Of ReportHeader)(Me, 1.75), Rindai = ArSadala(Of Detail)(Me, 0.2), Beigas = ArSadala(Of ReportFooter)(Me, 0.9)
-        Virsraksts = ArUzraksts(Galva, 0, 0, 10.8, 0.45, Nosaukums, False, "font-size: 10pt; font-weight: bold; text-align: center")
+        ArUzraksts(Galva, 0, 0, 10.8, 0.45, Nosaukums, False, "font-size: 10pt; font-weight: bold; text-align: center")
         Uznemums = ArUzraksts(Galva, 0, 0.5, 10.8, 0.6, "", False, "font-size: 8pt")
         Dim Kolonnas As New List(Of (Single, String, String, String)) From {(0.35!, "Nr.", "Nr", ""), (1.1!, "Personas kods", "PK", ""), (2.2!, "Vārds, uzvārds", "VU", ""),
             (0.95!, "Darba ienākumi", "2", "0.00"), (0.95!, "Aprēķinātās VSAOI", "3", "0.00"), (0.95!, "Precizētie ienākumi", "4", "0.00"),
@@ -82,13 +82,12 @@ Public Class aralguatskaitesVSAOI
         Next
     End Sub
 
-    ''' <summary>One prepared line a call; the data ends after the last.</summary>
+    ''' <summary>One prepared line a call, its values in the order of the layout's fields; the data ends after the last.</summary>
     Private Sub aralguatskaitesVSAOI_FetchData(ByVal sender As Object, ByVal eArgs As FetchEventArgs) Handles Me.FetchData
         eArgs.EOF = Rinda >= Rindas.Count
         If eArgs.EOF Then Exit Sub
-        Dim Atslegas = {"Nr", "PK", "VU", "2", "3", "4", "5", "6", "7", "OivDatums", "Stundas"}
-        For k = 0 To Atslegas.Length - 1
-            If Fields.Contains(Atslegas(k)) Then Fields(Atslegas(k)).Value = If(k < Rindas(Rinda).Length, Rindas(Rinda)(k), Nothing)
+        For k = 0 To Fields.Count - 1
+            Fields(k).Value = If(k < Rindas(Rinda).Length, Rindas(Rinda)(k), Nothing)
         Next
         Rinda += 1
     End Sub
