@@ -6,26 +6,9 @@ Imports VistaDB.Provider
 ''' from the employees' settings, their timesheets and AlguLikmes, and the eight payroll prints.
 ''' </summary>
 Public Class AlgasTests
-    Implements IDisposable
+    Inherits GalvenaLogaTests
 
-    Private Shared ReadOnly Formas As Global.Welvadex.My.MyProject.MyForms = Global.Welvadex.My.MyProject.Forms
     Private Ozola, Berzins As Integer
-
-    ''' <summary>The screens open in frmMain, which shows its MDI children only while it is shown; its first showing logs in.</summary>
-    Public Sub New()
-        TestaDatubaze.Pieslegt()
-        Using d As New Dialogi("OK", TestaDatubaze.AdminEpasts, TestaDatubaze.AdminParole)
-            Formas.frmMain.Show()
-        End Using
-    End Sub
-
-    ''' <summary>Closes the screen and the previews, so that the next test gets new ones, and hides frmMain again.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Formas.frmMain).ToList()
-            frm.Close()
-        Next
-        Formas.frmMain.Hide()
-    End Sub
 
     ''' <summary>An employee (a client of Tips 3) with the settings given as code/text pairs.</summary>
     Private Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String, ByVal PersonasKods As String, ByVal ParamArray Kodi() As String) As Integer
@@ -81,7 +64,7 @@ Public Class AlgasTests
 
     ''' <summary>Opens the payroll screen from the Algas menu.</summary>
     Private Shared Function Ekrans() As frmalguatskaites
-        Formas.frmMain.mnuAlgas.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Algu aprēķins").PerformClick()
+        Izvelne("Algu aprēķins")
         Return Formas.frmalguatskaites
     End Function
 
@@ -95,10 +78,6 @@ Public Class AlgasTests
         frm.Command1.PerformClick()
         frm.Command2.PerformClick()
         Return frm
-    End Function
-
-    Private Shared Function Rindas(ByVal Grid As iGrid) As String()
-        Return Enumerable.Range(0, Grid.Rows.Count).Select(Function(r) String.Join("|", Enumerable.Range(0, Grid.Cols.Count).Select(Function(k) Grid.Cells(r, k).Text))).ToArray()
     End Function
 
     ''' <summary>The page texts of the print that a button shows in the preview (an MDI child of frmMain).</summary>

@@ -6,29 +6,14 @@ Imports TenTec.Windows.iGridLib
 ''' saves, split by VSAOI rate group, edited, printed in each period's layout and exported for the EDS.
 ''' </summary>
 Public Class DarbaDevejaZinojumsTests
-    Implements IDisposable
+    Inherits GalvenaLogaTests
 
-    Private Shared ReadOnly Formas As Global.Welvadex.My.MyProject.MyForms = Global.Welvadex.My.MyProject.Forms
-
-    ''' <summary>The screens open in frmMain, which shows its MDI children only while it is shown; its first showing logs in.</summary>
     Public Sub New()
-        TestaDatubaze.Pieslegt()
-        Using d As New Dialogi("OK", TestaDatubaze.AdminEpasts, TestaDatubaze.AdminParole)
-            Formas.frmMain.Show()
-        End Using
         SetAtslega("Company", "SIA Algas")
         SetAtslega("NMR", "LV40003000001")
         SetAtslega("Direktors", "Inese Vadītāja")
         SetAtslega("Phone", "67000000")
         SetAtslega("riskanodeva", "36")
-    End Sub
-
-    ''' <summary>Closes the screens and the previews, so that the next test gets new ones, and hides frmMain again.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Formas.frmMain).ToList()
-            frm.Close()
-        Next
-        Formas.frmMain.Hide()
     End Sub
 
     ''' <summary>An employee (a client of Tips 3) with a monthly salary (10011, in cents) or an hourly rate (10012), of a VSAOI status for the year.</summary>
@@ -53,10 +38,6 @@ Public Class DarbaDevejaZinojumsTests
             Next
             frm.Command1.PerformClick()
         End Using
-    End Sub
-
-    Private Shared Sub Izvelne(ByVal Teksts As String)
-        Formas.frmMain.mnuAlgas.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = Teksts).PerformClick()
     End Sub
 
     ''' <summary>Makes the pay list of the month, paid on the day given, on the payroll screen and calculates it.</summary>
@@ -96,19 +77,6 @@ Public Class DarbaDevejaZinojumsTests
         Algas(#3/1/2023#, #3/31/2023#)
         Return Zinojums(#3/1/2023#, 1)
     End Function
-
-    Private Shared Function Rindas(ByVal Grid As iGrid) As String()
-        Return Enumerable.Range(0, Grid.Rows.Count).Select(Function(r) String.Join("|", Enumerable.Range(0, Grid.Cols.Count).Select(Function(k) Grid.Cells(r, k).Text))).ToArray()
-    End Function
-
-    ''' <summary>Types a text into a cell as a user does: begin the edit, type, press Enter.</summary>
-    Private Shared Sub Ierakstit(ByVal Grid As iGrid, ByVal Rinda As Integer, ByVal Kolonna As String, ByVal Teksts As String)
-        Dim Skats = DirectCast(Grid.Controls(0), DataGridView)
-        Skats.CurrentCell = Skats(Grid.Cols(Kolonna).Index, Rinda)
-        Assert.True(Skats.BeginEdit(True))
-        Skats.EditingControl.Text = Teksts
-        Skats.EndEdit()
-    End Sub
 
     ''' <summary>The lines of the print that Drukāt shows in the preview (an MDI child of frmMain), each line's texts joined by "|".</summary>
     Private Shared Function Druka(ByVal frm As frmalguatskaitesVSAOI) As String()

@@ -7,37 +7,15 @@ Imports GrapeCity.ActiveReports.SectionReportModel
 ''' company database whose employees are clients of Tips 3.
 ''' </summary>
 Public Class DarbaTabelesTests
-    Implements IDisposable
-
-    Private Shared ReadOnly Formas As Global.Welvadex.My.MyProject.MyForms = Global.Welvadex.My.MyProject.Forms
-
-    ''' <summary>The forms open in frmMain, which loads and shows them only while it is shown; its first showing logs in.</summary>
-    Public Sub New()
-        TestaDatubaze.Pieslegt()
-        Using d As New Dialogi("OK", TestaDatubaze.AdminEpasts, TestaDatubaze.AdminParole)
-            Formas.frmMain.Show()
-        End Using
-    End Sub
-
-    ''' <summary>Closes the list, the editor and the previews, so that the next test gets new ones, and hides frmMain again.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Formas.frmMain).ToList()
-            frm.Close()
-        Next
-        Formas.frmMain.Hide()
-    End Sub
+    Inherits GalvenaLogaTests
 
     Private Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String) As Integer
         Return AddKlients("Tests", -1, 3, 0, Uzvards, Vards, "LV", "", "", "", "", "", "", "", "", "", "", "")
     End Function
 
-    Private Shared Function Skaits(ByVal Tabula As String) As Integer
-        Return CInt(Zalktis_DAL.DAL.SelectScalar("Tests", "SELECT COUNT(*) FROM " & Tabula, {}, {}))
-    End Function
-
     ''' <summary>Opens the list from the Algas menu.</summary>
     Private Shared Function Saraksts() As frmalgastabele
-        Formas.frmMain.mnuAlgas.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Darba laika uzskaites tabeles").PerformClick()
+        Izvelne("Darba laika uzskaites tabeles")
         Return Formas.frmalgastabele
     End Function
 
@@ -51,15 +29,6 @@ Public Class DarbaTabelesTests
         Formas.frmalgastabelej1.DateTimePicker1.Value = Menesis
         Return Formas.frmalgastabelej1
     End Function
-
-    ''' <summary>Types a text into a cell of the editor's grid (column "1".."31" by day) as a user does.</summary>
-    Private Shared Sub Ierakstit(ByVal Rinda As Integer, ByVal Diena As Integer, ByVal Teksts As String)
-        Dim view = DirectCast(Formas.frmalgastabelej1.IGrid1.Controls(0), DataGridView)
-        view.CurrentCell = view(Formas.frmalgastabelej1.IGrid1.Cols(CStr(Diena)).Index, Rinda)
-        Assert.True(view.BeginEdit(True))
-        view.EditingControl.Text = Teksts
-        view.EndEdit()
-    End Sub
 
     ''' <summary>The first page of the report last shown in PrePrintForm.</summary>
     Private Shared Function Lapa() As Page
@@ -106,14 +75,14 @@ Public Class DarbaTabelesTests
     Public Sub StundasSaglabajasUnNolasas()
         Dim Janis = Darbinieks("Bērziņš", "Jānis"), Anna = Darbinieks("Ozola", "Anna")
         Dim j = Tabele("1", #5/15/2023#)
-        Ierakstit(0, 2, "8")
-        Ierakstit(0, 3, "8")
-        Ierakstit(0, 5, "6")
-        Ierakstit(1, 3, "2")
-        Ierakstit(5, 2, "4")
-        Ierakstit(5, 8, "8")
-        Ierakstit(5, 15, "A")
-        Ierakstit(5, 16, "123")
+        Ierakstit(j.IGrid1, 0, "2", "8")
+        Ierakstit(j.IGrid1, 0, "3", "8")
+        Ierakstit(j.IGrid1, 0, "5", "6")
+        Ierakstit(j.IGrid1, 1, "3", "2")
+        Ierakstit(j.IGrid1, 5, "2", "4")
+        Ierakstit(j.IGrid1, 5, "8", "8")
+        Ierakstit(j.IGrid1, 5, "15", "A")
+        Ierakstit(j.IGrid1, 5, "16", "123")
         Assert.Equal({"22", "3", "2", "1"}, {j.IGrid1.Cells(0, "32").Text, j.IGrid1.Cells(0, "33").Text, j.IGrid1.Cells(1, "32").Text, j.IGrid1.Cells(1, "33").Text})
         j.Command1.PerformClick()
         j.Close()
@@ -136,10 +105,10 @@ Public Class DarbaTabelesTests
         Darbinieks("Bērziņš", "Jānis")
         Darbinieks("Ozola", "Anna")
         Dim j = Tabele("5", #5/15/2023#)
-        Ierakstit(0, 2, "8")
-        Ierakstit(0, 3, "8")
-        Ierakstit(1, 3, "2")
-        Ierakstit(5, 8, "8")
+        Ierakstit(j.IGrid1, 0, "2", "8")
+        Ierakstit(j.IGrid1, 0, "3", "8")
+        Ierakstit(j.IGrid1, 1, "3", "2")
+        Ierakstit(j.IGrid1, 5, "8", "8")
         ' 1, 4 and 29 May 2023 are holidays; the 6th, 7th, ... are weekends.
         Dim Sarkanas = {1, 4, 6, 7, 13, 14, 20, 21, 27, 28, 29}
 
@@ -193,7 +162,7 @@ Public Class DarbaTabelesTests
     Public Sub TabeliIzdzes()
         Darbinieks("Bērziņš", "Jānis")
         Dim j = Tabele("3", Now)
-        Ierakstit(0, 1, "8")
+        Ierakstit(j.IGrid1, 0, "1", "8")
         j.Command1.PerformClick()
         j.Close()
         Assert.Equal({1, 1}, {Skaits("Darbatabelessaraksts"), Skaits("Darbatabele")})

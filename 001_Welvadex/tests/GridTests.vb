@@ -3,15 +3,6 @@ Imports TenTec.Windows.iGridLib
 ''' <summary>The grid's jobs: text templates kept in Atslega, and a multi-column drop-down list in a grid.</summary>
 Public Class GridTests
 
-    ''' <summary>Types a text into a cell as a user does: begin the edit, type, press Enter.</summary>
-    Private Shared Sub Ierakstit(ByVal grid As iGrid, ByVal rinda As Integer, ByVal kolonna As Integer, ByVal teksts As String)
-        Dim view = DirectCast(grid.Controls(0), DataGridView)
-        view.CurrentCell = view(kolonna, rinda)
-        Assert.True(view.BeginEdit(True))
-        view.EditingControl.Text = teksts
-        view.EndEdit()
-    End Sub
-
     <Fact>
     Public Sub TekstuSagatvesGlabajasAtslegaUnNolasas()
         Dim fails = TestaDatubaze.Jauna()

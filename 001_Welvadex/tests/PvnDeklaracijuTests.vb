@@ -6,9 +6,14 @@ Imports TenTec.Windows.iGridLib
 ''' calculation of a period, the annex rows, the print of each tab and the export for the EDS.
 ''' </summary>
 Public Class PvnDeklaracijuTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AizvertFormas()
+    End Sub
 
     ''' <summary>Posts a document of the client on the day, with lines of VAT mode and sum in turn.</summary>
-    Private Shared Sub Dokuments(ByVal Datums As Date, ByVal KlientsID As Integer, ByVal Nr As String, ParamArray Rindas() As Decimal)
+    Friend Shared Sub Dokuments(ByVal Datums As Date, ByVal KlientsID As Integer, ByVal Nr As String, ParamArray Rindas() As Decimal)
         Dim HronoID As Integer = AddHrono(-1, 1, Datums, Datums, 7, 0, "Rēķins", "A", Nr, KlientsID, "", "", "EUR")
         Assert.True(HronoID > 0)
         For i As Integer = 0 To Rindas.Length - 1 Step 2
@@ -36,19 +41,6 @@ Public Class PvnDeklaracijuTests
         Dokuments(New Date(Gads, 5, 5), Partneris, "5", 110, 200D, 210, 42D)
     End Sub
 
-    ''' <summary>Shows the form as the program does, as a child of an MDI window (its Load sizes it to it).</summary>
-    Private Shared Function Paradit(Of T As Form)(ByVal frm As T) As T
-        Dim Galvenais As New Form With {.IsMdiContainer = True, .ClientSize = New Size(1200, 800)}
-        Galvenais.Show()
-        frm.MdiParent = Galvenais
-        frm.Show()
-        Return frm
-    End Function
-
-    Private Shared Sub Aizvert(ByVal frm As Form)
-        frm.MdiParent.Close()
-    End Sub
-
     Private Shared Sub Aprekinat(ByVal Periods As ComboBox, ByVal Indekss As Integer, ByVal Poga As ToolStripButton)
         Periods.SelectedIndex = Indekss
         Poga.PerformClick()
@@ -57,15 +49,6 @@ Public Class PvnDeklaracijuTests
     Private Shared Function Summa(ByVal Rezgis As iGrid, ByVal Rinda As String, ByVal Kolonna As Integer) As Decimal
         Return CDec(Rezgis.Cells(Rinda, Kolonna).Value)
     End Function
-
-    ''' <summary>Types a text into a cell as a user does: begin the edit, type, press Enter.</summary>
-    Private Shared Sub Ierakstit(ByVal Rezgis As iGrid, ByVal Rinda As Integer, ByVal Kolonna As Integer, ByVal Teksts As String)
-        Dim Skats = DirectCast(Rezgis.Controls(0), DataGridView)
-        Skats.CurrentCell = Skats(Kolonna, Rinda)
-        Assert.True(Skats.BeginEdit(True))
-        Skats.EditingControl.Text = Teksts
-        Skats.EndEdit()
-    End Sub
 
     ''' <summary>Prints the tab with the form's print button; the texts on the preview's pages.</summary>
     Private Shared Function Drukat(ByVal Lapas As TabControl, ByVal Poga As ToolStripButton, ByVal Lapa As Integer) As List(Of String)
@@ -99,78 +82,66 @@ Public Class PvnDeklaracijuTests
     Public Sub Deklaracija2018AprekinaMenesiUnCeturksniArPielikumiem()
         Dokumenti(2021)
         Dim frm As VatInputForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatInputForm)
-        Try
-            frm.ComboBox1.Text = "2021"
-            Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-            Assert.Equal(1000D, Summa(frm.IGridPVN, "41", 2))
-            Assert.Equal(1000D, Summa(frm.IGridPVN, "40", 2))
-            Assert.Equal(400D, Summa(frm.IGridPVN, "50", 2))
-            Assert.Equal(210D, Summa(frm.IGridPVN, "52", 6))
-            Assert.Equal(84D, Summa(frm.IGridPVN, "55", 6))
-            Assert.Equal(105D, Summa(frm.IGridPVN, "62", 4))
-            Assert.Equal(189D, Summa(frm.IGridPVN, "80", 6))
-            ' The annexes: the purchase in part I, the acquisition in part II, the sale in part III, the EU supply in PVN2.
-            Assert.Equal(1, frm.IGridPVN1I.Rows.Count)
-            Assert.Equal(105D, CDec(frm.IGridPVN1I.Cells(0, "PVN").Value))
-            Assert.Equal(84D, CDec(frm.PvnSummaryGrid.Cells(0, "5").Value))
-            Assert.Equal({"41"}, frm.VatGrid.Rows.Cast(Of iGRow).Select(Function(r) CStr(r.Cells("3").Value)))
-            Assert.Equal(1000D, CDec(frm.VatGrid.Cells(0, "Summa").Value))
-            Assert.Equal("DE", frm.IGridPVN2.Cells(0, "ValstsKods").Value)
-            Assert.Equal("123456789", frm.IGridPVN2.Cells(0, "PVNNr").Value)
-            Assert.Equal(300D, CDec(frm.IGridPVN2.Cells(0, "Summa").Value))
+        frm.ComboBox1.Text = "2021"
+        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
+        Assert.Equal(1000D, Summa(frm.IGridPVN, "41", 2))
+        Assert.Equal(1000D, Summa(frm.IGridPVN, "40", 2))
+        Assert.Equal(400D, Summa(frm.IGridPVN, "50", 2))
+        Assert.Equal(210D, Summa(frm.IGridPVN, "52", 6))
+        Assert.Equal(84D, Summa(frm.IGridPVN, "55", 6))
+        Assert.Equal(105D, Summa(frm.IGridPVN, "62", 4))
+        Assert.Equal(189D, Summa(frm.IGridPVN, "80", 6))
+        ' The annexes: the purchase in part I, the acquisition in part II, the sale in part III, the EU supply in PVN2.
+        Assert.Equal(1, frm.IGridPVN1I.Rows.Count)
+        Assert.Equal(105D, CDec(frm.IGridPVN1I.Cells(0, "PVN").Value))
+        Assert.Equal(84D, CDec(frm.PvnSummaryGrid.Cells(0, "5").Value))
+        Assert.Equal({"41"}, frm.VatGrid.Rows.Cast(Of iGRow).Select(Function(r) CStr(r.Cells("3").Value)))
+        Assert.Equal(1000D, CDec(frm.VatGrid.Cells(0, "Summa").Value))
+        Assert.Equal("DE", frm.IGridPVN2.Cells(0, "ValstsKods").Value)
+        Assert.Equal("123456789", frm.IGridPVN2.Cells(0, "PVNNr").Value)
+        Assert.Equal(300D, CDec(frm.IGridPVN2.Cells(0, "Summa").Value))
 
-            Aprekinat(frm.ComboBox2, 13, frm.ToolStripButton4)
-            Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
-            Assert.Equal(0D, Summa(frm.IGridPVN, "62", 4))
-            Assert.Equal(0, frm.IGridPVN2.Rows.Count)
-        Finally
-            Aizvert(frm)
-        End Try
+        Aprekinat(frm.ComboBox2, 13, frm.ToolStripButton4)
+        Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
+        Assert.Equal(0D, Summa(frm.IGridPVN, "62", 4))
+        Assert.Equal(0, frm.IGridPVN2.Rows.Count)
     End Sub
 
     <Fact>
     Public Sub Deklaracija2022AprekinaMenesiUnCeturksniArPielikumiem()
         Dokumenti(2023)
         Dim frm As Frmpvn09 = Paradit(Global.Welvadex.My.MyProject.Forms.Frmpvn09)
-        Try
-            frm.ComboBox1.Text = "2023"
-            Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-            Assert.Equal(1000D, Summa(frm.IGridPVN, "41", 2))
-            Assert.Equal(210D, Summa(frm.IGridPVN, "52", 6))
-            Assert.Equal(105D, Summa(frm.IGridPVN, "62", 4))
-            Assert.Equal(189D, Summa(frm.IGridPVN, "80", 6))
-            Assert.Equal(105D, CDec(frm.IGridPVN1I.Cells(0, "PVN").Value))
-            Assert.Equal(400D, CDec(frm.SummaryGrid.Cells(0, "4").Value))
-            Assert.Equal(1000D, CDec(frm.PersonalGrid.Cells(0, "Summa").Value))
-            Assert.Equal(300D, CDec(frm.IGridPVN2.Cells(0, "Summa").Value))
-            Aprekinat(frm.ComboBox2, 13, frm.ToolStripButton4)
-            Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
-            Assert.Equal(42D, Summa(frm.IGridPVN, "80", 6))
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.ComboBox1.Text = "2023"
+        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
+        Assert.Equal(1000D, Summa(frm.IGridPVN, "41", 2))
+        Assert.Equal(210D, Summa(frm.IGridPVN, "52", 6))
+        Assert.Equal(105D, Summa(frm.IGridPVN, "62", 4))
+        Assert.Equal(189D, Summa(frm.IGridPVN, "80", 6))
+        Assert.Equal(105D, CDec(frm.IGridPVN1I.Cells(0, "PVN").Value))
+        Assert.Equal(400D, CDec(frm.SummaryGrid.Cells(0, "4").Value))
+        Assert.Equal(1000D, CDec(frm.PersonalGrid.Cells(0, "Summa").Value))
+        Assert.Equal(300D, CDec(frm.IGridPVN2.Cells(0, "Summa").Value))
+        Aprekinat(frm.ComboBox2, 13, frm.ToolStripButton4)
+        Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
+        Assert.Equal(42D, Summa(frm.IGridPVN, "80", 6))
     End Sub
 
     <Fact>
     Public Sub Deklaracija2013AprekinaMenesiUnCeturksniArPielikumiem()
         Dokumenti(2015)
         Dim frm As VatEntryForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatEntryForm)
-        Try
-            frm.ComboBox1.Text = "2015"
-            Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-            Assert.Equal(1000D, Summa(frm.IGridPVN, "41", 2))
-            Assert.Equal(1000D, Summa(frm.IGridPVN, "40", 2))
-            Assert.Equal(210D, Summa(frm.IGridPVN, "52", 6))
-            Assert.Equal(189D, Summa(frm.IGridPVN, "80", 6))
-            Assert.Equal(84D, CDec(frm.ServicesGrid.Cells(0, "5").Value))
-            Assert.Equal(1000D, CDec(frm.PersonalLinesGrid.Cells(0, "Summa").Value))
-            Assert.Equal("DE", frm.IGridPVN2.Cells(0, "ValstsKods").Value)
-            Aprekinat(frm.ComboBox2, 13, frm.ToolStripButton4)
-            Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
-            Assert.Equal(0, frm.ServicesGrid.Rows.Count)
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.ComboBox1.Text = "2015"
+        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
+        Assert.Equal(1000D, Summa(frm.IGridPVN, "41", 2))
+        Assert.Equal(1000D, Summa(frm.IGridPVN, "40", 2))
+        Assert.Equal(210D, Summa(frm.IGridPVN, "52", 6))
+        Assert.Equal(189D, Summa(frm.IGridPVN, "80", 6))
+        Assert.Equal(84D, CDec(frm.ServicesGrid.Cells(0, "5").Value))
+        Assert.Equal(1000D, CDec(frm.PersonalLinesGrid.Cells(0, "Summa").Value))
+        Assert.Equal("DE", frm.IGridPVN2.Cells(0, "ValstsKods").Value)
+        Aprekinat(frm.ComboBox2, 13, frm.ToolStripButton4)
+        Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
+        Assert.Equal(0, frm.ServicesGrid.Rows.Count)
     End Sub
 
     ''' <summary>A period runs from its first day to its last: a leap February, the quarters and the half-years.</summary>
@@ -182,16 +153,12 @@ Public Class PvnDeklaracijuTests
             Dokuments(Diena.Item1, Partneris, "1", 110, Diena.Item2)
         Next
         Dim frm As Frmpvn09 = Paradit(Global.Welvadex.My.MyProject.Forms.Frmpvn09)
-        Try
-            frm.ComboBox1.Text = "2024"
-            For Each Periods In {(1, 100D), (12, 300D), (13, 400D), (14, 800D), (15, 1600D), (16, 700D), (17, 2400D)}
-                Aprekinat(frm.ComboBox2, Periods.Item1, frm.ToolStripButton4)
-                Assert.Equal(Periods.Item2, Summa(frm.IGridPVN, "41", 2))
-                Assert.Equal(Periods.Item2, frm.PersonalGrid.Rows.Cast(Of iGRow).Sum(Function(r) CDec(r.Cells("Summa").Value)))
-            Next
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.ComboBox1.Text = "2024"
+        For Each Periods In {(1, 100D), (12, 300D), (13, 400D), (14, 800D), (15, 1600D), (16, 700D), (17, 2400D)}
+            Aprekinat(frm.ComboBox2, Periods.Item1, frm.ToolStripButton4)
+            Assert.Equal(Periods.Item2, Summa(frm.IGridPVN, "41", 2))
+            Assert.Equal(Periods.Item2, frm.PersonalGrid.Rows.Cast(Of iGRow).Sum(Function(r) CDec(r.Cells("Summa").Value)))
+        Next
     End Sub
 
     ''' <summary>
@@ -205,16 +172,12 @@ Public Class PvnDeklaracijuTests
         Dokuments(#4/3/2023#, Partneris, "1", 110, 1000D, 210, 210D)
         Dokuments(#4/4/2023#, Partneris, "2", 483, 50D, 489, 7D)
         Dim frm As Frmpvn09 = Paradit(Global.Welvadex.My.MyProject.Forms.Frmpvn09)
-        Try
-            frm.ComboBox1.Text = "2023"
-            Aprekinat(frm.ComboBox2, 3, frm.ToolStripButton4)
-            Assert.Equal(267D, Summa(frm.IGridPVN, "52", 6))
-            Assert.Equal(57D, Summa(frm.IGridPVN, "62", 4))
-            Assert.Equal(210D, Summa(frm.IGridPVN, "80", 6))
-            Assert.Equal(0D, Summa(frm.IGridPVN, "70", 4))
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.ComboBox1.Text = "2023"
+        Aprekinat(frm.ComboBox2, 3, frm.ToolStripButton4)
+        Assert.Equal(267D, Summa(frm.IGridPVN, "52", 6))
+        Assert.Equal(57D, Summa(frm.IGridPVN, "62", 4))
+        Assert.Equal(210D, Summa(frm.IGridPVN, "80", 6))
+        Assert.Equal(0D, Summa(frm.IGridPVN, "70", 4))
     End Sub
 
     ''' <summary>An edited return row moves the totals; an annex row added and filled, and another deleted, print in the annex and its total.</summary>
@@ -222,87 +185,71 @@ Public Class PvnDeklaracijuTests
     Public Sub LabotaRindaUnPielikumaRindasMainaKopsummas()
         Dokumenti(2023)
         Dim frm As Frmpvn09 = Paradit(Global.Welvadex.My.MyProject.Forms.Frmpvn09)
-        Try
-            frm.ComboBox1.Text = "2023"
-            Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-            Ierakstit(frm.IGridPVN, frm.IGridPVN.Rows("61").Index, 4, "250")
-            Assert.Equal(355D, Summa(frm.IGridPVN, "60", 4))
-            Assert.Equal(61D, Summa(frm.IGridPVN, "70", 4))
-            Assert.Equal(0D, Summa(frm.IGridPVN, "80", 6))
+        frm.ComboBox1.Text = "2023"
+        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
+        Ierakstit(frm.IGridPVN, frm.IGridPVN.Rows("61").Index, 4, "250")
+        Assert.Equal(355D, Summa(frm.IGridPVN, "60", 4))
+        Assert.Equal(61D, Summa(frm.IGridPVN, "70", 4))
+        Assert.Equal(0D, Summa(frm.IGridPVN, "80", 6))
 
-            frm.Button2.PerformClick()
-            Dim Jauna As Integer = frm.PersonalGrid.Rows.Count - 1
-            Ierakstit(frm.PersonalGrid, Jauna, 0, "SIA Cits")
-            Ierakstit(frm.PersonalGrid, Jauna, 3, "50.5")
-            Ierakstit(frm.PersonalGrid, Jauna, 4, "10.605")
-            Assert.Equal(50.5D, CDec(frm.PersonalGrid.Cells(Jauna, "Summa").Value))
-            Assert.Equal(10.61D, CDec(frm.PersonalGrid.Cells(Jauna, "PVN").Value))
-            frm.PersonalGrid.CurRow = frm.PersonalGrid.Rows(0)
-            frm.Button1.PerformClick()
-            Dim Teksti = Drukat(frm.TabControl1, frm.ToolStripButton2, 3)
-            Assert.Contains("SIA Cits", Teksti)
-            Assert.DoesNotContain("SIA Partneris ", Teksti)
-            Assert.Equal(2, Teksti.Where(Function(t) t = "50.50").Count)
-            Assert.Equal(2, Teksti.Where(Function(t) t = "10.61").Count)
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.Button2.PerformClick()
+        Dim Jauna As Integer = frm.PersonalGrid.Rows.Count - 1
+        Ierakstit(frm.PersonalGrid, Jauna, 0, "SIA Cits")
+        Ierakstit(frm.PersonalGrid, Jauna, 3, "50.5")
+        Ierakstit(frm.PersonalGrid, Jauna, 4, "10.605")
+        Assert.Equal(50.5D, CDec(frm.PersonalGrid.Cells(Jauna, "Summa").Value))
+        Assert.Equal(10.61D, CDec(frm.PersonalGrid.Cells(Jauna, "PVN").Value))
+        frm.PersonalGrid.CurRow = frm.PersonalGrid.Rows(0)
+        frm.Button1.PerformClick()
+        Dim Teksti = Drukat(frm.TabControl1, frm.ToolStripButton2, 3)
+        Assert.Contains("SIA Cits", Teksti)
+        Assert.DoesNotContain("SIA Partneris ", Teksti)
+        Assert.Equal(2, Teksti.Where(Function(t) t = "50.50").Count)
+        Assert.Equal(2, Teksti.Where(Function(t) t = "10.61").Count)
     End Sub
 
     <Fact>
     Public Sub Deklaracija2018DrukaKatruLapu()
         Dokumenti(2021)
         Dim frm As VatInputForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatInputForm)
-        Try
-            frm.ComboBox1.Text = "2021"
-            Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-            Assert.Contains("1000.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
-            Assert.Contains("SIA Partneris ", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
-            Assert.Contains("Partner GmbH ", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
-            Assert.Contains("LV40003000001", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
-            Dim Pvn2 = Drukat(frm.TabControl1, frm.ToolStripButton2, 4)
-            Assert.Contains("123456789", Pvn2)
-            Assert.Contains("300.00", Pvn2)
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.ComboBox1.Text = "2021"
+        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
+        Assert.Contains("1000.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
+        Assert.Contains("SIA Partneris ", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
+        Assert.Contains("Partner GmbH ", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
+        Assert.Contains("LV40003000001", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
+        Dim Pvn2 = Drukat(frm.TabControl1, frm.ToolStripButton2, 4)
+        Assert.Contains("123456789", Pvn2)
+        Assert.Contains("300.00", Pvn2)
     End Sub
 
     <Fact>
     Public Sub Deklaracija2022DrukaKatruLapu()
         Dokumenti(2023)
         Dim frm As Frmpvn09 = Paradit(Global.Welvadex.My.MyProject.Forms.Frmpvn09)
-        Try
-            frm.ComboBox1.Text = "2023"
-            Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-            Assert.Contains("189.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
-            Assert.Contains("105.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
-            Assert.Contains("Partner GmbH ", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
-            Assert.Contains("210.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
-            Assert.Contains("DE", Drukat(frm.TabControl1, frm.ToolStripButton2, 4))
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.ComboBox1.Text = "2023"
+        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
+        Assert.Contains("189.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
+        Assert.Contains("105.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
+        Assert.Contains("Partner GmbH ", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
+        Assert.Contains("210.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
+        Assert.Contains("DE", Drukat(frm.TabControl1, frm.ToolStripButton2, 4))
     End Sub
 
     <Fact>
     Public Sub Deklaracija2013DrukaKatruLapu()
         Dokumenti(2015)
         Dim frm As VatEntryForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatEntryForm)
-        Try
-            frm.ComboBox1.Text = "2015"
-            Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-            Assert.Contains("189.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
-            frm.TabControl1.SelectedIndex = 1
-            frm.Command2.PerformClick()
-            Ierakstit(frm.IGridPVN1I, 0, 0, "SIA Pārdevējs")
-            Assert.Contains("SIA Pārdevējs", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
-            Assert.Contains("84.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
-            Assert.Contains("SIA Partneris ", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
-            Assert.Contains("300.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 4))
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.ComboBox1.Text = "2015"
+        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
+        Assert.Contains("189.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
+        frm.TabControl1.SelectedIndex = 1
+        frm.Command2.PerformClick()
+        Ierakstit(frm.IGridPVN1I, 0, 0, "SIA Pārdevējs")
+        Assert.Contains("SIA Pārdevējs", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
+        Assert.Contains("84.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
+        Assert.Contains("SIA Partneris ", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
+        Assert.Contains("300.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 4))
     End Sub
 
     ''' <summary>
@@ -313,32 +260,28 @@ Public Class PvnDeklaracijuTests
     Public Sub Deklaracija2018EksportsParbaudaPartnerusUnRakstaDokPVNv5()
         Dokumenti(2021)
         Dim frm As VatInputForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatInputForm)
-        Try
-            frm.ComboBox1.Text = "2021"
-            Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-            frm.IGridPVN2.Cells(0, "PVNNr").Value = "12"
-            Using d As New Dialogi("OK")
-                frm.ToolStripButton3.PerformClick()
-                Assert.Equal({"d: Sarakstā darījuma partnerim nav norādīts korekts PVN numurs!"}, d.Teksti)
-            End Using
-            frm.IGridPVN2.Cells(0, "PVNNr").Value = "123456789"
-            frm.IGridPVN2.Cells(0, "ValstsKods").Value = "D"
-            Using d As New Dialogi("OK")
-                frm.ToolStripButton3.PerformClick()
-                Assert.Equal({"d: Sarakstā darījuma partnerim nav norādīts korekts valsts kods!"}, d.Teksti)
-            End Using
-            Assert.Equal(4, frm.TabControl1.SelectedIndex)
+        frm.ComboBox1.Text = "2021"
+        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
+        frm.IGridPVN2.Cells(0, "PVNNr").Value = "12"
+        Using d As New Dialogi("OK")
+            frm.ToolStripButton3.PerformClick()
+            Assert.Equal({"d: Sarakstā darījuma partnerim nav norādīts korekts PVN numurs!"}, d.Teksti)
+        End Using
+        frm.IGridPVN2.Cells(0, "PVNNr").Value = "123456789"
+        frm.IGridPVN2.Cells(0, "ValstsKods").Value = "D"
+        Using d As New Dialogi("OK")
+            frm.ToolStripButton3.PerformClick()
+            Assert.Equal({"d: Sarakstā darījuma partnerim nav norādīts korekts valsts kods!"}, d.Teksti)
+        End Using
+        Assert.Equal(4, frm.TabControl1.SelectedIndex)
 
-            frm.IGridPVN2.Cells(0, "ValstsKods").Value = "DE"
-            Dim Dok = Eksportet(frm.ToolStripButton3)
-            Assert.Equal("DokPVNv5", Dok.Root.Name.LocalName)
-            Assert.Equal("2021", Elements(Dok, "ParskGads"))
-            Assert.Equal("3", Elements(Dok, "ParskMen"))
-            Assert.Equal("", Elements(Dok, "ParskCeturksnis"))
-            Assert.Equal("DE", Dok.Root.Element("PVN2").Element("R").Element("Valsts").Value)
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.IGridPVN2.Cells(0, "ValstsKods").Value = "DE"
+        Dim Dok = Eksportet(frm.ToolStripButton3)
+        Assert.Equal("DokPVNv5", Dok.Root.Name.LocalName)
+        Assert.Equal("2021", Elements(Dok, "ParskGads"))
+        Assert.Equal("3", Elements(Dok, "ParskMen"))
+        Assert.Equal("", Elements(Dok, "ParskCeturksnis"))
+        Assert.Equal("DE", Dok.Root.Element("PVN2").Element("R").Element("Valsts").Value)
     End Sub
 
     ''' <summary>The 2022+ export writes DokPVNv6 up to September 2022 (the third quarter) and DokPVNv7 from October.</summary>
@@ -346,36 +289,28 @@ Public Class PvnDeklaracijuTests
     Public Sub Deklaracija2022EksportsRakstaDokPVNv6UnDokPVNv7()
         Dokumenti(2022)
         Dim frm As Frmpvn09 = Paradit(Global.Welvadex.My.MyProject.Forms.Frmpvn09)
-        Try
-            frm.ComboBox1.Text = "2022"
-            For Each Periods In {(8, "DokPVNv6", "ParskMen", "9"), (9, "DokPVNv7", "ParskMen", "10"), (14, "DokPVNv6", "ParskCeturksnis", "3"), (15, "DokPVNv7", "ParskCeturksnis", "4")}
-                Aprekinat(frm.ComboBox2, Periods.Item1, frm.ToolStripButton4)
-                Dim Dok = Eksportet(frm.ToolStripButton3)
-                Assert.Equal(Periods.Item2, Dok.Root.Name.LocalName)
-                Assert.Equal("2022", Elements(Dok, "ParskGads"))
-                Assert.Equal(Periods.Item4, Elements(Dok, Periods.Item3))
-            Next
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.ComboBox1.Text = "2022"
+        For Each Periods In {(8, "DokPVNv6", "ParskMen", "9"), (9, "DokPVNv7", "ParskMen", "10"), (14, "DokPVNv6", "ParskCeturksnis", "3"), (15, "DokPVNv7", "ParskCeturksnis", "4")}
+            Aprekinat(frm.ComboBox2, Periods.Item1, frm.ToolStripButton4)
+            Dim Dok = Eksportet(frm.ToolStripButton3)
+            Assert.Equal(Periods.Item2, Dok.Root.Name.LocalName)
+            Assert.Equal("2022", Elements(Dok, "ParskGads"))
+            Assert.Equal(Periods.Item4, Elements(Dok, Periods.Item3))
+        Next
     End Sub
 
     <Fact>
     Public Sub Deklaracija2013EksportsRakstaDokPVNv4()
         Dokumenti(2015)
         Dim frm As VatEntryForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatEntryForm)
-        Try
-            frm.ComboBox1.Text = "2015"
-            Aprekinat(frm.ComboBox2, 16, frm.ToolStripButton4)
-            Dim Dok = Eksportet(frm.ToolStripButton3)
-            Assert.Equal("DokPVNv4", Dok.Root.Name.LocalName)
-            Assert.Equal("2015", Elements(Dok, "ParskGads"))
-            Assert.Equal("1", Elements(Dok, "TaksPusgads"))
-            Assert.Null(Elements(Dok, "ParskMen"))
-            Assert.Equal("1200.00", Dok.Root.Element("PVN").Element("R41").Value)
-        Finally
-            Aizvert(frm)
-        End Try
+        frm.ComboBox1.Text = "2015"
+        Aprekinat(frm.ComboBox2, 16, frm.ToolStripButton4)
+        Dim Dok = Eksportet(frm.ToolStripButton3)
+        Assert.Equal("DokPVNv4", Dok.Root.Name.LocalName)
+        Assert.Equal("2015", Elements(Dok, "ParskGads"))
+        Assert.Equal("1", Elements(Dok, "TaksPusgads"))
+        Assert.Null(Elements(Dok, "ParskMen"))
+        Assert.Equal("1200.00", Dok.Root.Element("PVN").Element("R41").Value)
     End Sub
 
 End Class

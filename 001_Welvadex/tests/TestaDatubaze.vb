@@ -26,4 +26,9 @@ Friend Module TestaDatubaze
         Login.AddUserLogIN(LietotajsID)
         Return LietotajsID
     End Function
+
+    ''' <summary>The number of rows of a table (and the condition that may follow its name).</summary>
+    Friend Function Skaits(ByVal Tabula As String) As Integer
+        Return CInt(Zalktis_DAL.DAL.SelectScalar("Tests", "SELECT COUNT(*) FROM " & Tabula))
+    End Function
 End Module

@@ -7,6 +7,7 @@ Imports TenTec.Windows.iGridLib
 ''' boxes where the report does so; a period with no rows prints an empty annex.
 ''' </summary>
 Public Class VecasPvnDeklaracijasTests
+    Implements IDisposable
 
     Private Const Iban As String = "LV80BANK0000435195001"
 
@@ -19,19 +20,8 @@ Public Class VecasPvnDeklaracijasTests
         SetAtslega("Direktors", "Jānis Bērziņš")
     End Sub
 
-    ''' <summary>Shows the form as the program does, as a child of a shown MDI window.</summary>
-    Private Shared Function Paradit(Of T As Form)(ByVal frm As T) As T
-        If frm.MdiParent Is Nothing Then
-            Dim Galvenais As New Form With {.IsMdiContainer = True, .ClientSize = New Size(1200, 800)}
-            Galvenais.Show()
-            frm.MdiParent = Galvenais
-        End If
-        frm.Show()
-        Return frm
-    End Function
-
-    Private Shared Sub Aizvert(ByVal frm As Form)
-        frm.MdiParent.Close()
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AizvertFormas()
     End Sub
 
     ''' <summary>Prints with the form's button (no error dialog may open); the preview's pages.</summary>
@@ -100,32 +90,28 @@ Public Class VecasPvnDeklaracijasTests
         Uznemums()
         Dim frm As frmpvn05 = Global.Welvadex.My.MyProject.Forms.frmpvn05
         Paradit(frm)
-        Try
-            Deklaracija(frm)
-            frm.IGrid1.Cells(0, 2).Value = 1500D
-            frm.IGrid1.Cells(14, 6).Value = 220D
-            frm.IGrid1.Cells(20, 4).Value = 105.5D
-            frm.IGrid1.Cells(27, 4).Value = 1D
-            frm.IGrid1.Cells(27, 6).Value = 2D
-            frm.IGrid1.Cells(31, 6).Value = 114.5D
-            frm.DateTimePicker2.Value = New Date(2011, 4, 15)
-            frm.CheckBox1.Checked = True
-            frm.IGrid2.Cells(0, 0).Value = "IIN"
-            frm.IGrid2.Cells(0, 2).Value = "50.00"
+        Deklaracija(frm)
+        frm.IGrid1.Cells(0, 2).Value = 1500D
+        frm.IGrid1.Cells(14, 6).Value = 220D
+        frm.IGrid1.Cells(20, 4).Value = 105.5D
+        frm.IGrid1.Cells(27, 4).Value = 1D
+        frm.IGrid1.Cells(27, 6).Value = 2D
+        frm.IGrid1.Cells(31, 6).Value = 114.5D
+        frm.DateTimePicker2.Value = New Date(2011, 4, 15)
+        frm.CheckBox1.Checked = True
+        frm.IGrid2.Cells(0, 0).Value = "IIN"
+        frm.IGrid2.Cells(0, 2).Value = "50.00"
 
-            Dim Lapas = Drukat(frm.Drukat(0))
-            DeklaracijaIr(Lapas)
-            Assert.Equal("15042011", Rutinas(Lapas(1), 384, 383, 382, 381, 380, 379, 378, 377))
-            Assert.DoesNotContain(Lapas(1).Items, Function(i) i.Control.Name = "Label319")
+        Dim Lapas = Drukat(frm.Drukat(0))
+        DeklaracijaIr(Lapas)
+        Assert.Equal("15042011", Rutinas(Lapas(1), 384, 383, 382, 381, 380, 379, 378, 377))
+        Assert.DoesNotContain(Lapas(1).Items, Function(i) i.Control.Name = "Label319")
 
-            ' The other form adds the overpaid tax directed to other taxes.
-            Lapas = Drukat(frm.Drukat(1))
-            DeklaracijaIr(Lapas)
-            Assert.Equal("X", Teksts(Lapas(1), "Label337"))
-            Assert.Equal({"IIN", "50.00"}, {Teksts(Lapas(1), "Label319"), Teksts(Lapas(1), "Label321")})
-        Finally
-            Aizvert(frm)
-        End Try
+        ' The other form adds the overpaid tax directed to other taxes.
+        Lapas = Drukat(frm.Drukat(1))
+        DeklaracijaIr(Lapas)
+        Assert.Equal("X", Teksts(Lapas(1), "Label337"))
+        Assert.Equal({"IIN", "50.00"}, {Teksts(Lapas(1), "Label319"), Teksts(Lapas(1), "Label321")})
     End Sub
 
     <Fact>
@@ -133,26 +119,22 @@ Public Class VecasPvnDeklaracijasTests
         Uznemums()
         Dim frm As frmpvn06 = Global.Welvadex.My.MyProject.Forms.frmpvn06
         Paradit(frm)
-        Try
-            Deklaracija(frm)
-            frm.IGrid1.Cells(0, 2).Value = 1500D
-            frm.IGrid1.Cells(2, 2).Value = 300D
-            frm.IGrid1.Cells(15, 6).Value = 220D
-            frm.IGrid1.Cells(21, 4).Value = 105.5D
-            frm.IGrid1.Cells(28, 4).Value = 1D
-            frm.IGrid1.Cells(28, 6).Value = 2D
-            frm.IGrid1.Cells(31, 6).Value = 114.5D
-            frm.TextBox7.Text = "12.30"
-            Assert.Equal("41¹", frm.IGrid1.Cells(2, 1).Value)
+        Deklaracija(frm)
+        frm.IGrid1.Cells(0, 2).Value = 1500D
+        frm.IGrid1.Cells(2, 2).Value = 300D
+        frm.IGrid1.Cells(15, 6).Value = 220D
+        frm.IGrid1.Cells(21, 4).Value = 105.5D
+        frm.IGrid1.Cells(28, 4).Value = 1D
+        frm.IGrid1.Cells(28, 6).Value = 2D
+        frm.IGrid1.Cells(31, 6).Value = 114.5D
+        frm.TextBox7.Text = "12.30"
+        Assert.Equal("41¹", frm.IGrid1.Cells(2, 1).Value)
 
-            Dim Lapas = Drukat(frm.Drukat(0))
-            DeklaracijaIr(Lapas)
-            Assert.Equal(Summa(300D), Teksts(Lapas(0), "Label9"))
-            Assert.Equal("12.30", Teksts(Lapas(1), "Label6"))
-            Assert.Equal(Now.ToString("ddMMyyyy"), Rutinas(Lapas(1), 384, 383, 382, 381, 380, 379, 378, 377))
-        Finally
-            Aizvert(frm)
-        End Try
+        Dim Lapas = Drukat(frm.Drukat(0))
+        DeklaracijaIr(Lapas)
+        Assert.Equal(Summa(300D), Teksts(Lapas(0), "Label9"))
+        Assert.Equal("12.30", Teksts(Lapas(1), "Label6"))
+        Assert.Equal(Now.ToString("ddMMyyyy"), Rutinas(Lapas(1), 384, 383, 382, 381, 380, 379, 378, 377))
     End Sub
 
     Private Shared Function Pielikums(ByVal Nosaukums As String) As PvnPielikumaForma
@@ -186,83 +168,67 @@ Public Class VecasPvnDeklaracijasTests
         Uznemums()
         Dim frm As PvnPielikumaForma = Pielikums(Nosaukums)
         Paradit(frm)
-        Try
-            frm.ComboBox1.Text = "2011"
-            frm.ComboBox2.SelectedIndex = 4
-            Dim Rindas As New List(Of String())
-            For r As Integer = 0 To 1
-                frm.Command2.PerformClick()
-                Dim Teksti As New List(Of String)
-                For Each Kolonna As iGCol In frm.IGrid1.Cols
-                    Dim v As Object = Vertiba(Kolonna, r)
-                    frm.IGrid1.CurRow.Cells(Kolonna.Index).Value = v
-                    If Kolonna.Key <> "Klients" Then Teksti.Add(If(TypeOf v Is Date, CDate(v).ToString("dd.MM.yyyy"), If(TypeOf v Is Decimal, CDec(v).ToString("#,##0.00"), CStr(v))))
-                Next
-                Rindas.Add(Teksti.ToArray())
-            Next
-            ' A third row added and deleted again.
+        frm.ComboBox1.Text = "2011"
+        frm.ComboBox2.SelectedIndex = 4
+        Dim Rindas As New List(Of String())
+        For r As Integer = 0 To 1
             frm.Command2.PerformClick()
-            frm.Command3.PerformClick()
-            Assert.Equal(2, frm.IGrid1.Rows.Count)
-
-            Dim Lapas = Drukat(frm.Drukat(0))
-            Assert.Single(Lapas)
-            GalvaIr(Lapas(0), "2011")
-            Assert.Equal("05", Rutinas(Lapas(0), 127, 128))
-            Dim Rindinas = Lapas(0).Lines()
-            For Each Rinda In Rindas
-                Assert.Contains(Rindinas, Function(l) l.SequenceEqual(Rinda))
+            Dim Teksti As New List(Of String)
+            For Each Kolonna As iGCol In frm.IGrid1.Cols
+                Dim v As Object = Vertiba(Kolonna, r)
+                frm.IGrid1.CurRow.Cells(Kolonna.Index).Value = v
+                If Kolonna.Key <> "Klients" Then Teksti.Add(If(TypeOf v Is Date, CDate(v).ToString("dd.MM.yyyy"), If(TypeOf v Is Decimal, CDec(v).ToString("#,##0.00"), CStr(v))))
             Next
-            ' The sums of the amount columns stand at the end.
-            Dim Summas = frm.IGrid1.Cols.Cast(Of iGCol).Where(Function(k) k.CellStyle.ValueType Is GetType(Decimal) AndAlso k.Index <= 4).
-                Select(Function(k) (CDec(frm.IGrid1.Cells(0, k.Index).Value) + CDec(frm.IGrid1.Cells(1, k.Index).Value)).ToString("#,##0.00"))
-            Assert.Contains(Rindinas, Function(l) l.Contains("Kopā:") AndAlso Summas.All(Function(s) l.Contains(s)))
-            Assert.Contains("/Valdes loceklis Jānis Bērziņš/", Rindinas.SelectMany(Function(l) l))
-        Finally
-            Aizvert(frm)
-        End Try
-    End Sub
-
-    ''' <summary>Posts a document of the client on the day, with lines of VAT mode and sum in turn.</summary>
-    Private Shared Sub Dokuments(ByVal Datums As Date, ByVal KlientsID As Integer, ParamArray Rindas() As Decimal)
-        Dim HronoID As Integer = AddHrono(-1, 1, Datums, Datums, 7, 0, "Rēķins", "A", "1", KlientsID, "", "", "EUR")
-        For i As Integer = 0 To Rindas.Length - 1 Step 2
-            Assert.True(AddHronoGram(-1, HronoID, Rindas(i + 1), Rindas(i + 1), 0, CInt(Rindas(i)), "", "", 1, Rindas(i + 1), 21, 0) > 0)
+            Rindas.Add(Teksti.ToArray())
         Next
+        ' A third row added and deleted again.
+        frm.Command2.PerformClick()
+        frm.Command3.PerformClick()
+        Assert.Equal(2, frm.IGrid1.Rows.Count)
+
+        Dim Lapas = Drukat(frm.Drukat(0))
+        Assert.Single(Lapas)
+        GalvaIr(Lapas(0), "2011")
+        Assert.Equal("05", Rutinas(Lapas(0), 127, 128))
+        Dim Rindinas = Lapas(0).Lines()
+        For Each Rinda In Rindas
+            Assert.Contains(Rindinas, Function(l) l.SequenceEqual(Rinda))
+        Next
+        ' The sums of the amount columns stand at the end.
+        Dim Summas = frm.IGrid1.Cols.Cast(Of iGCol).Where(Function(k) k.CellStyle.ValueType Is GetType(Decimal) AndAlso k.Index <= 4).
+            Select(Function(k) (CDec(frm.IGrid1.Cells(0, k.Index).Value) + CDec(frm.IGrid1.Cells(1, k.Index).Value)).ToString("#,##0.00"))
+        Assert.Contains(Rindinas, Function(l) l.Contains("Kopā:") AndAlso Summas.All(Function(s) l.Contains(s)))
+        Assert.Contains("/Valdes loceklis Jānis Bērziņš/", Rindinas.SelectMany(Function(l) l))
     End Sub
 
     <Fact>
     Public Sub PielikumiAprekinaArPvnDeklaracijasKoduUnTuksaPeriodaDrukaTuksu()
         Uznemums()
         Dim Partneris As Integer = AddKlients("VecasPvnDeklaracijasTests", -1, 1, 0, "Partner GmbH", "", "DE", "", "", "", "", "DE123456789", "", "", "", "", "", "")
-        Dokuments(New Date(2021, 3, 20), Partneris, 132, 300D)
-        Dokuments(New Date(2021, 3, 25), Partneris, 150, 400D, 240, 84D)
+        PvnDeklaracijuTests.Dokuments(New Date(2021, 3, 20), Partneris, "1", 132, 300D)
+        PvnDeklaracijuTests.Dokuments(New Date(2021, 3, 25), Partneris, "1", 150, 400D, 240, 84D)
         Dim Pvn2 As PvnPielikumaForma = Global.Welvadex.My.MyProject.Forms.frmpvn2v01
         Dim Pvn1II As PvnPielikumaForma = Global.Welvadex.My.MyProject.Forms.frmpvn36
-        Try
-            Paradit(Pvn2)
-            Pvn1II.MdiParent = Pvn2.MdiParent
-            For Each frm In {Pvn2, Pvn1II}
-                Paradit(frm)
-                frm.ComboBox1.Text = "2021"
-                frm.ComboBox2.SelectedIndex = 2
-                frm.Command1.PerformClick()
-            Next
-            Assert.Equal({"DE", "123456789"}, {Pvn2.IGrid1.Cells(0, "ValstsKods").Value, Pvn2.IGrid1.Cells(0, "PvnNr").Value})
-            Assert.Equal(300D, CDec(Pvn2.IGrid1.Cells(0, "Summa").Value))
-            Assert.Equal(84D, CDec(Pvn1II.IGrid1.Cells(0, "5").Value))
-            Assert.Contains(Drukat(Pvn2.Drukat(0))(0).Lines(), Function(l) l.SequenceEqual({"DE", "123456789", Summa(300D)}))
+        Paradit(Pvn2)
+        Pvn1II.MdiParent = Pvn2.MdiParent
+        For Each frm In {Pvn2, Pvn1II}
+            Paradit(frm)
+            frm.ComboBox1.Text = "2021"
+            frm.ComboBox2.SelectedIndex = 2
+            frm.Command1.PerformClick()
+        Next
+        Assert.Equal({"DE", "123456789"}, {Pvn2.IGrid1.Cells(0, "ValstsKods").Value, Pvn2.IGrid1.Cells(0, "PvnNr").Value})
+        Assert.Equal(300D, CDec(Pvn2.IGrid1.Cells(0, "Summa").Value))
+        Assert.Equal(84D, CDec(Pvn1II.IGrid1.Cells(0, "5").Value))
+        Assert.Contains(Drukat(Pvn2.Drukat(0))(0).Lines(), Function(l) l.SequenceEqual({"DE", "123456789", Summa(300D)}))
 
-            ' April has no documents: the annex empties and prints with no rows.
-            Pvn1II.ComboBox2.SelectedIndex = 3
-            Pvn1II.Command1.PerformClick()
-            Assert.Equal(0, Pvn1II.IGrid1.Rows.Count)
-            Dim Lapas = Drukat(Pvn1II.Drukat(0))
-            Assert.Single(Lapas)
-            Assert.DoesNotContain(Lapas(0).Items, Function(i) i.Control.Name = "DataBoxTwo")
-            Assert.Contains(Lapas(0).Lines(), Function(l) l.SequenceEqual({"Kopā:", "0.00", "0.00"}))
-        Finally
-            Aizvert(Pvn2)
-        End Try
+        ' April has no documents: the annex empties and prints with no rows.
+        Pvn1II.ComboBox2.SelectedIndex = 3
+        Pvn1II.Command1.PerformClick()
+        Assert.Equal(0, Pvn1II.IGrid1.Rows.Count)
+        Dim Lapas = Drukat(Pvn1II.Drukat(0))
+        Assert.Single(Lapas)
+        Assert.DoesNotContain(Lapas(0).Items, Function(i) i.Control.Name = "DataBoxTwo")
+        Assert.Contains(Lapas(0).Lines(), Function(l) l.SequenceEqual({"Kopā:", "0.00", "0.00"}))
     End Sub
 End Class
