@@ -11,7 +11,7 @@ Public Class AlgasTests
     Private Ozola, Berzins As Integer
 
     ''' <summary>An employee (a client of Tips 3) with the settings given as code/text pairs.</summary>
-    Private Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String, ByVal PersonasKods As String, ByVal ParamArray Kodi() As String) As Integer
+    Private Overloads Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String, ByVal PersonasKods As String, ByVal ParamArray Kodi() As String) As Integer
         Dim ID = AddKlients("Tests", -1, 3, 0, Uzvards, Vards, "LV", "LV-1001", "Rīga", "Brīvības iela 1", PersonasKods, "", "", "", "", "", "", "")
         For i = 0 To Kodi.Length - 1 Step 2
             AddKlientaNotikumsUniKlientsIDunTips("Tests", ID, #1/1/2025#, Kodi(i), Kodi(i + 1), #1/1/2025#, 0, "", "", "", "")
@@ -184,33 +184,33 @@ Public Class AlgasTests
 
     <Fact>
     Public Sub AlguLikmesPecGadaUnStatusa()
-        Dim Darbinieks = AddKlients("Tests", -1, 3, 0, "Kalniņa", "Ieva", "LV", "", "", "", "", "", "", "", "", "", "", "")
+        Dim Ieva = Darbinieks("Kalniņa", "Ieva")
         Assert.Equal({25D, 23D, 26D, 24D, 23D, 0D, 25.5D}, {#6/1/2008#, #6/1/2009#, #6/1/2010#, #6/1/2014#, #6/1/2018#, #6/1/2023#, #6/1/2025#}.Select(Function(d) AlguLikmes.IegūtIINlikmi(d)))
-        Assert.Equal({80D, 90D, 35D, 60D, 0D}, {#6/1/2008#, #3/1/2009#, #9/1/2009#, #6/1/2017#, #6/1/2025#}.Select(Function(d) AlguLikmes.IegūtNeapliekmin(d, Darbinieks)))
-        Periods("AlgaNeapliekMin", Darbinieks, #1/1/2025#, #6/30/2025#, 510)
-        Assert.Equal({510D, 0D}, {#6/30/2025#, #7/1/2025#}.Select(Function(d) AlguLikmes.IegūtNeapliekmin(d, Darbinieks)))
+        Assert.Equal({80D, 90D, 35D, 60D, 0D}, {#6/1/2008#, #3/1/2009#, #9/1/2009#, #6/1/2017#, #6/1/2025#}.Select(Function(d) AlguLikmes.IegūtNeapliekmin(d, Ieva)))
+        Periods("AlgaNeapliekMin", Ieva, #1/1/2025#, #6/30/2025#, 510)
+        Assert.Equal({510D, 0D}, {#6/30/2025#, #7/1/2025#}.Select(Function(d) AlguLikmes.IegūtNeapliekmin(d, Ieva)))
         Assert.Equal({70D, 80D, 230D, 250D}, {#6/1/2013#, #7/1/2013#, #6/1/2019#, #6/1/2025#}.Select(Function(d) AlguLikmes.IegūtNeapliekapg(d)))
-        Assert.False(AlguLikmes.IrIesniegtaAlgasNodGrāmatiņa(#6/1/2025#, Darbinieks))
-        Periods("AlgaGramatina", Darbinieks, #6/1/2025#, #12/31/2025#)
-        Assert.Equal({False, True}, {#5/31/2025#, #6/1/2025#}.Select(Function(d) AlguLikmes.IrIesniegtaAlgasNodGrāmatiņa(d, Darbinieks)))
+        Assert.False(AlguLikmes.IrIesniegtaAlgasNodGrāmatiņa(#6/1/2025#, Ieva))
+        Periods("AlgaGramatina", Ieva, #6/1/2025#, #12/31/2025#)
+        Assert.Equal({False, True}, {#5/31/2025#, #6/1/2025#}.Select(Function(d) AlguLikmes.IrIesniegtaAlgasNodGrāmatiņa(d, Ieva)))
 
         ' VSAOI: the general rates with no status period, then the rates of the status of each period.
         Dim Likmes = Function(d As Date) As Decimal()
-                         Dim l = AlguLikmes.IegūtVSAOIlikmes(d, Darbinieks)
+                         Dim l = AlguLikmes.IegūtVSAOIlikmes(d, Ieva)
                          Return {l.VSAOIDarbaDevējaAktuālāLikme, l.VSAOIDarbaŅēmējaAktuālāLikme}
                      End Function
         Assert.Equal({24.09D, 9D}, Likmes(#6/1/2010#))
         Assert.Equal({23.59D, 10.5D}, Likmes(#6/1/2016#))
         Assert.Equal({24.09D, 11D}, Likmes(#6/1/2019#))
         Assert.Equal({23.59D, 10.5D}, Likmes(#6/1/2025#))
-        Periods("AlgaVSAOIStatuss", Darbinieks, #1/1/2019#, #12/31/2019#, CInt(AlguLikmes.VSAOIpersona.Pensionārs))
-        Periods("AlgaVSAOIStatuss", Darbinieks, #1/1/2024#, #12/31/2024#, CInt(AlguLikmes.VSAOIpersona.Valdes_loceklis))
-        Periods("AlgaVSAOIStatuss", Darbinieks, #1/1/2025#, #12/31/2025#, CInt(AlguLikmes.VSAOIpersona.NeApdrosināts))
+        Periods("AlgaVSAOIStatuss", Ieva, #1/1/2019#, #12/31/2019#, CInt(AlguLikmes.VSAOIpersona.Pensionārs))
+        Periods("AlgaVSAOIStatuss", Ieva, #1/1/2024#, #12/31/2024#, CInt(AlguLikmes.VSAOIpersona.Valdes_loceklis))
+        Periods("AlgaVSAOIStatuss", Ieva, #1/1/2025#, #12/31/2025#, CInt(AlguLikmes.VSAOIpersona.NeApdrosināts))
         Assert.Equal({21.31D, 9.56D}, Likmes(#6/1/2019#))
         Assert.Equal({27.2D, 0D}, Likmes(#6/1/2024#))
         Assert.Equal({0D, 0D}, Likmes(#6/1/2025#))
         ' A board member has no rates before 2017: the error (its Err.Raise) is reported, no rate given.
-        Periods("AlgaVSAOIStatuss", Darbinieks, #1/1/2016#, #12/31/2016#, CInt(AlguLikmes.VSAOIpersona.Valdes_loceklis))
+        Periods("AlgaVSAOIStatuss", Ieva, #1/1/2016#, #12/31/2016#, CInt(AlguLikmes.VSAOIpersona.Valdes_loceklis))
         Using d As New Dialogi()
             Assert.Equal({0D, 0D}, Likmes(#6/1/2016#))
             Assert.Contains("Komandas vārds:Function IegūtVSAOIlikmi;", d.Teksti.First())

@@ -17,7 +17,7 @@ Public Class DarbaDevejaZinojumsTests
     End Sub
 
     ''' <summary>An employee (a client of Tips 3) with a monthly salary (10011, in cents) or an hourly rate (10012), of a VSAOI status for the year.</summary>
-    Private Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String, ByVal PersonasKods As String, ByVal Kods As String, ByVal Summa As String,
+    Private Overloads Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String, ByVal PersonasKods As String, ByVal Kods As String, ByVal Summa As String,
                                        ByVal Statuss As AlguLikmes.VSAOIpersona, ByVal Gads As Integer) As Integer
         Dim ID = AddKlients("Tests", -1, 3, 0, Uzvards, Vards, "LV", "", "", "", PersonasKods, "", "", "", "", "", "", "")
         AddKlientaNotikumsUniKlientsIDunTips("Tests", ID, New Date(Gads, 1, 1), Kods, Summa, New Date(Gads, 1, 1), 0, "", "", "", "")

@@ -9,10 +9,6 @@ Imports GrapeCity.ActiveReports.SectionReportModel
 Public Class DarbaTabelesTests
     Inherits GalvenaLogaTests
 
-    Private Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String) As Integer
-        Return AddKlients("Tests", -1, 3, 0, Uzvards, Vards, "LV", "", "", "", "", "", "", "", "", "", "", "")
-    End Function
-
     ''' <summary>Opens the list from the Algas menu.</summary>
     Private Shared Function Saraksts() As frmalgastabele
         Izvelne("Darba laika uzskaites tabeles")

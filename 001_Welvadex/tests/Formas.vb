@@ -62,6 +62,11 @@ Public MustInherit Class GalvenaLogaTests
         Formas.frmMain.mnuAlgas.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = Izvele).PerformClick()
     End Sub
 
+    ''' <summary>An employee: a client of Tips 3.</summary>
+    Protected Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String) As Integer
+        Return AddKlients("Tests", -1, 3, 0, Uzvards, Vards, "LV", "", "", "", "", "", "", "", "", "", "", "")
+    End Function
+
     ''' <summary>The grid's rows, each row's cell texts joined by "|".</summary>
     Protected Shared Function Rindas(ByVal Grid As iGrid) As String()
         Return Enumerable.Range(0, Grid.Rows.Count).Select(Function(r) String.Join("|", Enumerable.Range(0, Grid.Cols.Count).Select(Function(k) Grid.Cells(r, k).Text))).ToArray()

@@ -5,14 +5,19 @@ Imports GrapeCity.ActiveReports.Document.Section
 ''' and the asset reports (frmplgrupa, frmplsaraksts, frmplatskaites), each through its own handlers.
 ''' </summary>
 Public Class PamatlidzekliTests
+    Implements IDisposable
 
     Private Shared ReadOnly Formas As Global.Welvadex.My.MyProject.MyForms = Global.Welvadex.My.MyProject.Forms
 
     ''' <summary>A fresh database with the company's own client record (Tips 0), as the client screen makes it.</summary>
-    Private Shared Sub Uznemums()
+    Public Sub New()
         TestaDatubaze.Pieslegt()
         AddKlients("tests", -1, 0, 0, "SIA Paraugs", "", "LV", "LV-1010", "Rīga", "Iela 1", "40000000001", "", "", "", "", "", "", "")
         SetAtslega("Company", "SIA Paraugs")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AizvertFormas()
     End Sub
 
     Private Shared Function Skaitlis(SQL As String) As Decimal
@@ -85,7 +90,6 @@ Public Class PamatlidzekliTests
 
     <Fact>
     Public Sub GrupasUnKartitesIzveidoLaboUnDzes()
-        Uznemums()
         Dim Saraksts = GrupasUnKartites()
         Dim Grupas = Formas.frmplgrupa
         Assert.Equal({"10", "20"}, Enumerable.Range(0, Grupas.IGrid1.Rows.Count).Select(Function(i) CStr(Grupas.IGrid1.Cells(i, 1).Value)))
@@ -114,13 +118,10 @@ Public Class PamatlidzekliTests
         End Using
         Assert.Equal(2, Saraksts.IGrid1.Rows.Count)
         Assert.Equal(0, Skaitlis("SELECT COUNT(*) FROM PLdati WHERE PLsarakstsID = " & ID))
-        Saraksts.Close()
-        Grupas.Close()
     End Sub
 
     <Fact>
     Public Sub KartiAtverLaboUnSaglaba()
-        Uznemums()
         Dim Saraksts = GrupasUnKartites()
         Dim Karte = Atvert(Saraksts, 0)
         Assert.Equal("?", Karte.Text3.Text)
@@ -142,8 +143,6 @@ Public Class PamatlidzekliTests
         Karte.ToolStripButton1.PerformClick()
         Assert.Equal(1500D, Skaitlis("SELECT SUM(PLsumplus) FROM PLdati WHERE PLsarakstsID = " & ID))
         Assert.Equal(1, Karte.Rindas.Rows.Count)
-        Karte.Close()
-        Saraksts.Close()
     End Sub
 
     ''' <summary>
@@ -184,7 +183,6 @@ Public Class PamatlidzekliTests
 
     <Fact>
     Public Sub NolietojumsMenesimUnGadamUnDienasDzesana()
-        Uznemums()
         Dim Saraksts = TrisKartites()
         ' June 2024: 5 months of 001 (1200 x 20% : 12 = 20 a month), 3 of 002 (6000 x 10% : 12 = 50); 003 is written off.
         Assert.Contains(Nolietojums(True, True, #6/30/2024#), Function(t) t.Contains("pabeigts 2 pamatlīdzekļiem"))
@@ -201,13 +199,10 @@ Public Class PamatlidzekliTests
         Assert.Contains(Nolietojums(True, False, #6/30/2024#), Function(t) t.Contains("izpildīta 2 nolietojuma ierakstiem"))
         Assert.Empty(Summas(10))
         Assert.Equal(2, Summas(11).Count)
-        Formas.frmplnol.Close()
-        Saraksts.Close()
     End Sub
 
     <Fact>
     Public Sub NolietojumaNoteikumiMenesisGadsNorakstitieUnLikvidacijasVertiba()
-        Uznemums()
         Dim Saraksts = TrisKartites()
         AddPLdati(-1, Skaitlis("SELECT PLsarakstsID FROM PLsaraksts WHERE PLinvnr = '001'"), #1/15/2024#, 1000D, 0D, 5, "")
         ' Monthly: counted from the last code-10 entry; the same month again adds nothing.
@@ -228,13 +223,10 @@ Public Class PamatlidzekliTests
         Assert.Equal(600D + 540D, Summas(11)("002"))
         ' The written-off card gets none.
         Assert.False(Summas(10).ContainsKey("003") OrElse Summas(11).ContainsKey("003"))
-        Formas.frmplnol.Close()
-        Saraksts.Close()
     End Sub
 
     <Fact>
     Public Sub SlegtaPeriodaNolietojumsTiekAtteikts()
-        Uznemums()
         Dim Saraksts = TrisKartites()
         SetAtslega("Beigbilance", "2024/07/01")
         Dim Teksti = Nolietojums(True, True, #6/30/2024#)
@@ -253,13 +245,10 @@ Public Class PamatlidzekliTests
             Assert.Contains(d.Teksti, Function(t) t.Contains("Nav iespējams iegrāmatojums noblokētā laika periodā"))
         End Using
         Assert.Equal({1200D, 0D}, Karte.Rindas.Rows.Cast(Of DataRow).Select(Function(r) CDec(r("PLsumplus"))))
-        Karte.Close()
-        Saraksts.Close()
     End Sub
 
     <Fact>
     Public Sub GrupuUnKartisuSarakstuIzdrukas()
-        Uznemums()
         Dim Saraksts = TrisKartites()
         Nolietojums(True, True, #6/30/2024#)
         Formas.frmplnol.Close()
@@ -273,13 +262,10 @@ Public Class PamatlidzekliTests
         For Each t In {"10", "Ēkas", "1", "6000.00", "150.00", "5850.00", "20", "Iekārtas", "2", "1700.00", "100.00", "1600.00", "3", "7700.00", "250.00", "7450.00"}
             Assert.Contains(t, Teksti)
         Next
-        Grupas.Close()
-        Saraksts.Close()
     End Sub
 
     <Fact>
     Public Sub PamatlidzekluAtskaites()
-        Uznemums()
         Dim Saraksts = TrisKartites()
         Nolietojums(True, True, #6/30/2024#)
         Nolietojums(False, True, #12/31/2024#)
@@ -322,8 +308,6 @@ Public Class PamatlidzekliTests
         For Each t In {"001", "1200.00", "300.00", "900.00", "002", "6000.00", "600.00", "5400.00"}
             Assert.Contains(t, Teksti)
         Next
-        Forma.Close()
-        Saraksts.Close()
     End Sub
 
 End Class

@@ -11,7 +11,7 @@ Public Class VecasPvnDeklaracijasTests
 
     Private Const Iban As String = "LV80BANK0000435195001"
 
-    Private Shared Sub Uznemums()
+    Public Sub New()
         TestaDatubaze.Pieslegt()
         SetAtslega("PVN", "LV40003012345")
         SetAtslega("Company", "SIA Vecā")
@@ -87,7 +87,6 @@ Public Class VecasPvnDeklaracijasTests
 
     <Fact>
     Public Sub Deklaracija05DrukaIevaditasVertibasAbasVeidlapas()
-        Uznemums()
         Dim frm As frmpvn05 = Global.Welvadex.My.MyProject.Forms.frmpvn05
         Paradit(frm)
         Deklaracija(frm)
@@ -116,7 +115,6 @@ Public Class VecasPvnDeklaracijasTests
 
     <Fact>
     Public Sub Deklaracija06DrukaRindu411UnIeprieksejoParmaksu()
-        Uznemums()
         Dim frm As frmpvn06 = Global.Welvadex.My.MyProject.Forms.frmpvn06
         Paradit(frm)
         Deklaracija(frm)
@@ -165,7 +163,6 @@ Public Class VecasPvnDeklaracijasTests
     <InlineData("frmpvn37_1")>
     <InlineData("frmpvn2v01")>
     Public Sub PielikumsDrukaDivasIevaditasRindasUnKopsummu(ByVal Nosaukums As String)
-        Uznemums()
         Dim frm As PvnPielikumaForma = Pielikums(Nosaukums)
         Paradit(frm)
         frm.ComboBox1.Text = "2011"
@@ -203,7 +200,6 @@ Public Class VecasPvnDeklaracijasTests
 
     <Fact>
     Public Sub PielikumiAprekinaArPvnDeklaracijasKoduUnTuksaPeriodaDrukaTuksu()
-        Uznemums()
         Dim Partneris As Integer = AddKlients("VecasPvnDeklaracijasTests", -1, 1, 0, "Partner GmbH", "", "DE", "", "", "", "", "DE123456789", "", "", "", "", "", "")
         PvnDeklaracijuTests.Dokuments(New Date(2021, 3, 20), Partneris, "1", 132, 300D)
         PvnDeklaracijuTests.Dokuments(New Date(2021, 3, 25), Partneris, "1", 150, 400D, 240, 84D)
