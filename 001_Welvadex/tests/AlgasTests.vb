@@ -8,8 +8,6 @@ Imports VistaDB.Provider
 Public Class AlgasTests
     Inherits GalvenaLogaTests
 
-    Private Ozola, Berzins As Integer
-
     ''' <summary>An employee (a client of Tips 3) with the settings given as code/text pairs.</summary>
     Private Overloads Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String, ByVal PersonasKods As String, ByVal ParamArray Kodi() As String) As Integer
         Dim ID = AddKlients("Tests", -1, 3, 0, Uzvards, Vards, "LV", "LV-1001", "Rīga", "Brīvības iela 1", PersonasKods, "", "", "", "", "", "", "")
@@ -52,25 +50,21 @@ Public Class AlgasTests
     ''' minimum of 100.00 for 2025, hired on 3 February; Jānis Bērziņš on 8.50 an hour, with 38 hours
     ''' on February's timesheet.
     ''' </summary>
-    Private Sub Darbinieki()
+    Private Shared Sub Darbinieki()
         SetAtslega("Company", "SIA Algas")
-        Ozola = Darbinieks("Ozola", "Anna", "010180-12345", "10011", "150000", "10032", "1")
-        Berzins = Darbinieks("Bērziņš", "Jānis", "020290-23456", "10012", "85000")
+        Dim Ozola = Darbinieks("Ozola", "Anna", "010180-12345", "10011", "150000", "10032", "1")
+        Dim Berzins = Darbinieks("Bērziņš", "Jānis", "020290-23456", "10012", "85000")
         Periods("AlgaGramatina", Ozola, #1/1/2025#, #12/31/2025#)
         Periods("AlgaNeapliekMin", Ozola, #1/1/2025#, #12/31/2025#, 100)
         AddKlientaNotikums(-1, Ozola, #2/3/2025#, #2/3/2025#, "Pieņemta darbā", 0, "Rīkojums", "7", "11", "", "")
         Tabele(#2/15/2025#, Berzins, "", "", "8", "8", "8", "8", "6", "", "", "A")
     End Sub
 
-    ''' <summary>Opens the payroll screen from the Algas menu.</summary>
-    Private Shared Function Ekrans() As frmalguatskaites
-        Izvelne("Algu aprēķins")
-        Return Formas.frmalguatskaites
-    End Function
-
-    ''' <summary>Makes the pay list of February 2025 (paid on 10 March) on the screen and calculates it.</summary>
+    ''' <summary>The employees of Darbinieki, and the pay list of February 2025 (paid on 10 March) made on the screen and calculated.</summary>
     Private Shared Function Februaris() As frmalguatskaites
-        Dim frm = Ekrans()
+        Darbinieki()
+        Izvelne("Algu aprēķins")
+        Dim frm = Formas.frmalguatskaites
         frm.Text1.Text = "2025/02"
         frm.Text2.Text = "Februāris"
         frm.DateTimePicker3.Value = #2/1/2025#
@@ -91,7 +85,6 @@ Public Class AlgasTests
 
     <Fact>
     Public Sub SarakstsAprekinaBrutoVsaoiIinUnIzmaksu()
-        Darbinieki()
         Using d As New Dialogi()
             Dim frm = Februaris()
             Assert.Equal({"Bērziņš Jānis", "Ozola Anna"}, frm.IGrid4.Rows.Cast(Of iGRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
@@ -111,7 +104,6 @@ Public Class AlgasTests
 
     <Fact>
     Public Sub AstonasIzdrukasRadaSarakstaSummas()
-        Darbinieki()
         Using d As New Dialogi()
             Dim frm = Februaris()
             ' The pay list and the pay slips: each row and the list's totals.
@@ -159,7 +151,6 @@ Public Class AlgasTests
 
     <Fact>
     Public Sub NoslegtaPeriodaSarakstuAtsaka()
-        Darbinieki()
         Using d As New Dialogi()
             Dim frm = Februaris()
             SetAtslega("Beigbilance", "2025/03/01")

@@ -79,7 +79,7 @@ Public Class PvnDeklaracijuTests
     End Function
 
     <Fact>
-    Public Sub Deklaracija2018AprekinaMenesiUnCeturksniArPielikumiem()
+    Public Sub Deklaracija2018AprekinaArPielikumiemUnDrukaKatruLapu()
         Dokumenti(2021)
         Dim frm As VatInputForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatInputForm)
         frm.ComboBox1.Text = "2021"
@@ -101,6 +101,14 @@ Public Class PvnDeklaracijuTests
         Assert.Equal("123456789", frm.IGridPVN2.Cells(0, "PVNNr").Value)
         Assert.Equal(300D, CDec(frm.IGridPVN2.Cells(0, "Summa").Value))
 
+        ' Each tab prints.
+        Assert.Contains("1000.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
+        Assert.Contains("SIA Partneris ", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
+        Assert.Contains("Partner GmbH ", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
+        Assert.Contains("LV40003000001", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
+        Dim Pvn2 = Drukat(frm.TabControl1, frm.ToolStripButton2, 4)
+        Assert.Contains("123456789", Pvn2)
+        Assert.Contains("300.00", Pvn2)
         Aprekinat(frm.ComboBox2, 13, frm.ToolStripButton4)
         Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
         Assert.Equal(0D, Summa(frm.IGridPVN, "62", 4))
@@ -108,7 +116,7 @@ Public Class PvnDeklaracijuTests
     End Sub
 
     <Fact>
-    Public Sub Deklaracija2022AprekinaMenesiUnCeturksniArPielikumiem()
+    Public Sub Deklaracija2022AprekinaArPielikumiemUnDrukaKatruLapu()
         Dokumenti(2023)
         Dim frm As Frmpvn09 = Paradit(Global.Welvadex.My.MyProject.Forms.Frmpvn09)
         frm.ComboBox1.Text = "2023"
@@ -121,13 +129,19 @@ Public Class PvnDeklaracijuTests
         Assert.Equal(400D, CDec(frm.SummaryGrid.Cells(0, "4").Value))
         Assert.Equal(1000D, CDec(frm.PersonalGrid.Cells(0, "Summa").Value))
         Assert.Equal(300D, CDec(frm.IGridPVN2.Cells(0, "Summa").Value))
+        ' Each tab prints.
+        Assert.Contains("189.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
+        Assert.Contains("105.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
+        Assert.Contains("Partner GmbH ", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
+        Assert.Contains("210.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
+        Assert.Contains("DE", Drukat(frm.TabControl1, frm.ToolStripButton2, 4))
         Aprekinat(frm.ComboBox2, 13, frm.ToolStripButton4)
         Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
         Assert.Equal(42D, Summa(frm.IGridPVN, "80", 6))
     End Sub
 
     <Fact>
-    Public Sub Deklaracija2013AprekinaMenesiUnCeturksniArPielikumiem()
+    Public Sub Deklaracija2013AprekinaArPielikumiemUnDrukaKatruLapu()
         Dokumenti(2015)
         Dim frm As VatEntryForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatEntryForm)
         frm.ComboBox1.Text = "2015"
@@ -139,6 +153,15 @@ Public Class PvnDeklaracijuTests
         Assert.Equal(84D, CDec(frm.ServicesGrid.Cells(0, "5").Value))
         Assert.Equal(1000D, CDec(frm.PersonalLinesGrid.Cells(0, "Summa").Value))
         Assert.Equal("DE", frm.IGridPVN2.Cells(0, "ValstsKods").Value)
+        ' Each tab prints.
+        Assert.Contains("189.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
+        frm.TabControl1.SelectedIndex = 1
+        frm.Command2.PerformClick()
+        Ierakstit(frm.IGridPVN1I, 0, 0, "SIA Pārdevējs")
+        Assert.Contains("SIA Pārdevējs", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
+        Assert.Contains("84.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
+        Assert.Contains("SIA Partneris ", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
+        Assert.Contains("300.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 4))
         Aprekinat(frm.ComboBox2, 13, frm.ToolStripButton4)
         Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
         Assert.Equal(0, frm.ServicesGrid.Rows.Count)
@@ -206,50 +229,6 @@ Public Class PvnDeklaracijuTests
         Assert.DoesNotContain("SIA Partneris ", Teksti)
         Assert.Equal(2, Teksti.Where(Function(t) t = "50.50").Count)
         Assert.Equal(2, Teksti.Where(Function(t) t = "10.61").Count)
-    End Sub
-
-    <Fact>
-    Public Sub Deklaracija2018DrukaKatruLapu()
-        Dokumenti(2021)
-        Dim frm As VatInputForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatInputForm)
-        frm.ComboBox1.Text = "2021"
-        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-        Assert.Contains("1000.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
-        Assert.Contains("SIA Partneris ", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
-        Assert.Contains("Partner GmbH ", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
-        Assert.Contains("LV40003000001", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
-        Dim Pvn2 = Drukat(frm.TabControl1, frm.ToolStripButton2, 4)
-        Assert.Contains("123456789", Pvn2)
-        Assert.Contains("300.00", Pvn2)
-    End Sub
-
-    <Fact>
-    Public Sub Deklaracija2022DrukaKatruLapu()
-        Dokumenti(2023)
-        Dim frm As Frmpvn09 = Paradit(Global.Welvadex.My.MyProject.Forms.Frmpvn09)
-        frm.ComboBox1.Text = "2023"
-        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-        Assert.Contains("189.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
-        Assert.Contains("105.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
-        Assert.Contains("Partner GmbH ", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
-        Assert.Contains("210.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
-        Assert.Contains("DE", Drukat(frm.TabControl1, frm.ToolStripButton2, 4))
-    End Sub
-
-    <Fact>
-    Public Sub Deklaracija2013DrukaKatruLapu()
-        Dokumenti(2015)
-        Dim frm As VatEntryForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatEntryForm)
-        frm.ComboBox1.Text = "2015"
-        Aprekinat(frm.ComboBox2, 2, frm.ToolStripButton4)
-        Assert.Contains("189.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 0))
-        frm.TabControl1.SelectedIndex = 1
-        frm.Command2.PerformClick()
-        Ierakstit(frm.IGridPVN1I, 0, 0, "SIA Pārdevējs")
-        Assert.Contains("SIA Pārdevējs", Drukat(frm.TabControl1, frm.ToolStripButton2, 1))
-        Assert.Contains("84.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 2))
-        Assert.Contains("SIA Partneris ", Drukat(frm.TabControl1, frm.ToolStripButton2, 3))
-        Assert.Contains("300.00", Drukat(frm.TabControl1, frm.ToolStripButton2, 4))
     End Sub
 
     ''' <summary>

@@ -9,7 +9,7 @@ Public Class ZurnaluTests
     Implements IDisposable
 
     Private ReadOnly Formas As Welvadex.My.MyProject.MyForms = Welvadex.My.MyProject.Forms
-    Private ReadOnly Koks, Egle, Izdevumi, Rekins As Integer
+    Private ReadOnly Izdevumi, Rekins As Integer
 
     ''' <summary>
     ''' Two clients; in 2023 a receipt; in January 2024 a receipt of 100 and a payment of 30 of SIA Koks;
@@ -20,8 +20,8 @@ Public Class ZurnaluTests
     Public Sub New()
         TestaDatubaze.Jauna()
         SetAtslega("Company", "Mana firma")
-        Koks = AddKlients("Tests", 0, 1, 0, "SIA Koks", "", "LV", "LV-1010", "Rīga", "Brīvības iela 1", "40003000001", "", "", "", "", "", "", "")
-        Egle = AddKlients("Tests", 0, 1, 0, "SIA Egle", "", "LV", "LV-1010", "Rīga", "Meža iela 2", "40003000002", "", "", "", "", "", "", "")
+        Dim Koks = AddKlients("Tests", 0, 1, 0, "SIA Koks", "", "LV", "LV-1010", "Rīga", "Brīvības iela 1", "40003000001", "", "", "", "", "", "", "")
+        Dim Egle = AddKlients("Tests", 0, 1, 0, "SIA Egle", "", "LV", "LV-1010", "Rīga", "Meža iela 2", "40003000002", "", "", "", "", "", "", "")
         Orderis(IenemumuOrderis, #12/30/2023#, Koks, "Iepriekšējais gads", 13, 0, 5D)
         Orderis(IenemumuOrderis, #1/15/2024#, Koks, "Avanss", 14, 0, 100D)
         Orderis(IzdevumuOrderis, #1/20/2024#, Koks, "Atmaksa", 20, 0, 30D)
