@@ -1,5 +1,4 @@
 Imports TenTec.Windows.iGridLib
-Imports VistaDB.Provider
 
 ''' <summary>
 ''' Issue 13: the payroll screen (frmalguatskaites, opened from frmMain's Algas menu), its calculation
@@ -18,13 +17,7 @@ Public Class AlgasTests
     End Function
 
     Private Shared Sub Izpildit(ByVal Sql As String, ByVal ParamArray Vertibas() As Object)
-        Using cnn As New VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite), cmd As New VistaDBCommand(Sql, cnn)
-            For i = 0 To Vertibas.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, Vertibas(i))
-            Next
-            cnn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
+        Zalktis_DAL.DAL.CRUD("Tests", Sql, Enumerable.Range(0, Vertibas.Length).Select(Function(i) "@p" & i).ToArray(), Vertibas)
     End Sub
 
     ''' <summary>A period of the employee in AlgaGramatina, AlgaNeapliekMin (with a sum) or AlgaVSAOIStatuss (with a status).</summary>

@@ -46,24 +46,14 @@ Public Class Datubaze
             DBupdate()
             Assert.True(DBkontrole(Fails))
             Assert.Empty(Dialogs.Teksti)
-            Using cnn As New VistaDB.Provider.VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite)
-                cnn.Open()
-                Using cmd As New VistaDB.Provider.VistaDBCommand("DROP INDEX idx_HronoGram_HronoID", cnn)
-                    cmd.ExecuteNonQuery()
-                End Using
-            End Using
+            SQLizpilde("DROP INDEX idx_HronoGram_HronoID", "Datubaze")
             Assert.False(DBkontrole(Fails))
             Dim Zinojums As String = Dialogs.Teksti.First
             Assert.Contains("idx_HronoGram_HronoID", Zinojums)
             Assert.DoesNotContain("idx_Hrono_DokKlientsID", Zinojums)
             Assert.DoesNotContain("Tabula", Zinojums)
             ' A changed table is reported, and the probes after it still run.
-            Using cnn As New VistaDB.Provider.VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite)
-                cnn.Open()
-                Using cmd As New VistaDB.Provider.VistaDBCommand("sp_rename 'Klients.Dokuments', 'Dok', 'COLUMN'", cnn)
-                    cmd.ExecuteNonQuery()
-                End Using
-            End Using
+            SQLizpilde("sp_rename 'Klients.Dokuments', 'Dok', 'COLUMN'", "Datubaze")
             Dim Ieprieks As Integer = Dialogs.Teksti.Count
             Assert.False(DBkontrole(Fails))
             Zinojums = String.Join(vbLf, Dialogs.Teksti.Skip(Ieprieks))

@@ -184,10 +184,8 @@ Public Class DokumentuTests
         Assert.Equal(191.18D, Rekins.IGrid2.Cells(2, 1).Value)
         Rekins.Command4.PerformClick()
         Dim Izdrukats As String = Izdruka()
-        For Each Teksts In {"Rēķins Nr.", "AB 1", "SIA Koks", "Galds", "Krēsls", "Piegāde", "158.00", "33.18", "191.18", "Izsniegšanas vieta: Rīga", "10 dienu laikā",
-                            "Viens simts deviņdesmit viens euro 18 centi", "Paldies!", "Izsniedza", "Saņēma"}
-            Assert.Contains(Teksts, Izdrukats)
-        Next
+        Assert.All({"Rēķins Nr.", "AB 1", "SIA Koks", "Galds", "Krēsls", "Piegāde", "158.00", "33.18", "191.18", "Izsniegšanas vieta: Rīga", "10 dienu laikā",
+                    "Viens simts deviņdesmit viens euro 18 centi", "Paldies!", "Izsniedza", "Saņēma"}, Sub(Teksts) Assert.Contains(Teksts, Izdrukats))
         Assert.DoesNotContain("Saņemšanas vieta", Izdrukats)
     End Sub
 

@@ -254,14 +254,10 @@ Public Class PamatlidzekliTests
         Formas.frmplnol.Close()
         Dim Teksti = Atskaite(Sub() Saraksts.ToolStripButton4.PerformClick())
         Assert.Contains("SIA Paraugs", Teksti)
-        For Each t In {"001", "Dators", "20", "1200.00", "100.00", "1100.00", "002", "Noliktava", "6000.00", "150.00", "5850.00", "003", "500.00", "7700.00", "250.00", "7450.00"}
-            Assert.Contains(t, Teksti)
-        Next
+        Assert.All({"001", "Dators", "20", "1200.00", "100.00", "1100.00", "002", "Noliktava", "6000.00", "150.00", "5850.00", "003", "500.00", "7700.00", "250.00", "7450.00"}, Sub(t) Assert.Contains(t, Teksti))
         Dim Grupas = Formas.frmplgrupa
         Teksti = Atskaite(Sub() Grupas.ToolStripButton5.PerformClick())
-        For Each t In {"10", "Ēkas", "1", "6000.00", "150.00", "5850.00", "20", "Iekārtas", "2", "1700.00", "100.00", "1600.00", "3", "7700.00", "250.00", "7450.00"}
-            Assert.Contains(t, Teksti)
-        Next
+        Assert.All({"10", "Ēkas", "1", "6000.00", "150.00", "5850.00", "20", "Iekārtas", "2", "1700.00", "100.00", "1600.00", "3", "7700.00", "250.00", "7450.00"}, Sub(t) Assert.Contains(t, Teksti))
     End Sub
 
     <Fact>
@@ -278,9 +274,7 @@ Public Class PamatlidzekliTests
         ' arpl1: each card at the period end; Check1 (checked at first) leaves the written-off one out.
         Dim Teksti = Atskaite(Sub() Forma.Command1.PerformClick())
         Assert.Contains("Pamalīdzekļu saraksts (stāvoklis uz 31.12.2024)", Teksti)
-        For Each t In {"001", "1200.00", "100.00", "1100.00", "300.00", "900.00", "002", "6000.00", "150.00", "5850.00", "600.00", "5400.00", "7200.00", "6950.00", "6300.00"}
-            Assert.Contains(t, Teksti)
-        Next
+        Assert.All({"001", "1200.00", "100.00", "1100.00", "300.00", "900.00", "002", "6000.00", "150.00", "5850.00", "600.00", "5400.00", "7200.00", "6950.00", "6300.00"}, Sub(t) Assert.Contains(t, Teksti))
         Assert.DoesNotContain("003", Teksti)
         Forma.Check1.Checked = False
         Teksti = Atskaite(Sub() Forma.Command1.PerformClick())
@@ -293,21 +287,15 @@ Public Class PamatlidzekliTests
         For Each Poga In {Forma.Command2, Forma.Command3}
             Teksti = Atskaite(Sub() GetType(frmplatskaites).GetMethod(Poga.Name & "_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forma, {Poga, EventArgs.Empty}))
             Assert.Contains(If(Poga Is Forma.Command2, "Pamatlīdzekļu uzskaites kartīte", "Pamatlīdzekļa analītiskās uzskaites un nolietojuma aprēķina karte"), Teksti)
-            For Each t In {"15.01.2024", "30.06.2024", "31.12.2024", "1200.00", "100.00", "1100.00", "300.00", "900.00", "001", "Dators", "K001", "SIA Paraugs"}
-                Assert.Contains(t, Teksti)
-            Next
+            Assert.All({"15.01.2024", "30.06.2024", "31.12.2024", "1200.00", "100.00", "1100.00", "300.00", "900.00", "001", "Dators", "K001", "SIA Paraugs"}, Sub(t) Assert.Contains(t, Teksti))
         Next
 
         ' arpl4 and arpl5: the period's turnover, financial and tax.
         Forma.Combo4.SelectedIndex = 0
         Teksti = Atskaite(Sub() Forma.Command4.PerformClick())
-        For Each t In {"001", "1200.00", "100.00", "1100.00", "002", "6000.00", "150.00", "5850.00"}
-            Assert.Contains(t, Teksti)
-        Next
+        Assert.All({"001", "1200.00", "100.00", "1100.00", "002", "6000.00", "150.00", "5850.00"}, Sub(t) Assert.Contains(t, Teksti))
         Teksti = Atskaite(Sub() Forma.Command5.PerformClick())
-        For Each t In {"001", "1200.00", "300.00", "900.00", "002", "6000.00", "600.00", "5400.00"}
-            Assert.Contains(t, Teksti)
-        Next
+        Assert.All({"001", "1200.00", "300.00", "900.00", "002", "6000.00", "600.00", "5400.00"}, Sub(t) Assert.Contains(t, Teksti))
     End Sub
 
 End Class

@@ -101,11 +101,9 @@ Public Class ZurnaluTests
                      frm.IGrid1.Rows.Cast(Of iGRow).Select(Function(r) String.Join(" ", r.Cells("1").Text, r.Cells("5").Value, r.Cells("6").Value, r.Cells("SummaValutaa").Text, r.Cells("3").Text)))
         Assert.Equal("369.18", frm.Kopsumma.Text)
         Dim Lapas = Drukat(frm.Command2)
-        For Each Teksts In {"Hronoloģiskais žurnāls", "Atlase: laika periodā no 01.02.2024 līdz 31.03.2024; klients: <visi>; dokumenti: <visi>", "Mana firma", "01.02.2024",
-                            "Kases ieņēmumu orderis", "Ieņēmumi no citiem saimnieciskās darbības veidiem", "Izdevumi, kas saistīti ar citiem saimnieciskās darbības veidiem (ierobežotā apmērā)",
-                            "52 PVN ar standartlikmi apliekamiem darījumiem", "AB1", "Par precēm", "31.50", "SIA Egle", "369.18"}
-            Assert.Contains(Teksts, Lapas)
-        Next
+        Assert.All({"Hronoloģiskais žurnāls", "Atlase: laika periodā no 01.02.2024 līdz 31.03.2024; klients: <visi>; dokumenti: <visi>", "Mana firma", "01.02.2024",
+                    "Kases ieņēmumu orderis", "Ieņēmumi no citiem saimnieciskās darbības veidiem", "Izdevumi, kas saistīti ar citiem saimnieciskās darbības veidiem (ierobežotā apmērā)",
+                    "52 PVN ar standartlikmi apliekamiem darījumiem", "AB1", "Par precēm", "31.50", "SIA Egle", "369.18"}, Sub(Teksts) Assert.Contains(Teksts, Lapas))
 
         For Each Atlase In {"SIA Egle|0||05.02.2024 20.03.2024 20.03.2024|16.68", "<visi>|2||03.02.2024 03.02.2024|50.00", "<visi>|0|precēm|01.02.2024 01.02.2024|121.00"}
             Dim v = Atlase.Split("|"c)
@@ -154,9 +152,7 @@ Public Class ZurnaluTests
         Assert.Equal("75.00", frm.TextBox1.Text)
         Assert.Equal("146.00", frm.TextBox2.Text)
         Dim Lapas = Drukat(frm.Command2)
-        For Each Teksts In {"Norēķinu žurnāls", "Atlase: laika periodā no 01.02.2024 līdz 29.02.2024; norēķinu konts: SIA Koks", "Par precēm", "121.00", "50.00", "75.00", "146.00"}
-            Assert.Contains(Teksts, Lapas)
-        Next
+        Assert.All({"Norēķinu žurnāls", "Atlase: laika periodā no 01.02.2024 līdz 29.02.2024; norēķinu konts: SIA Koks", "Par precēm", "121.00", "50.00", "75.00", "146.00"}, Sub(Teksts) Assert.Contains(Teksts, Lapas))
     End Sub
 
     <Fact>
@@ -174,9 +170,7 @@ Public Class ZurnaluTests
         Dim Lapas = Drukat(frm.Command2)
         Assert.Contains("1.pielikums" & Environment.NewLine & "MK 2007.gada 20.marta ", String.Join(vbLf, Lapas))
         ' Columns 19 to 21¹ are printed as the grid's text, the others in the report's format.
-        For Each Teksts In {"221.00", "7.00", "228.00", "70", "10", "80.00"}
-            Assert.Contains(Teksts, Lapas)
-        Next
+        Assert.All({"221.00", "7.00", "228.00", "70", "10", "80.00"}, Sub(Teksts) Assert.Contains(Teksts, Lapas))
     End Sub
 
     <Fact>
@@ -190,13 +184,9 @@ Public Class ZurnaluTests
                      frm.IGrid1.Rows.Cast(Of iGRow).Select(Function(r) String.Join(" ", Enumerable.Range(4, 6).Select(Function(k) r.Cells(k).Text))))
         Assert.Equal("191.18", frm.Kopsumma.Text)
         Dim Lapas = Drukat(frm.Command2)
-        For Each Teksts In {"Rēķinu saraksts", "Atlase: KLIENTS:<visi>; Laika periodā no 01.03.2024. līdz 31.03.2024.", "15.03.2024", "181.50", "158.00", "33.18", "191.18", "2"}
-            Assert.Contains(Teksts, Lapas)
-        Next
+        Assert.All({"Rēķinu saraksts", "Atlase: KLIENTS:<visi>; Laika periodā no 01.03.2024. līdz 31.03.2024.", "15.03.2024", "181.50", "158.00", "33.18", "191.18", "2"}, Sub(Teksts) Assert.Contains(Teksts, Lapas))
         Lapas = Drukat(frm.Command3)
-        For Each Teksts In {"Rēķinu statistika", "Galds", "Krēsls", "Piegāde", "12.50", "50.00", "16.00", "191.18", "4"}
-            Assert.Contains(Teksts, Lapas)
-        Next
+        Assert.All({"Rēķinu statistika", "Galds", "Krēsls", "Piegāde", "12.50", "50.00", "16.00", "191.18", "4"}, Sub(Teksts) Assert.Contains(Teksts, Lapas))
 
         frm.ComboBox1.SelectedIndex = frm.ComboBox1.FindStringExact("SIA Egle")
         frm.Command1.PerformClick()
