@@ -25,7 +25,7 @@ Public Class LietotajiTests
 
     <Fact>
     Public Sub AdministratorsPievienoUnLaboLietotajus()
-        Dim AdminID As Integer = TestaDatubaze.Pieslegt()
+        TestaDatubaze.Pieslegt()
         Assert.Empty(Pievienot("janis@example.com", "Jānis", "Bērziņš", 2, "labaparole"))
         Assert.Empty(Pievienot("liga@example.com", "Līga", "Kalniņa", 1, "citaparole"))
         Using Saraksts As New frmDBUsers

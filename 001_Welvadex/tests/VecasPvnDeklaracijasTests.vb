@@ -87,8 +87,7 @@ Public Class VecasPvnDeklaracijasTests
 
     <Fact>
     Public Sub Deklaracija05DrukaIevaditasVertibasAbasVeidlapas()
-        Dim frm As frmpvn05 = Global.Welvadex.My.MyProject.Forms.frmpvn05
-        Paradit(frm)
+        Dim frm As frmpvn05 = Paradit(Global.Welvadex.My.MyProject.Forms.frmpvn05)
         Deklaracija(frm)
         frm.IGrid1.Cells(0, 2).Value = 1500D
         frm.IGrid1.Cells(14, 6).Value = 220D
@@ -115,8 +114,7 @@ Public Class VecasPvnDeklaracijasTests
 
     <Fact>
     Public Sub Deklaracija06DrukaRindu411UnIeprieksejoParmaksu()
-        Dim frm As frmpvn06 = Global.Welvadex.My.MyProject.Forms.frmpvn06
-        Paradit(frm)
+        Dim frm As frmpvn06 = Paradit(Global.Welvadex.My.MyProject.Forms.frmpvn06)
         Deklaracija(frm)
         frm.IGrid1.Cells(0, 2).Value = 1500D
         frm.IGrid1.Cells(2, 2).Value = 300D
@@ -163,8 +161,7 @@ Public Class VecasPvnDeklaracijasTests
     <InlineData("frmpvn37_1")>
     <InlineData("frmpvn2v01")>
     Public Sub PielikumsDrukaDivasIevaditasRindasUnKopsummu(ByVal Nosaukums As String)
-        Dim frm As PvnPielikumaForma = Pielikums(Nosaukums)
-        Paradit(frm)
+        Dim frm As PvnPielikumaForma = Paradit(Pielikums(Nosaukums))
         frm.ComboBox1.Text = "2011"
         frm.ComboBox2.SelectedIndex = 4
         Dim Rindas As New List(Of String())
