@@ -1,34 +1,14 @@
 Imports TenTec.Windows.iGridLib
-Imports VistaDB.Provider
 
 ''' <summary>
 ''' Issue 13: the payroll screen (frmalguatskaites, opened from frmMain's Algas menu), its calculation
 ''' from the employees' settings, their timesheets and AlguLikmes, and the eight payroll prints.
 ''' </summary>
 Public Class AlgasTests
-    Implements IDisposable
-
-    Private Shared ReadOnly Formas As Global.Welvadex.My.MyProject.MyForms = Global.Welvadex.My.MyProject.Forms
-    Private Ozola, Berzins As Integer
-
-    ''' <summary>The screens open in frmMain, which shows its MDI children only while it is shown; its first showing logs in.</summary>
-    Public Sub New()
-        TestaDatubaze.Pieslegt()
-        Using d As New Dialogi("OK", TestaDatubaze.AdminEpasts, TestaDatubaze.AdminParole)
-            Formas.frmMain.Show()
-        End Using
-    End Sub
-
-    ''' <summary>Closes the screen and the previews, so that the next test gets new ones, and hides frmMain again.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Formas.frmMain).ToList()
-            frm.Close()
-        Next
-        Formas.frmMain.Hide()
-    End Sub
+    Inherits GalvenaLogaTests
 
     ''' <summary>An employee (a client of Tips 3) with the settings given as code/text pairs.</summary>
-    Private Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String, ByVal PersonasKods As String, ByVal ParamArray Kodi() As String) As Integer
+    Private Overloads Shared Function Darbinieks(ByVal Uzvards As String, ByVal Vards As String, ByVal PersonasKods As String, ByVal ParamArray Kodi() As String) As Integer
         Dim ID = AddKlients("Tests", -1, 3, 0, Uzvards, Vards, "LV", "LV-1001", "Rīga", "Brīvības iela 1", PersonasKods, "", "", "", "", "", "", "")
         For i = 0 To Kodi.Length - 1 Step 2
             AddKlientaNotikumsUniKlientsIDunTips("Tests", ID, #1/1/2025#, Kodi(i), Kodi(i + 1), #1/1/2025#, 0, "", "", "", "")
@@ -37,13 +17,7 @@ Public Class AlgasTests
     End Function
 
     Private Shared Sub Izpildit(ByVal Sql As String, ByVal ParamArray Vertibas() As Object)
-        Using cnn As New VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite), cmd As New VistaDBCommand(Sql, cnn)
-            For i = 0 To Vertibas.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, Vertibas(i))
-            Next
-            cnn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
+        Zalktis_DAL.DAL.CRUD("Tests", Sql, Enumerable.Range(0, Vertibas.Length).Select(Function(i) "@p" & i).ToArray(), Vertibas)
     End Sub
 
     ''' <summary>A period of the employee in AlgaGramatina, AlgaNeapliekMin (with a sum) or AlgaVSAOIStatuss (with a status).</summary>
@@ -69,25 +43,21 @@ Public Class AlgasTests
     ''' minimum of 100.00 for 2025, hired on 3 February; Jānis Bērziņš on 8.50 an hour, with 38 hours
     ''' on February's timesheet.
     ''' </summary>
-    Private Sub Darbinieki()
+    Private Shared Sub Darbinieki()
         SetAtslega("Company", "SIA Algas")
-        Ozola = Darbinieks("Ozola", "Anna", "010180-12345", "10011", "150000", "10032", "1")
-        Berzins = Darbinieks("Bērziņš", "Jānis", "020290-23456", "10012", "85000")
+        Dim Ozola = Darbinieks("Ozola", "Anna", "010180-12345", "10011", "150000", "10032", "1")
+        Dim Berzins = Darbinieks("Bērziņš", "Jānis", "020290-23456", "10012", "85000")
         Periods("AlgaGramatina", Ozola, #1/1/2025#, #12/31/2025#)
         Periods("AlgaNeapliekMin", Ozola, #1/1/2025#, #12/31/2025#, 100)
         AddKlientaNotikums(-1, Ozola, #2/3/2025#, #2/3/2025#, "Pieņemta darbā", 0, "Rīkojums", "7", "11", "", "")
         Tabele(#2/15/2025#, Berzins, "", "", "8", "8", "8", "8", "6", "", "", "A")
     End Sub
 
-    ''' <summary>Opens the payroll screen from the Algas menu.</summary>
-    Private Shared Function Ekrans() As frmalguatskaites
-        Formas.frmMain.mnuAlgas.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Algu aprēķins").PerformClick()
-        Return Formas.frmalguatskaites
-    End Function
-
-    ''' <summary>Makes the pay list of February 2025 (paid on 10 March) on the screen and calculates it.</summary>
+    ''' <summary>The employees of Darbinieki, and the pay list of February 2025 (paid on 10 March) made on the screen and calculated.</summary>
     Private Shared Function Februaris() As frmalguatskaites
-        Dim frm = Ekrans()
+        Darbinieki()
+        Izvelne("Algu aprēķins")
+        Dim frm = Formas.frmalguatskaites
         frm.Text1.Text = "2025/02"
         frm.Text2.Text = "Februāris"
         frm.DateTimePicker3.Value = #2/1/2025#
@@ -95,10 +65,6 @@ Public Class AlgasTests
         frm.Command1.PerformClick()
         frm.Command2.PerformClick()
         Return frm
-    End Function
-
-    Private Shared Function Rindas(ByVal Grid As iGrid) As String()
-        Return Enumerable.Range(0, Grid.Rows.Count).Select(Function(r) String.Join("|", Enumerable.Range(0, Grid.Cols.Count).Select(Function(k) Grid.Cells(r, k).Text))).ToArray()
     End Function
 
     ''' <summary>The page texts of the print that a button shows in the preview (an MDI child of frmMain).</summary>
@@ -112,7 +78,6 @@ Public Class AlgasTests
 
     <Fact>
     Public Sub SarakstsAprekinaBrutoVsaoiIinUnIzmaksu()
-        Darbinieki()
         Using d As New Dialogi()
             Dim frm = Februaris()
             Assert.Equal({"Bērziņš Jānis", "Ozola Anna"}, frm.IGrid4.Rows.Cast(Of iGRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
@@ -132,7 +97,6 @@ Public Class AlgasTests
 
     <Fact>
     Public Sub AstonasIzdrukasRadaSarakstaSummas()
-        Darbinieki()
         Using d As New Dialogi()
             Dim frm = Februaris()
             ' The pay list and the pay slips: each row and the list's totals.
@@ -180,7 +144,6 @@ Public Class AlgasTests
 
     <Fact>
     Public Sub NoslegtaPeriodaSarakstuAtsaka()
-        Darbinieki()
         Using d As New Dialogi()
             Dim frm = Februaris()
             SetAtslega("Beigbilance", "2025/03/01")
@@ -205,33 +168,33 @@ Public Class AlgasTests
 
     <Fact>
     Public Sub AlguLikmesPecGadaUnStatusa()
-        Dim Darbinieks = AddKlients("Tests", -1, 3, 0, "Kalniņa", "Ieva", "LV", "", "", "", "", "", "", "", "", "", "", "")
+        Dim Ieva = Darbinieks("Kalniņa", "Ieva")
         Assert.Equal({25D, 23D, 26D, 24D, 23D, 0D, 25.5D}, {#6/1/2008#, #6/1/2009#, #6/1/2010#, #6/1/2014#, #6/1/2018#, #6/1/2023#, #6/1/2025#}.Select(Function(d) AlguLikmes.IegūtIINlikmi(d)))
-        Assert.Equal({80D, 90D, 35D, 60D, 0D}, {#6/1/2008#, #3/1/2009#, #9/1/2009#, #6/1/2017#, #6/1/2025#}.Select(Function(d) AlguLikmes.IegūtNeapliekmin(d, Darbinieks)))
-        Periods("AlgaNeapliekMin", Darbinieks, #1/1/2025#, #6/30/2025#, 510)
-        Assert.Equal({510D, 0D}, {#6/30/2025#, #7/1/2025#}.Select(Function(d) AlguLikmes.IegūtNeapliekmin(d, Darbinieks)))
+        Assert.Equal({80D, 90D, 35D, 60D, 0D}, {#6/1/2008#, #3/1/2009#, #9/1/2009#, #6/1/2017#, #6/1/2025#}.Select(Function(d) AlguLikmes.IegūtNeapliekmin(d, Ieva)))
+        Periods("AlgaNeapliekMin", Ieva, #1/1/2025#, #6/30/2025#, 510)
+        Assert.Equal({510D, 0D}, {#6/30/2025#, #7/1/2025#}.Select(Function(d) AlguLikmes.IegūtNeapliekmin(d, Ieva)))
         Assert.Equal({70D, 80D, 230D, 250D}, {#6/1/2013#, #7/1/2013#, #6/1/2019#, #6/1/2025#}.Select(Function(d) AlguLikmes.IegūtNeapliekapg(d)))
-        Assert.False(AlguLikmes.IrIesniegtaAlgasNodGrāmatiņa(#6/1/2025#, Darbinieks))
-        Periods("AlgaGramatina", Darbinieks, #6/1/2025#, #12/31/2025#)
-        Assert.Equal({False, True}, {#5/31/2025#, #6/1/2025#}.Select(Function(d) AlguLikmes.IrIesniegtaAlgasNodGrāmatiņa(d, Darbinieks)))
+        Assert.False(AlguLikmes.IrIesniegtaAlgasNodGrāmatiņa(#6/1/2025#, Ieva))
+        Periods("AlgaGramatina", Ieva, #6/1/2025#, #12/31/2025#)
+        Assert.Equal({False, True}, {#5/31/2025#, #6/1/2025#}.Select(Function(d) AlguLikmes.IrIesniegtaAlgasNodGrāmatiņa(d, Ieva)))
 
         ' VSAOI: the general rates with no status period, then the rates of the status of each period.
         Dim Likmes = Function(d As Date) As Decimal()
-                         Dim l = AlguLikmes.IegūtVSAOIlikmes(d, Darbinieks)
+                         Dim l = AlguLikmes.IegūtVSAOIlikmes(d, Ieva)
                          Return {l.VSAOIDarbaDevējaAktuālāLikme, l.VSAOIDarbaŅēmējaAktuālāLikme}
                      End Function
         Assert.Equal({24.09D, 9D}, Likmes(#6/1/2010#))
         Assert.Equal({23.59D, 10.5D}, Likmes(#6/1/2016#))
         Assert.Equal({24.09D, 11D}, Likmes(#6/1/2019#))
         Assert.Equal({23.59D, 10.5D}, Likmes(#6/1/2025#))
-        Periods("AlgaVSAOIStatuss", Darbinieks, #1/1/2019#, #12/31/2019#, CInt(AlguLikmes.VSAOIpersona.Pensionārs))
-        Periods("AlgaVSAOIStatuss", Darbinieks, #1/1/2024#, #12/31/2024#, CInt(AlguLikmes.VSAOIpersona.Valdes_loceklis))
-        Periods("AlgaVSAOIStatuss", Darbinieks, #1/1/2025#, #12/31/2025#, CInt(AlguLikmes.VSAOIpersona.NeApdrosināts))
+        Periods("AlgaVSAOIStatuss", Ieva, #1/1/2019#, #12/31/2019#, CInt(AlguLikmes.VSAOIpersona.Pensionārs))
+        Periods("AlgaVSAOIStatuss", Ieva, #1/1/2024#, #12/31/2024#, CInt(AlguLikmes.VSAOIpersona.Valdes_loceklis))
+        Periods("AlgaVSAOIStatuss", Ieva, #1/1/2025#, #12/31/2025#, CInt(AlguLikmes.VSAOIpersona.NeApdrosināts))
         Assert.Equal({21.31D, 9.56D}, Likmes(#6/1/2019#))
         Assert.Equal({27.2D, 0D}, Likmes(#6/1/2024#))
         Assert.Equal({0D, 0D}, Likmes(#6/1/2025#))
         ' A board member has no rates before 2017: the error (its Err.Raise) is reported, no rate given.
-        Periods("AlgaVSAOIStatuss", Darbinieks, #1/1/2016#, #12/31/2016#, CInt(AlguLikmes.VSAOIpersona.Valdes_loceklis))
+        Periods("AlgaVSAOIStatuss", Ieva, #1/1/2016#, #12/31/2016#, CInt(AlguLikmes.VSAOIpersona.Valdes_loceklis))
         Using d As New Dialogi()
             Assert.Equal({0D, 0D}, Likmes(#6/1/2016#))
             Assert.Contains("Komandas vārds:Function IegūtVSAOIlikmi;", d.Teksti.First())
