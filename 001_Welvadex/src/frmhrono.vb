@@ -39,12 +39,8 @@ Public Class frmhrono
                  {Command1, Command2, Command3, Command4}, IGrid1)
     End Sub
 
-    Private Sub frmhrono_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Combo1_DropDown(Combo1, EventArgs.Empty)
-    End Sub
-
     ''' <summary>The clients, after "&lt;visi&gt;" (no ItemData: every client).</summary>
-    Private Sub Combo1_DropDown(sender As Object, e As EventArgs) Handles Combo1.DropDown
+    Private Sub Combo1_DropDown(sender As Object, e As EventArgs) Handles MyBase.Load, Combo1.DropDown
         Dim Teksts As String = Combo1.Text
         PilditKlientus(Combo1)
         Combo1.Items.Insert(0, "<visi>")

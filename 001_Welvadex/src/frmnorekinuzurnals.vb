@@ -25,11 +25,7 @@ Public Class frmnorekinuzurnals
                  {Command1, Command2}, IGrid1)
     End Sub
 
-    Private Sub frmnorekinuzurnals_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        PilditKlientus(ComboBox1)
-    End Sub
-
-    Private Sub ComboBox1_DropDown(sender As Object, e As EventArgs) Handles ComboBox1.DropDown
+    Private Sub ComboBox1_DropDown(sender As Object, e As EventArgs) Handles MyBase.Load, ComboBox1.DropDown
         PilditKlientus(ComboBox1)
     End Sub
 

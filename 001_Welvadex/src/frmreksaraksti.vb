@@ -27,12 +27,8 @@ Public Class frmreksaraksti
         Izkartot(Me, {"No:", DateTimePicker1, "Līdz:", DateTimePicker2, "Klients:", ComboBox1, "Kopā:", Kopsumma}, {Command1, Command2, Command3}, IGrid1)
     End Sub
 
-    Private Sub frmreksaraksti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ComboBox1_DropDown(ComboBox1, EventArgs.Empty)
-    End Sub
-
     ''' <summary>"&lt;visi&gt;" and the clients; the one chosen before stays chosen.</summary>
-    Private Sub ComboBox1_DropDown(sender As Object, e As EventArgs) Handles ComboBox1.DropDown
+    Private Sub ComboBox1_DropDown(sender As Object, e As EventArgs) Handles MyBase.Load, ComboBox1.DropDown
         Dim KlientsID As Integer = ComboIeraksts.IegūtComboIerakstsID(ComboBox1)
         ComboBox1.Items.Clear()
         ComboBox1.Items.Add(New ComboIeraksts(-1, "<visi>"))
