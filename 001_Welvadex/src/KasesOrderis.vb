@@ -11,7 +11,7 @@ Imports TenTec.Windows.iGridLib
 Public MustInherit Class KasesOrderis
     Inherits DokumentaForma
 
-    Private ReadOnly Virsraksts As String, Sagataves As String
+    Private ReadOnly Sagataves As String
     Friend WithEvents ComboBox2 As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
     Friend WithEvents ComboBox4 As New ComboBox
     Friend WithEvents ComboBox3 As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
@@ -25,7 +25,6 @@ Public MustInherit Class KasesOrderis
 
     Protected Sub New(ByVal Virsraksts As String, ByVal Dokumentaveids As Integer, ByVal Sagataves As String, ByVal Izdrukas As String())
         MyBase.New(Virsraksts, 1, Dokumentaveids)
-        Me.Virsraksts = Virsraksts
         Me.Sagataves = Sagataves
         Klients = ComboBox2 : Nosaukums = ComboBox4 : Serija = TextBox1 : Numurs = TextBox2 : Pamatojums = TextBox3
         ComboBox3.Items.AddRange(Izdrukas)
@@ -49,7 +48,7 @@ Public MustInherit Class KasesOrderis
     End Sub
 
     Protected Overrides Sub Notirit()
-        ComboBox4.Text = Virsraksts
+        ComboBox4.Text = Text
         ComboBox3.SelectedIndex = 0
         TextBox5.Text = ""
         Label12.Text = BilancesValuta
