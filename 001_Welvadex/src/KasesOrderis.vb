@@ -11,7 +11,7 @@ Imports TenTec.Windows.iGridLib
 Public MustInherit Class KasesOrderis
     Inherits DokumentaForma
 
-    Private ReadOnly Sagataves As String
+    Private ReadOnly Sagataves As String, Izdrukas As (Teksts As String, Jauna As Func(Of GrapeCity.ActiveReports.SectionReport))()
     Friend WithEvents ComboBox2 As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
     Friend WithEvents ComboBox4 As New ComboBox
     Friend WithEvents ComboBox3 As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
@@ -23,11 +23,12 @@ Public MustInherit Class KasesOrderis
     ''' <summary>The total in the balance currency, its Decimal in Tag.</summary>
     Protected ReadOnly Kopsumma As New Label
 
-    Protected Sub New(ByVal Virsraksts As String, ByVal Dokumentaveids As Integer, ByVal Sagataves As String, ByVal Izdrukas As String())
+    Protected Sub New(ByVal Virsraksts As String, ByVal Dokumentaveids As Integer, ByVal Sagataves As String, ParamArray Izdrukas() As (Teksts As String, Jauna As Func(Of GrapeCity.ActiveReports.SectionReport)))
         MyBase.New(Virsraksts, 1, Dokumentaveids)
         Me.Sagataves = Sagataves
+        Me.Izdrukas = Izdrukas
         Klients = ComboBox2 : Nosaukums = ComboBox4 : Serija = TextBox1 : Numurs = TextBox2 : Pamatojums = TextBox3
-        ComboBox3.Items.AddRange(Izdrukas)
+        ComboBox3.Items.AddRange(Izdrukas.Select(Function(i) i.Teksts).ToArray())
         IGrid1.Cols.Add("1", "Saimniecisko darījumu konts", 260).CellStyle.DropDownControl = ZurnalaAilas(Dokumentaveids = IenemumuOrderis)
         IGrid1.Cols.Add("2", "PVN konts", 260).CellStyle.DropDownControl = PVNRezimi()
         IGrid1.Cols.Add("SummaValutaa", "Summa", 90).CellStyle.ValueType = GetType(Decimal)
@@ -99,4 +100,9 @@ Public MustInherit Class KasesOrderis
         Next
         AddHronopaligs(ID, Dokumentaveids, TextBox5.Text, "", "", "", ComboBox3.SelectedIndex, 0, "", "", "", "", "", "", 0)
     End Sub
+
+    ''' <summary>The order's print in the layout chosen in ComboBox3.</summary>
+    Protected Overrides Function Atskaite() As GrapeCity.ActiveReports.SectionReport
+        Return Izdrukas(ComboBox3.SelectedIndex).Jauna()
+    End Function
 End Class

@@ -3,7 +3,7 @@ Public Class frmienemieraksts
     Inherits KasesOrderis
 
     Public Sub New()
-        MyBase.New("Kases ieņēmumu orderis", IenemumuOrderis, "txt-ienemier-", {"Kases ieņēmumu orderis", "Ieņēmumu dokuments"})
+        MyBase.New("Kases ieņēmumu orderis", IenemumuOrderis, "txt-ienemier-", ("Kases ieņēmumu orderis", Function() New arkasesienemord), ("Ieņēmumu dokuments", Function() New ReceiptReport))
     End Sub
 
     Friend ReadOnly Property Label8 As Label
@@ -11,10 +11,4 @@ Public Class frmienemieraksts
             Return Kopsumma
         End Get
     End Property
-
-    ''' <summary>The order's print in the layout chosen in ComboBox3.</summary>
-    Protected Overrides Function Atskaite() As GrapeCity.ActiveReports.SectionReport
-        If ComboBox3.SelectedIndex = 0 Then Return New arkasesienemord
-        Return New ReceiptReport
-    End Function
 End Class

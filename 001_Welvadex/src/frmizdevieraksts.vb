@@ -3,7 +3,7 @@ Public Class frmizdevieraksts
     Inherits KasesOrderis
 
     Public Sub New()
-        MyBase.New("Kases izdevumu orderis", IzdevumuOrderis, "txt-izdevier-", {"Kases izdevumu orderis", "Izdevumu dokuments"})
+        MyBase.New("Kases izdevumu orderis", IzdevumuOrderis, "txt-izdevier-", ("Kases izdevumu orderis", Function() New arkasesizdevord), ("Izdevumu dokuments", Function() New PublicationReport))
     End Sub
 
     Friend ReadOnly Property Label7 As Label
@@ -11,10 +11,4 @@ Public Class frmizdevieraksts
             Return Kopsumma
         End Get
     End Property
-
-    ''' <summary>The order's print in the layout chosen in ComboBox3.</summary>
-    Protected Overrides Function Atskaite() As GrapeCity.ActiveReports.SectionReport
-        If ComboBox3.SelectedIndex = 0 Then Return New arkasesizdevord
-        Return New PublicationReport
-    End Function
 End Class
