@@ -44,8 +44,8 @@ Partial Class frmalgasatv
 230:    IGrid1.Cols.AutoWidth()
 240:    Dim DarbaDienas As Integer = 0
 250:    For i As Integer = 0 To (Bdatums.Date - Sdatums.Date).Days
-            ' Neither Sunday (0) nor Saturday (6).
-260:        If Sdatums.AddDays(i).DayOfWeek Mod 6 <> 0 Then DarbaDienas += 1
+            ' Neither a weekend nor a holiday.
+260:        If Not AlguLikmes.SarkanaDiena(Sdatums.AddDays(i), Sdatums.AddDays(i).Day) Then DarbaDienas += 1
         Next
 270:    Text1.Text = DarbaDienas
 280:    Aprekinat()
