@@ -58,4 +58,14 @@ Module TextInputBoxes
         End Try
         Return cpResults
     End Function
+
+    ''' <summary>Asks each Atslega key of a "key|caption" list in turn and saves it; False when one is cancelled.</summary>
+    Friend Function AtslegasIevade(title As String, keys As String()) As Boolean
+        For Each k In keys
+            Dim Vertiba As String = GetAtslega(k.Split("|"c)(0))
+            If InputBoxx(title, k.Split("|"c)(1), Vertiba) <> DialogResult.OK Then Return False
+            SetAtslega(k.Split("|"c)(0), Vertiba)
+        Next
+        Return True
+    End Function
 End Module

@@ -18,7 +18,7 @@ Partial Public Class aralgusaraksts21
 
 120:    Label20.Text = GetAtslega("Company")
 130:    Label21.Text = GetAtslega("NMR")
-140:    Label89.Text = GetAtslega("Telefons")
+140:    Label89.Text = GetAtslega("Phone")
 
 150:    Fields.Add("2")
 160:    Fields.Add("4")

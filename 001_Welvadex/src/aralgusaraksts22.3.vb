@@ -65,7 +65,7 @@ Partial Public Class aralgusaraksts22
 70:     _dbConnection.Open()
 120:    Label20.Text = GetAtslega("Company")
 130:    Label21.Text = GetAtslega("NMR")
-140:    Label89.Text = GetAtslega("Telefons")
+140:    Label89.Text = GetAtslega("Phone")
 150:    Me.Fields.Add("2")
 160:    Me.Fields.Add("4")
 170:    Me.Fields.Add("5")

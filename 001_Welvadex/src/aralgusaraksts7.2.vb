@@ -249,7 +249,7 @@ Partial Public Class aralgusaraksts7
 
 3000:   Label94.Text = GetAtslega("Direktors")
 3010:   Label96.Text = GetAtslega("Gramatvedis")
-3020:   Label98.Text = GetAtslega("Telefons")
+3020:   Label98.Text = GetAtslega("Phone")
 
 3030:   If BilancesValuta = "LVL" Then
             ' Any currency other than "LVL" gets the euro wording.

@@ -29,7 +29,7 @@ Partial Public Class aralgusaraksts71
 
 141:    Label94.Text = GetAtslega("Direktors")
 142:    Label96.Text = GetAtslega("Gramatvedis")
-143:    Label98.Text = GetAtslega("Telefons")
+143:    Label98.Text = GetAtslega("Phone")
 
 144:    Label15.Text = GetAtslega("VID")
 145:    Label27.Text = GetAtslega("Iela") & ", " & GetAtslega("Pilseta")

@@ -12,7 +12,7 @@ Public Class arklients1
     ''' </summary>
     Private Sub arjklienti1_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.DataInitialize
 10:     On Error GoTo Err
-100:    Label1.Text = GetAtslega("Company") & vbCrLf & GetAtslega("Iela") & vbCrLf & GetAtslega("Pilseta") & vbCrLf & GetAtslega("PastslID")
+100:    Label1.Text = GetAtslega("Company") & vbCrLf & GetAtslega("Iela") & vbCrLf & GetAtslega("Pilseta") & vbCrLf & GetAtslega("PastsID")
 200:    If DataAvots = "frmklientu_sar" Then
 210:        If IsNothing(frmKlientu_sar.IGrid1.CurRow) Then
 220:            MessageBox.Show("Nav izvēlēts klients, kuru datus drukāt uz aploksnes!", "Welvadex", MessageBoxButtons.OK, MessageBoxIcon.Error)

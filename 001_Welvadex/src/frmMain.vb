@@ -58,6 +58,7 @@ Public Class frmMain
             New ToolStripMenuItem("PVN1 III daļa", Nothing, Sub() ParaditF(frmpvn37)),
             New ToolStripMenuItem("PVN1 III daļa (2. veidlapa)", Nothing, Sub() ParaditF(frmpvn37_1)),
             New ToolStripMenuItem("PVN2", Nothing, Sub() ParaditF(frmpvn2v01))))
+        mnuUzstadijumi.DropDownItems.Add("Galvenie parametri", Nothing, Sub() Parametri())
         mnuUzstadijumi.DropDownItems.Add("Tekstu sagatves", Nothing, Sub() ParaditF(frmtekstusagatves))
         Me.MainMenuStrip = MenuStrip1
         Me.Controls.Add(MenuStrip1)
@@ -115,6 +116,23 @@ Public Class frmMain
             frm.Close()
         Next
         If DB_Pakot(Sistēmdati.DBFails, "frmMain") Then MessageBox.Show("Datubāze sapakota.", WelvadexVersija(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The company's own details, the locked period, the risk fee and the balance currency, each
+    ''' Atslega key asked in turn; the currency is kept twice, as DBkontrole checks, and in use at once.
+    ''' </summary>
+    Private Sub Parametri()
+        If Not AtslegasIevade("Galvenie parametri", {"Company|Uzņēmuma nosaukums:", "NMR|Reģistrācijas numurs:",
+                "PVN|PVN reģistrācijas numurs:", "Iela|Adrese (iela, mājas numurs):", "Pilseta|Pilsēta:", "PastsID|Pasta indekss:",
+                "Phone|Tālruņa numurs:", "Direktors|Vadītājs:", "DirektorsAmats|Vadītāja amats:", "Gramatvedis|Grāmatvedis:",
+                "GramatvedisAmats|Grāmatveža amats:", "atbildigapersona|Atbildīgā persona (0 - vadītājs, 1 - grāmatvedis):",
+                "Banka|Banka:", "BankasKods|Bankas kods:", "Konts|Konta numurs:", "Teritorijaskods|Teritorijas kods:",
+                "VID|VID struktūrvienība:", "riskanodeva|Riska nodeva par vienu darbinieku, centi:",
+                "Beigbilance|Slēgtā perioda beigas (GGGG/MM/DD):", "BilancesValuta|Bilances valūta (LVL vai EUR):"}) Then Return
+        SetAtslega("BilancesValuta_1", GetAtslega("BilancesValuta"))
+        BilancesValuta = GetAtslega("BilancesValuta")
+        Sistēmdati.BilancesValuta = BilancesValuta
     End Sub
 
     Private Sub EksportsXLS()

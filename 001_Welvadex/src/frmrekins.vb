@@ -130,12 +130,8 @@ Public Class frmrekins
 
     ''' <summary>The settings that lay arrekins out, each asked in turn.</summary>
     Private Sub Command8_Click(sender As Object, e As EventArgs) Handles Command8.Click
-        For Each k In {"frmrekins-briva-augsa-cm|Brīvā vieta lapas augšā, cm:", "Rekinaparaksts5|Teksts zem parakstiem:",
+        AtslegasIevade("Rēķina izkārtojums", {"frmrekins-briva-augsa-cm|Brīvā vieta lapas augšā, cm:", "Rekinaparaksts5|Teksts zem parakstiem:",
                        "frmrekins01-arrekins-kreisaparakstateksti|Kreisā paraksta teksts:", "frmrekins01-arrekins-labaparakstateksti|Labā paraksta teksts:",
-                       "frmrekins01-arrekins-nosaukumu-trekni|Nosaukumi treknrakstā (1 - jā, 0 - nē):"}
-            Dim Vertiba As String = GetAtslega(k.Split("|"c)(0))
-            If InputBoxx("Rēķina izkārtojums", k.Split("|"c)(1), Vertiba) <> DialogResult.OK Then Return
-            SetAtslega(k.Split("|"c)(0), Vertiba)
-        Next
+                       "frmrekins01-arrekins-nosaukumu-trekni|Nosaukumi treknrakstā (1 - jā, 0 - nē):"})
     End Sub
 End Class

@@ -149,6 +149,27 @@ Public Class DokumentuTests
     End Sub
 
     <Fact>
+    Public Sub GalvenieParametriNonakOrderaIzdruka()
+        Using d As New Dialogi("SIA Parametri", "40003999999", "LV40003999999", "Skolas iela 2", "Valmiera", "LV-4201", "64000000", "Ieva Liepa", "Valdes locekle",
+                               "Rita Kalna", "Grāmatvede", "0", "Banka", "HABALV22", "LV00HABA0000000000000", "0940201", "Valmieras", "36", "2024/01/31", "EUR")
+            Formas.frmMain.mnuUzstadijumi.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Galvenie parametri").PerformClick()
+            Assert.Equal(20, d.Teksti.Count)
+            Assert.Equal("Galvenie parametri: Uzņēmuma nosaukums: Mana firma", d.Teksti(0))
+        End Using
+        Assert.Equal({"EUR", "36"}, {GetAtslega("BilancesValuta_1"), GetAtslega("RiskaNodeva")})
+        Klients("SIA Koks")
+        Dim Ienem As frmienemieraksts = Formas.frmienemieraksts
+        Ienem.Show()
+        Ienem.DateTimePicker1.Value = #2/1/2024#
+        Izvelet(Ienem.ComboBox2, "SIA Koks")
+        Ienem.IGrid1.Cells(0, "SummaValutaa").Value = 12.34D
+        Ienem.Command3.PerformClick()
+        Ienem.Command4.PerformClick()
+        Dim Orderis As String = Izdruka()
+        Assert.All({"SIA Parametri", "40003999999", "Skolas iela 2, Valmiera, LV-4201", "(12.34 EUR) Divpadsmit EUR 34 centi"}, Sub(t) Assert.Contains(t, Orderis))
+    End Sub
+
+    <Fact>
     Public Sub RekinsArTrimRindamGramatojasUnDrukajas()
         Klients("SIA Koks")
         Dim Rekins As frmrekins = Formas.frmrekins
