@@ -20,7 +20,7 @@ Public Class frmMain
         Me.StartPosition = FormStartPosition.CenterScreen
         MenuStrip1.Items.AddRange({mnuDatubaze, mnuDokumenti, mnuAlgas, mnuPVN, mnuPamatlidzekli, mnuUzstadijumi})
         mnuDatubaze.DropDownItems.Add("Atvērt citu datubāzi", Nothing, Sub() If Not Sakt() Then Close())
-        mnuDatubaze.DropDownItems.Add("Pārbaudīt datubāzi", Nothing, Sub() DBkontrole(Sistēmdati.DBFails))
+        mnuDatubaze.DropDownItems.Add("Pārbaudīt datubāzi", Nothing, Sub() If DBkontrole(Sistēmdati.DBFails) Then MessageBox.Show("Datubāze ir kārtībā.", WelvadexVersija(), MessageBoxButtons.OK, MessageBoxIcon.Information))
         mnuDatubaze.DropDownItems.Add("Pakot datubāzi", Nothing, Sub() Pakot())
         mnuDatubaze.DropDownItems.Add("Eksportēt vaicājumu uz XLS", Nothing, Sub() EksportsXLS())
         mnuDatubaze.DropDownItems.Add("Lietotāji", Nothing, Sub() ParaditF(frmDBUsers))
@@ -90,10 +90,19 @@ Public Class frmMain
     Friend Function Pieslegties() As Boolean
         Dim Email As String = "", Vards As String = "", Uzvards As String = "", Parole As String = ""
         If CInt(Zalktis_DAL.DAL.SelectScalar("frmMain", "SELECT Count(*) from Lietotajs WHERE LomaID = 1")) = 0 Then
-            If InputBoxx("Pirmais administrators", "E-pasta adrese:", Email) <> DialogResult.OK OrElse Not Login.DerigaEAdrese(Email) Then Return False
+            If InputBoxx("Pirmais administrators", "E-pasta adrese:", Email) <> DialogResult.OK Then Return False
+            If Not Login.DerigaEAdrese(Email) Then
+                Msg.DMsg.ShowMessage(WelvadexVersija, Environment.NewLine & "Jūsu ievadītā email adrese " & Email & " nav derīga! ", Msg.DMsg.MsgButtons.OK, Msg.DMsg.MsgIcons.Manual, "")
+                Return False
+            End If
             If InputBoxx("Pirmais administrators", "Vārds:", Vards) <> DialogResult.OK Then Return False
             If InputBoxx("Pirmais administrators", "Uzvārds:", Uzvards) <> DialogResult.OK Then Return False
-            If InputBoxx("Pirmais administrators", "Parole (5 līdz 20 simboli, bez atstarpēm):", Parole) <> DialogResult.OK OrElse Not Login.CheckPassword(Parole) Then Return False
+            If InputBoxx("Pirmais administrators", "Parole (5 līdz 20 simboli, bez atstarpēm):", Parole) <> DialogResult.OK Then Return False
+            If Not Login.CheckPassword(Parole) Then
+                Msg.DMsg.ShowMessage(WelvadexVersija, Environment.NewLine & "Jūsu ievadītā parole nav derīga!" &
+                                     Environment.NewLine & "Lūdzu ņemt vērā ieteikumu paroles veidošanā (garums 5-20 un nesatur tukšu atstarpi) !", Msg.DMsg.MsgButtons.OK, Msg.DMsg.MsgIcons.Manual, "")
+                Return False
+            End If
             If Login.AddFirstAdminLietotajs(Email, Vards, Uzvards, SHA.GenerateSHA256String(Parole)) = -1 Then Return False
         End If
 

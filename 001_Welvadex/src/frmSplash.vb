@@ -60,8 +60,9 @@ Public Class frmSplash
     ''' <summary>Makes a new company database (DBcreate) and opens it.</summary>
     Friend Function Izveidot(ByVal Nosaukums As String, ByVal FailaCels As String) As Boolean
         PendingText = "Welvadex"
+        Dim Bija As Boolean = IO.File.Exists(FailaCels)
         DBcreate(FailaCels)
-        Return IO.File.Exists(FailaCels) AndAlso Atvert(Nosaukums, FailaCels)
+        Return Not Bija AndAlso IO.File.Exists(FailaCels) AndAlso Atvert(Nosaukums, FailaCels)
     End Function
 
     ''' <summary>

@@ -3,7 +3,7 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 
 ''' <summary>
 ''' The settlement journal: the cash receipts (Ienemums) and payments (Izdevums) of the client of
-''' ComboBox1 (none chosen: every client) between DateTimePicker1 and DateTimePicker2 in IGrid1, the
+''' ComboBox1 (&lt;visi&gt;: every client) between DateTimePicker1 and DateTimePicker2 in IGrid1, the
 ''' balance before the period in TextBox1 and after it in TextBox2, as arnorekinuzurnals prints them.
 ''' </summary>
 Public Class frmnorekinuzurnals
@@ -27,6 +27,9 @@ Public Class frmnorekinuzurnals
 
     Private Sub ComboBox1_DropDown(sender As Object, e As EventArgs) Handles MyBase.Load, ComboBox1.DropDown
         PilditKlientus(ComboBox1)
+        Dim Nr As Integer = ComboBox1.SelectedIndex
+        ComboBox1.Items.Insert(0, "<visi>")
+        ComboBox1.SelectedIndex = Nr + 1
     End Sub
 
     ''' <summary>

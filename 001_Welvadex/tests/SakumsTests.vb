@@ -81,4 +81,39 @@ Public Class SakumsTests
         Dim Notikumi = Zalktis_DAL.DAL.GetDataTable("tests", "SELECT EventCode FROM UserEventList ORDER BY UserEventListID").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList()
         Assert.Equal({1, 9, 9, 7, 9, 8}, Notikumi)
     End Sub
+
+    <Fact>
+    Public Sub JaunaDatubazeEsosaFailaVietaNekoNemaina()
+        Dim Esoss As String = TestaDatubaze.Jauna(), Atvertais As String = TestaDatubaze.Jauna()
+        Using Splash As New frmSplash, Dialogs As New Dialogi("SIA Jauna", Esoss, "OK")
+            Dim Rindas As Integer = Splash.DataGridView1.Rows.Count
+            Nospiest(Splash, "Command2_Click")
+            Assert.Contains("Nevar izveidot jaunu datbāzes failu esošās vietā!", Dialogs.Teksti.Last)
+            Assert.Equal(Rindas, Splash.DataGridView1.Rows.Count)
+            Assert.NotEqual(DialogResult.OK, Splash.DialogResult)
+        End Using
+        Assert.Equal(Atvertais, Sistēmdati.DBFails)
+        Assert.Equal("Tests", Sistēmdati.DBFirma)
+    End Sub
+
+    <Fact>
+    Public Sub ParbauditDatubaziSakaKaTaIrKartiba()
+        TestaDatubaze.Jauna()
+        Using Galvenais As New frmMain, Dialogs As New Dialogi("OK")
+            Galvenais.mnuDatubaze.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Pārbaudīt datubāzi").PerformClick()
+            Assert.Contains("Datubāze ir kārtībā.", Dialogs.Teksti.Single)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PirmaisAdministratorsNederigaAdreseVaiParoleTiekPaskaidrota()
+        TestaDatubaze.Jauna()
+        Using Galvenais As New frmMain, Dialogs As New Dialogi("nav-adrese", "OK", "admin@example.com", "Anna", "Admina", "abc", "OK")
+            Assert.False(Galvenais.Pieslegties())
+            Assert.Contains("email adrese nav-adrese nav derīga", Dialogs.Teksti.Last)
+            Assert.False(Galvenais.Pieslegties())
+            Assert.Contains("parole nav derīga", Dialogs.Teksti.Last)
+        End Using
+        Assert.Equal(0, TestaDatubaze.Skaits("Lietotajs"))
+    End Sub
 End Class

@@ -156,6 +156,22 @@ Public Class ZurnaluTests
     End Sub
 
     <Fact>
+    Public Sub NorekinuZurnalaKlientuSarakstsSakasArVisi()
+        Dim frm As frmnorekinuzurnals = Formas.frmnorekinuzurnals
+        frm.Show()
+        Assert.Equal({"<visi>", "SIA Egle", "SIA Koks"}, frm.ComboBox1.Items.Cast(Of String))
+        frm.ComboBox1.SelectedIndex = 2
+        Nospiest(frm, "ComboBox1_DropDown")
+        Assert.Equal("SIA Koks", frm.ComboBox1.Text)
+        frm.ComboBox1.SelectedIndex = 0
+        Nospiest(frm, "ComboBox1_DropDown")
+        frm.DateTimePicker1.Value = #2/1/2024#
+        frm.DateTimePicker2.Value = #2/29/2024#
+        frm.Command1.PerformClick()
+        Assert.Equal({"SIA Koks", "SIA Koks", "SIA Egle"}, Kolonna(frm.IGrid1, "Klients"))
+    End Sub
+
+    <Fact>
     Public Sub SaimnieciskasDarbibasZurnalsGrupeGadaAilas()
         Dim frm As frmsaimnd = Formas.frmsaimnd
         frm.Show()
