@@ -16,12 +16,13 @@ Friend Module Dokumenti
     Friend ReadOnly KlientuTipi As String() = {"1|Juridiska persona", "2|Fiziska persona", "3|Darbinieks", "0|Pašu uzņēmums", "10|Struktūrvienība"}
 
     ''' <summary>
-    ''' Fills a combo with every client as "Uzvards Vards", its KlientsID kept as the item's ItemData;
-    ''' the client chosen before stays chosen.
+    ''' Fills a combo with every client as "Uzvards Vards", its KlientsID kept as the item's ItemData,
+    ''' after "&lt;visi&gt;" (no ItemData: every client) where asked; the client chosen before stays chosen.
     ''' </summary>
-    Friend Sub PilditKlientus(ByVal Combo As ComboBox)
+    Friend Sub PilditKlientus(ByVal Combo As ComboBox, Optional ByVal Visi As Boolean = False)
         Dim KlientsID As Integer = VB6.GetItemData(Combo, Combo.SelectedIndex)
         Combo.Items.Clear()
+        If Visi Then Combo.Items.Add("<visi>")
         For Each r As DataRow In Zalktis_DAL.DAL.GetDataTable("Dokumenti", "SELECT KlientsID, Uzvards, Vards FROM Klients ORDER BY Uzvards, Vards").Rows
             VB6.SetItemData(Combo, Combo.Items.Add(Trim(r("Uzvards") & " " & r("Vards"))), r("KlientsID"))
         Next

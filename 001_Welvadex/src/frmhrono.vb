@@ -39,12 +39,8 @@ Public Class frmhrono
                  {Command1, Command2, Command3, Command4}, IGrid1)
     End Sub
 
-    ''' <summary>The clients, after "&lt;visi&gt;" (no ItemData: every client).</summary>
     Private Sub Combo1_DropDown(sender As Object, e As EventArgs) Handles MyBase.Load, Combo1.DropDown
-        Dim Teksts As String = Combo1.Text
-        PilditKlientus(Combo1)
-        Combo1.Items.Insert(0, "<visi>")
-        If Combo1.SelectedIndex = -1 Then Combo1.SelectedIndex = Math.Max(0, Combo1.FindStringExact(Teksts))
+        PilditKlientus(Combo1, True)
     End Sub
 
     ''' <summary>Reads the chosen documents into IGrid1, by date, and their total into Kopsumma.</summary>

@@ -26,10 +26,7 @@ Public Class frmnorekinuzurnals
     End Sub
 
     Private Sub ComboBox1_DropDown(sender As Object, e As EventArgs) Handles MyBase.Load, ComboBox1.DropDown
-        PilditKlientus(ComboBox1)
-        Dim Nr As Integer = ComboBox1.SelectedIndex
-        ComboBox1.Items.Insert(0, "<visi>")
-        ComboBox1.SelectedIndex = Nr + 1
+        PilditKlientus(ComboBox1, True)
     End Sub
 
     ''' <summary>
