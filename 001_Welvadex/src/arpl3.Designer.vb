@@ -112,7 +112,7 @@ Partial Class arpl3
         Me.Label41 = New GrapeCity.ActiveReports.SectionReportModel.Label With {.Name = "Label41", .Left = 8.89!, .Top = 1.02!, .Width = 0.95!, .Height = 0.31!, .Style = Virsraksts, .Text = "atlikusī vērtība"}
         Me.Line2 = New GrapeCity.ActiveReports.SectionReportModel.Line With {.Name = "Line2", .Left = 0!, .Top = 0.7!, .Width = 9.84!, .X1 = 0!, .Y1 = 0.7!, .X2 = 9.84!, .Y2 = 0.7!}
         Me.Line4 = New GrapeCity.ActiveReports.SectionReportModel.Line With {.Name = "Line4", .Left = 0!, .Top = 1.33!, .Width = 9.84!, .X1 = 0!, .Y1 = 1.33!, .X2 = 9.84!, .Y2 = 1.33!}
-        Me.GroupHeader1 = New GrapeCity.ActiveReports.SectionReportModel.GroupHeader With {.Name = "GroupHeader1", .Height = 1.38!}
+        Me.GroupHeader1 = New GrapeCity.ActiveReports.SectionReportModel.GroupHeader With {.Name = "GroupHeader1", .DataField = "PLsarakstsID", .Height = 1.38!}
         Me.GroupHeader1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Label7, Me.Label8, Me.Label1, Me.Label2, Me.Label5, Me.Label6, Me.Label9, Me.Label10, Me.Label15, Me.Label16, Me.Label18, Me.Label38, Me.Label19, Me.Label21, Me.Label24, Me.Label40, Me.Label39, Me.Label41, Me.Line2, Me.Line4})
         Me.Field1 = New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "Field1", .Left = 0!, .Top = 0!, .Width = 0.75!, .Height = 0.16!, .Style = Teksts, .DataField = "PLdatidatums", .Text = "PLdatidatums", .OutputFormat = "dd.MM.yyyy"}
         Me.Field2 = New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "Field2", .Left = 0.75!, .Top = 0!, .Width = 2.05!, .Height = 0.16!, .Style = Teksts, .DataField = "PLpiezime", .Text = "PLpiezime"}

@@ -148,6 +148,21 @@ Public Class DokumentuTests
         Assert.Equal({"1 1 čeks", "2 1 čeks", "3 2 "}, Tabula("SELECT * FROM Hronopaligs ORDER BY HronoID").Select(Function(r) r("HronoID") & " " & r("Dokumentaveids") & " " & r("Kasepielikums")))
     End Sub
 
+    ''' <summary>Issue 21: the order's texts whose style names no font size print at 10 pt.</summary>
+    <Fact>
+    Public Sub OrderaTekstiBezFontaIzmeraIr10pt()
+        Klients("SIA Koks")
+        Dim Ienem As frmienemieraksts = Formas.frmienemieraksts
+        Ienem.Show()
+        Izvelet(Ienem.ComboBox2, "SIA Koks")
+        Ienem.IGrid1.Cells(0, "SummaValutaa").Value = 5D
+        Ienem.Command3.PerformClick()
+        Ienem.Command4.PerformClick()
+        Dim Lapa = Formas.frmMain.MdiChildren.OfType(Of PrePrintForm)().Last().Viewer1.Document.Pages(0)
+        ' Label8 is the sum in words, Label19 the client, Label24 a column header ("text-align: right").
+        Assert.Equal({10.0F, 10.0F, 10.0F}, {"Label8", "Label19", "Label24"}.Select(Function(n) Lapa.Items.Single(Function(i) i.Control.Name = n).FontSize()))
+    End Sub
+
     <Fact>
     Public Sub RekinsArTrimRindamGramatojasUnDrukajas()
         Klients("SIA Koks")

@@ -260,6 +260,19 @@ Public Class PamatlidzekliTests
         Assert.All({"10", "Ēkas", "1", "6000.00", "150.00", "5850.00", "20", "Iekārtas", "2", "1700.00", "100.00", "1600.00", "3", "7700.00", "250.00", "7450.00"}, Sub(t) Assert.Contains(t, Teksti))
     End Sub
 
+    ''' <summary>Issue 21: arpl2 and arpl3 for all the cards print one card each, its entries above its details.</summary>
+    <Fact>
+    Public Sub UzskaitesKartiteKatramPamatlidzeklim()
+        TrisKartites()
+        Dim Forma = Formas.frmplatskaites
+        Forma.Show()
+        For Each Poga In {"Command2_Click", "Command3_Click"}
+            Dim Teksti = Atskaite(Sub() Nospiest(Forma, Poga))
+            Assert.Equal({"15.01.2024", "001", "Dators", "10.03.2024", "002", "Noliktava", "01.02.2024", "30.06.2024", "003", "Printeris"},
+                         Teksti.Where(Function(t) {"001", "002", "003", "Dators", "Noliktava", "Printeris", "15.01.2024", "10.03.2024", "01.02.2024", "30.06.2024"}.Contains(t)))
+        Next
+    End Sub
+
     <Fact>
     Public Sub PamatlidzekluAtskaites()
         Dim Saraksts = TrisKartites()

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Runtime.InteropServices
 Imports System.Text
 Imports System.Text.RegularExpressions
 Imports GrapeCity.ActiveReports.Document.Section
@@ -49,6 +50,31 @@ Public Class ReportPreviewTests
         Assert.Equal("1", TextOf(pages(0), "Field3"))
         Assert.Equal("2", TextOf(pages(1), "Field3"))
         Assert.Equal("2", TextOf(pages(0), "Field4"))
+    End Sub
+
+    <DllImport("gdiplus")>
+    Private Shared Function GdipGetPostScriptGraphicsContext(file As String, width As Integer, height As Integer, dpiX As Double, dpiY As Double, ByRef graphics As IntPtr) As Integer
+    End Function
+
+    ''' <summary>
+    ''' Issue 21: Mono's PrintDocument draws on the Graphics of a libgdiplus PostScript context (made
+    ''' here as it makes it), where PrintExtension.Print lost every text drawn into a rectangle in pixels.
+    ''' </summary>
+    <Fact>
+    Public Sub PageDrawsItsTextsOnMonosPrinterGraphics()
+        FillSplash(1)
+        Dim report As New arsplash
+        report.Run()
+        Dim page = report.Document.Pages(0), target = Path.GetTempFileName(), handle As IntPtr
+        Assert.Equal(0, GdipGetPostScriptGraphicsContext(target, 595, 842, 300, 300, handle))
+        Using g = Graphics.FromHdc(handle)
+            GrapeCity.ActiveReports.PrintExtension.PrintPage(page, g)
+        End Using
+        ' cairo writes each text as a TJ array of its pieces in parentheses.
+        Dim ps = File.ReadAllText(target)
+        File.Delete(target)
+        Dim shown = Regex.Matches(ps, "\[(.*)\]TJ").Cast(Of Match)().Select(Function(m) String.Concat(Regex.Matches(m.Groups(1).Value, "\(([^)]*)\)").Cast(Of Match)().Select(Function(p) p.Groups(1).Value))).ToList()
+        Assert.Contains("/dati/1.vdb6", shown)
     End Sub
 
     ''' <summary>Runs action while a timer hands each modal form that opens to answer.</summary>

@@ -71,14 +71,17 @@ Namespace GrapeCity.ActiveReports.Document.Section
 
         ''' <summary>
         ''' Draws the page into bounds, given in inches, scaled once more by scaleX and scaleY. It
-        ''' draws in pixels with no transform, because libgdiplus places text wrongly in inch units.
+        ''' draws in unit, pixels or points, with no transform and fonts in that unit: libgdiplus places
+        ''' text wrongly in inch units and lays a text's rectangle out in the device's own units, pixels
+        ''' on a screen or bitmap, points on Mono's printer Graphics (where a text in pixels is lost).
         ''' </summary>
-        Public Sub Draw(g As Graphics, bounds As RectangleF, Optional hint As System.Drawing.Text.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias, Optional scaleX As Single = 1, Optional scaleY As Single = 1, Optional options As DrawOptions = DrawOptions.All)
+        Public Sub Draw(g As Graphics, bounds As RectangleF, Optional hint As System.Drawing.Text.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias, Optional scaleX As Single = 1, Optional scaleY As Single = 1, Optional options As DrawOptions = DrawOptions.All, Optional unit As GraphicsUnit = GraphicsUnit.Pixel)
             Dim state = g.Save()
-            g.PageUnit = GraphicsUnit.Pixel
+            g.PageUnit = unit
             g.TextRenderingHint = hint
-            Dim kx = bounds.Width / Size.Width * scaleX * g.DpiX, ky = bounds.Height / Size.Height * scaleY * g.DpiY
-            Dim ox = bounds.X * g.DpiX, oy = bounds.Y * g.DpiY
+            Dim dpiX = If(unit = GraphicsUnit.Point, 72, g.DpiX), dpiY = If(unit = GraphicsUnit.Point, 72, g.DpiY)
+            Dim kx = bounds.Width / Size.Width * scaleX * dpiX, ky = bounds.Height / Size.Height * scaleY * dpiY
+            Dim ox = bounds.X * dpiX, oy = bounds.Y * dpiY
             Dim map = Function(r As RectangleF) New RectangleF(ox + r.X * kx, oy + r.Y * ky, r.Width * kx, r.Height * ky)
             If Watermark IsNot Nothing Then
                 Dim w = Watermark.Width / Watermark.HorizontalResolution, h = Watermark.Height / Watermark.VerticalResolution
@@ -110,12 +113,12 @@ Namespace GrapeCity.ActiveReports.Document.Section
 
         ''' <summary>The text's size in points: the Font's, else the style's, else 10.</summary>
         Friend Function FontSize() As Single
-            Dim size As Single = 10
-            Single.TryParse(StyleOf("font-size").Replace("pt", ""), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, size)
+            Dim size As Single
+            If Not Single.TryParse(StyleOf("font-size").Replace("pt", ""), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, size) Then size = 10
             Return Math.Max(If(TryCast(Control, TextControl)?.Font?.Size, size), 1)
         End Function
 
-        ''' <summary>Draws the item at r, in pixels; perInch is the pixels of an inch.</summary>
+        ''' <summary>Draws the item at r, in the page unit of g; perInch is the units of an inch.</summary>
         Friend Sub Draw(g As Graphics, r As RectangleF, perInch As Single)
             Dim line = TryCast(Control, SectionReportModel.Line)
             If line IsNot Nothing Then
@@ -150,7 +153,7 @@ Namespace GrapeCity.ActiveReports.Document.Section
             If StyleOf("font-family") <> "" Then family = StyleOf("font-family")
             If c.Font IsNot Nothing Then family = c.Font.Name : bold = c.Font.Style = Global.GrapeCity.ActiveReports.Document.Drawing.FontStyle.Bold
             Dim align = If(c.Alignment <> TextAlignment.Left, c.Alignment.ToString().ToLowerInvariant(), StyleOf("text-align"))
-            Using font As New Font(family, FontSize() / 72 * perInch, If(bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Pixel),
+            Using font As New Font(family, FontSize() / 72 * perInch, If(bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.World),
                   brush As New SolidBrush(c.ForeColor),
                   format As New StringFormat With {.Alignment = If(align = "center", StringAlignment.Center, If(align = "right", StringAlignment.Far, StringAlignment.Near))}
                 g.DrawString(Text, font, brush, r, format)

@@ -133,7 +133,8 @@ Namespace GrapeCity.ActiveReports
         ''' <summary>
         ''' Runs the report: ReportStart, DataInitialize, then FetchData until it sets EOF (a report with
         ''' no FetchData handler prints its Detail once), laying out the report header (above the first
-        ''' page header), the detail rows and the report footer between page headers and footers;
+        ''' page header), the detail rows and the report footer between page headers and footers, with
+        ''' the group footer and header between two rows whose GroupHeader DataField values differ;
         ''' ReportEnd last.
         ''' </summary>
         Public Sub Run()
@@ -146,10 +147,18 @@ Namespace GrapeCity.ActiveReports
             If FetchDataEvent Is Nothing Then
                 PrintAll(Of Detail)()
             Else
+                Dim group As String = Nothing
                 Do Until _full
-                    Dim e As New FetchEventArgs
+                    Dim e As New FetchEventArgs, last = Fields.Select(Function(f) f.Value).ToArray()
                     RaiseEvent FetchData(Me, e)
                     If e.EOF Then Exit Do
+                    Dim key = String.Join(vbTab, Sections.OfType(Of GroupHeader)().Where(Function(h) Fields.Contains(h.DataField)).Select(Function(h) Fields(h.DataField).Value))
+                    If group IsNot Nothing AndAlso key <> group Then
+                        ' The footer shows the group's last row, then the next group's header.
+                        SwapFields(last) : PrintAll(Of GroupFooter)() : SwapFields(last)
+                        PrintAll(Of GroupHeader)()
+                    End If
+                    group = key
                     Accumulate()
                     PrintAll(Of Detail)()
                 Loop
@@ -254,6 +263,13 @@ Namespace GrapeCity.ActiveReports
             End Select
         End Function
 
+        ''' <summary>Swaps the fields' values, in their order, with values.</summary>
+        Private Sub SwapFields(values As Object())
+            For i = 0 To values.Length - 1
+                Dim v = Fields(i).Value : Fields(i).Value = values(i) : values(i) = v
+            Next
+        End Sub
+
         ''' <summary>Adds the fetched row's field values to every summarised TextBox.</summary>
         Private Sub Accumulate()
             For Each box In Sections.SelectMany(Function(s) s.Controls.OfType(Of SectionReportModel.TextBox)())
@@ -296,8 +312,7 @@ Namespace GrapeCity.ActiveReports
                 AddHandler pd.QueryPageSettings, Sub(s, e) e.PageSettings.Landscape = document.Pages(index).Orientation = PageOrientation.Landscape
                 AddHandler pd.PrintPage,
                     Sub(s, e)
-                        Dim page = document.Pages(index)
-                        page.Draw(e.Graphics, New RectangleF(PointF.Empty, page.Size))
+                        PrintPage(document.Pages(index), e.Graphics)
                         index += 1
                         e.HasMorePages = index < document.Pages.Count
                     End Sub
@@ -305,6 +320,11 @@ Namespace GrapeCity.ActiveReports
             End Using
             Return True
         End Function
+
+        ''' <summary>Draws a page on a printer's Graphics, in points (see Page.Draw).</summary>
+        Friend Sub PrintPage(page As Page, g As Graphics)
+            page.Draw(g, New RectangleF(PointF.Empty, page.Size), unit:=GraphicsUnit.Point)
+        End Sub
     End Module
 
 End Namespace

@@ -189,8 +189,11 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         Inherits Section
     End Class
 
+    ''' <summary>A group starts where the value of the field that DataField names changes.</summary>
     Public Class GroupHeader
         Inherits Section
+
+        Public Property DataField As String = ""
     End Class
 
     Public Class GroupFooter
