@@ -31,15 +31,26 @@ Public Class frmDBUserDetails
         Me.AcceptButton = Button1
     End Sub
 
+    ''' <summary>Whether Login.DerigaEAdrese takes the address; if not, the user is told.</summary>
+    Friend Shared Function DerigaAdrese(ByVal Email As String) As Boolean
+        If Login.DerigaEAdrese(Email) Then Return True
+        Msg.DMsg.ShowMessage(WelvadexVersija, Environment.NewLine & "Jūsu ievadītā email adrese " & Email & " nav derīga! ", Msg.DMsg.MsgButtons.OK, Msg.DMsg.MsgIcons.Manual, "")
+        Return False
+    End Function
+
+    ''' <summary>Whether Login.CheckPassword takes the password; if not, the user is told.</summary>
+    Friend Shared Function DerigaParole(ByVal Parole As String) As Boolean
+        If Login.CheckPassword(Parole) Then Return True
+        Msg.DMsg.ShowMessage(WelvadexVersija, Environment.NewLine & "Jūsu ievadītā parole nav derīga!" &
+                             Environment.NewLine & "Lūdzu ņemt vērā ieteikumu paroles veidošanā (garums 5-20 un nesatur tukšu atstarpi) !", Msg.DMsg.MsgButtons.OK, Msg.DMsg.MsgIcons.Manual, "")
+        Return False
+    End Function
+
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        If Not Login.DerigaEAdrese(TextBox1.Text.Trim) Then
-            Msg.DMsg.ShowMessage(WelvadexVersija, Environment.NewLine & "Jūsu ievadītā email adrese " & TextBox1.Text & " nav derīga! ", Msg.DMsg.MsgButtons.OK, Msg.DMsg.MsgIcons.Manual, "")
-        ElseIf TextBox2.Text.Trim.Length < 3 OrElse TextBox3.Text.Trim.Length < 3 Then
+        If Not DerigaAdrese(TextBox1.Text.Trim) Then Return
+        If TextBox2.Text.Trim.Length < 3 OrElse TextBox3.Text.Trim.Length < 3 Then
             Msg.DMsg.ShowMessage(WelvadexVersija, "Jūs ievadījāt ļoti īsu vārdu vai uzvārdu.", Msg.DMsg.MsgButtons.OK, Msg.DMsg.MsgIcons.Exclamation, "")
-        ElseIf Not Login.CheckPassword(TextBox4.Text) Then
-            Msg.DMsg.ShowMessage(WelvadexVersija, Environment.NewLine & "Jūsu ievadītā parole nav derīga!" &
-                                 Environment.NewLine & "Lūdzu ņemt vērā ieteikumu paroles veidošanā (garums 5-20 un nesatur tukšu atstarpi) !", Msg.DMsg.MsgButtons.OK, Msg.DMsg.MsgIcons.Manual, "")
-        ElseIf Login.AddNewUser(TextBox1.Text.Trim, TextBox2.Text.Trim, TextBox3.Text.Trim, SHA.GenerateSHA256String(TextBox4.Text.Trim), ComboBox1.SelectedIndex) <> -1 Then
+        ElseIf DerigaParole(TextBox4.Text) AndAlso Login.AddNewUser(TextBox1.Text.Trim, TextBox2.Text.Trim, TextBox3.Text.Trim, SHA.GenerateSHA256String(TextBox4.Text.Trim), ComboBox1.SelectedIndex) <> -1 Then
             Close()
         End If
     End Sub

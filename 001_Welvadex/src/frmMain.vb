@@ -91,19 +91,10 @@ Public Class frmMain
     Friend Function Pieslegties() As Boolean
         Dim Email As String = "", Vards As String = "", Uzvards As String = "", Parole As String = ""
         If CInt(Zalktis_DAL.DAL.SelectScalar("frmMain", "SELECT Count(*) from Lietotajs WHERE LomaID = 1")) = 0 Then
-            If InputBoxx("Pirmais administrators", "E-pasta adrese:", Email) <> DialogResult.OK Then Return False
-            If Not Login.DerigaEAdrese(Email) Then
-                Msg.DMsg.ShowMessage(WelvadexVersija, Environment.NewLine & "Jūsu ievadītā email adrese " & Email & " nav derīga! ", Msg.DMsg.MsgButtons.OK, Msg.DMsg.MsgIcons.Manual, "")
-                Return False
-            End If
+            If InputBoxx("Pirmais administrators", "E-pasta adrese:", Email) <> DialogResult.OK OrElse Not frmDBUserDetails.DerigaAdrese(Email) Then Return False
             If InputBoxx("Pirmais administrators", "Vārds:", Vards) <> DialogResult.OK Then Return False
             If InputBoxx("Pirmais administrators", "Uzvārds:", Uzvards) <> DialogResult.OK Then Return False
-            If InputBoxx("Pirmais administrators", "Parole (5 līdz 20 simboli, bez atstarpēm):", Parole) <> DialogResult.OK Then Return False
-            If Not Login.CheckPassword(Parole) Then
-                Msg.DMsg.ShowMessage(WelvadexVersija, Environment.NewLine & "Jūsu ievadītā parole nav derīga!" &
-                                     Environment.NewLine & "Lūdzu ņemt vērā ieteikumu paroles veidošanā (garums 5-20 un nesatur tukšu atstarpi) !", Msg.DMsg.MsgButtons.OK, Msg.DMsg.MsgIcons.Manual, "")
-                Return False
-            End If
+            If InputBoxx("Pirmais administrators", "Parole (5 līdz 20 simboli, bez atstarpēm):", Parole) <> DialogResult.OK OrElse Not frmDBUserDetails.DerigaParole(Parole) Then Return False
             If Login.AddFirstAdminLietotajs(Email, Vards, Uzvards, SHA.GenerateSHA256String(Parole)) = -1 Then Return False
         End If
 
