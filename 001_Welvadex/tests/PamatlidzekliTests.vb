@@ -273,6 +273,28 @@ Public Class PamatlidzekliTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' Issue 25: Mono prints every page on the paper of the PrintDocument's default page settings,
+    ''' which the card (arpl2) turns to landscape and the group list (arplgrupa) leaves portrait.
+    ''' </summary>
+    <Fact>
+    Public Sub UzskaitesKartiteDrukajasGuleniski()
+        TrisKartites()
+        Formas.frmplatskaites.Show()
+        Dim Guleniski = Function(Drukat As Action) As Boolean
+                            Using d As New Dialogi()
+                                Drukat()
+                            End Using
+                            Dim Skats = Formas.frmMain.MdiChildren.OfType(Of PrePrintForm).Last()
+                            Using pd = GrapeCity.ActiveReports.PrintExtension.PrintDocumentOf(Skats.Viewer1.Document)
+                                Skats.Close()
+                                Return pd.DefaultPageSettings.Landscape
+                            End Using
+                        End Function
+        Assert.True(Guleniski(Sub() Nospiest(Formas.frmplatskaites, "Command2_Click")))
+        Assert.False(Guleniski(Sub() Formas.frmplgrupa.ToolStripButton5.PerformClick()))
+    End Sub
+
     <Fact>
     Public Sub PamatlidzekluAtskaites()
         Dim Saraksts = TrisKartites()

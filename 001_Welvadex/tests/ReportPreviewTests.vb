@@ -92,18 +92,28 @@ Public Class ReportPreviewTests
         End Using
     End Sub
 
-    ''' <summary>The texts that a PDF's content streams show, decoded through the font's Differences.</summary>
+    ''' <summary>The Adobe glyph names of the report texts' characters beyond ASCII.</summary>
+    Private Shared ReadOnly GlyphChars As New Dictionary(Of String, Char) From {
+        {"amacron", "ā"c}, {"imacron", "ī"c}, {"emacron", "ē"c}, {"ncommaaccent", "ņ"c}, {"lcommaaccent", "ļ"c}, {"scaron", "š"c}, {"kcommaaccent", "ķ"c},
+        {"umacron", "ū"c}, {"gcommaaccent", "ģ"c}, {"ccaron", "č"c}, {"zcaron", "ž"c}, {"Emacron", "Ē"c}, {"Amacron", "Ā"c}, {"Imacron", "Ī"c},
+        {"Ncommaaccent", "Ņ"c}, {"Scaron", "Š"c}, {"Kcommaaccent", "Ķ"c}, {"Euro", "€"c}, {"radical", "√"c}, {"twosuperior", "²"c}, {"onesuperior", "¹"c}}
+
+    ''' <summary>
+    ''' The texts that a PDF's content streams show, decoded through the font's Differences. Issue 25:
+    ''' a viewer's substitute Helvetica draws only glyphs with standard names, so a uniXXXX name fails here.
+    ''' </summary>
     Private Shared Function PdfTexts(path As String) As List(Of String)
         Dim pdf = Encoding.GetEncoding(28591).GetString(File.ReadAllBytes(path))
         Dim names = Regex.Match(pdf, "/Differences \[128 ([^\]]*)\]").Groups(1).Value.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
         Return Regex.Matches(pdf, "\(((?:\\.|[^\\)])*)\) Tj").Cast(Of Match)().Select(
             Function(m) String.Concat(Regex.Unescape(m.Groups(1).Value.Replace("\(", "(").Replace("\)", ")")).Select(
-                Function(c) If(AscW(c) >= 128, ChrW(Convert.ToInt32(names(AscW(c) - 128).Substring(4), 16)), c)))).ToList()
+                Function(c) If(AscW(c) >= 128, GlyphChars(names(AscW(c) - 128).Substring(1)), c)))).ToList()
     End Function
 
     <Fact>
     Public Sub PreviewExportsTheListAsTextPdfAndTiff()
         Dim splash = FillSplash(3)
+        splash.DataGridView1.Rows.Add("ķēniņš, ūdru, čiekuri, žīguri, ļaudis, ģimene", "ĒĀĪŅŠĶ € √ ² ¹")
         Dim folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
         Directory.CreateDirectory(folder)
         Dim files As New Queue(Of String)({"list.TXT", "list.PDF", "list.tif"}.Select(Function(n) Path.Combine(folder, n)))
@@ -146,6 +156,8 @@ Public Class ReportPreviewTests
         Assert.StartsWith("%PDF-1.7", File.ReadAllText(pdf, Encoding.GetEncoding(28591)))
         Assert.Contains("Uzņēmums 2", PdfTexts(pdf))
         Assert.Contains("Datubāzes atrašanās vieta", PdfTexts(pdf))
+        Assert.Contains("ķēniņš, ūdru, čiekuri, žīguri, ļaudis, ģimene", PdfTexts(pdf))
+        Assert.Contains("ĒĀĪŅŠĶ € √ ² ¹", PdfTexts(pdf))
 
         ' The TIF button hands the pages to 002's TiffExportService. Mono's libgdiplus can't set
         ' property items on an in-memory bitmap, so there the export fails in TiffTagWriter, the

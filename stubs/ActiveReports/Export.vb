@@ -79,14 +79,21 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
 
     ''' <summary>
     ''' A PDF with one page a page, each text at its place in Helvetica. Characters beyond ASCII get
-    ''' codes 128-255 through the font encoding's Differences, named uniXXXX. No font is embedded,
-    ''' so the file has the version's header but is not PDF/A conformant.
+    ''' codes 128-255 through the font encoding's Differences, under their standard glyph names (those
+    ''' that a viewer's substitute for the font draws) where GlyphNames has them, else as uniXXXX. No
+    ''' font is embedded, so the file has the version's header but is not PDF/A conformant.
     ''' </summary>
     Public Class PdfExport
         Inherits Global.GrapeCity.ActiveReports.Export.SectionExport
 
         Public Property Version As PdfVersion
         Public Property NeverEmbedFonts As String = ""
+
+        ''' <summary>The characters beyond ASCII of the program's report texts.</summary>
+        Private Shared ReadOnly GlyphNames As New Dictionary(Of Char, String) From {
+            {"ā"c, "amacron"}, {"ī"c, "imacron"}, {"ē"c, "emacron"}, {"ņ"c, "ncommaaccent"}, {"ļ"c, "lcommaaccent"}, {"š"c, "scaron"}, {"ķ"c, "kcommaaccent"},
+            {"ū"c, "umacron"}, {"ģ"c, "gcommaaccent"}, {"č"c, "ccaron"}, {"ž"c, "zcaron"}, {"Ē"c, "Emacron"}, {"Ā"c, "Amacron"}, {"Ī"c, "Imacron"},
+            {"Ņ"c, "Ncommaaccent"}, {"Š"c, "Scaron"}, {"Ķ"c, "Kcommaaccent"}, {"€"c, "Euro"}, {"√"c, "radical"}, {"²"c, "twosuperior"}, {"¹"c, "onesuperior"}}
 
         Public Overrides Sub Export(document As SectionDocument, filePath As String)
             Dim codes As New Dictionary(Of Char, Integer)
@@ -115,7 +122,7 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
             Next
             objects(1) = "<< /Type /Pages /Kids [" & String.Join(" ", kids) & "] /Count " & kids.Count & " >>"
             objects(2) = "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica /Encoding << /Type /Encoding /BaseEncoding /WinAnsiEncoding /Differences [128 " &
-                String.Join(" ", codes.OrderBy(Function(kv) kv.Value).Select(Function(kv) "/uni" & AscW(kv.Key).ToString("X4"))) & "] >> >>"
+                String.Join(" ", codes.OrderBy(Function(kv) kv.Value).Select(Function(kv) "/" & If(GlyphNames.ContainsKey(kv.Key), GlyphNames(kv.Key), "uni" & AscW(kv.Key).ToString("X4")))) & "] >> >>"
             Dim latin1 = Encoding.GetEncoding(28591)
             Using stream = File.Create(filePath)
                 Dim write = Sub(text As String)

@@ -299,26 +299,35 @@ Namespace GrapeCity.ActiveReports
     ''' <summary>Prints a document's pages.</summary>
     Public Module PrintExtension
         Public Function Print(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, showPrintDialog As Boolean, showPrintProgressDialog As Boolean, usePrintingThread As Boolean) As Boolean
-            Using pd As New Drawing.Printing.PrintDocument
-                If document.Printer.PrinterName <> "" Then pd.PrinterSettings.PrinterName = document.Printer.PrinterName
+            Using pd = PrintDocumentOf(document)
                 If showPrintDialog Then
                     Using dialog As New Windows.Forms.PrintDialog With {.Document = pd}
                         If dialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Return False
                     End Using
                 End If
                 If Not showPrintProgressDialog Then pd.PrintController = New Drawing.Printing.StandardPrintController
-                ' One printed page a page.
-                Dim index = 0
-                AddHandler pd.QueryPageSettings, Sub(s, e) e.PageSettings.Landscape = document.Pages(index).Orientation = PageOrientation.Landscape
-                AddHandler pd.PrintPage,
-                    Sub(s, e)
-                        PrintPage(document.Pages(index), e.Graphics)
-                        index += 1
-                        e.HasMorePages = index < document.Pages.Count
-                    End Sub
                 If document.Pages.Count > 0 Then pd.Print()
             End Using
             Return True
+        End Function
+
+        ''' <summary>
+        ''' A PrintDocument that prints one page a page. Mono's printing takes the paper's orientation
+        ''' from the default page settings alone, so they are turned as the first page is.
+        ''' </summary>
+        Friend Function PrintDocumentOf(document As Global.GrapeCity.ActiveReports.Document.SectionDocument) As Drawing.Printing.PrintDocument
+            Dim pd As New Drawing.Printing.PrintDocument
+            If document.Printer.PrinterName <> "" Then pd.PrinterSettings.PrinterName = document.Printer.PrinterName
+            If document.Pages.Count > 0 Then pd.DefaultPageSettings.Landscape = document.Pages(0).Orientation = PageOrientation.Landscape
+            Dim index = 0
+            AddHandler pd.QueryPageSettings, Sub(s, e) e.PageSettings.Landscape = document.Pages(index).Orientation = PageOrientation.Landscape
+            AddHandler pd.PrintPage,
+                Sub(s, e)
+                    PrintPage(document.Pages(index), e.Graphics)
+                    index += 1
+                    e.HasMorePages = index < document.Pages.Count
+                End Sub
+            Return pd
         End Function
 
         ''' <summary>Draws a page on a printer's Graphics, in points (see Page.Draw).</summary>
