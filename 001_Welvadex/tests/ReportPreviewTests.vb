@@ -92,11 +92,13 @@ Public Class ReportPreviewTests
         End Using
     End Sub
 
-    ''' <summary>The Adobe glyph names of the report texts' characters beyond ASCII.</summary>
+    ''' <summary>The Adobe glyph names of the report texts' characters beyond ASCII, the Latvian alphabet's, its quotes and dashes.</summary>
     Private Shared ReadOnly GlyphChars As New Dictionary(Of String, Char) From {
         {"amacron", "ā"c}, {"imacron", "ī"c}, {"emacron", "ē"c}, {"ncommaaccent", "ņ"c}, {"lcommaaccent", "ļ"c}, {"scaron", "š"c}, {"kcommaaccent", "ķ"c},
         {"umacron", "ū"c}, {"gcommaaccent", "ģ"c}, {"ccaron", "č"c}, {"zcaron", "ž"c}, {"Emacron", "Ē"c}, {"Amacron", "Ā"c}, {"Imacron", "Ī"c},
-        {"Ncommaaccent", "Ņ"c}, {"Scaron", "Š"c}, {"Kcommaaccent", "Ķ"c}, {"Euro", "€"c}, {"radical", "√"c}, {"twosuperior", "²"c}, {"onesuperior", "¹"c}}
+        {"Ncommaaccent", "Ņ"c}, {"Scaron", "Š"c}, {"Kcommaaccent", "Ķ"c}, {"Euro", "€"c}, {"radical", "√"c}, {"twosuperior", "²"c}, {"onesuperior", "¹"c},
+        {"Zcaron", "Ž"c}, {"Ccaron", "Č"c}, {"Umacron", "Ū"c}, {"Lcommaaccent", "Ļ"c}, {"Gcommaaccent", "Ģ"c}, {"quotedblbase", "„"c}, {"quotedblright", ChrW(&H201D)},
+        {"quotedblleft", ChrW(&H201C)}, {"endash", "–"c}, {"emdash", "—"c}}
 
     ''' <summary>
     ''' The texts that a PDF's content streams show, decoded through the font's Differences. Issue 25:
@@ -114,6 +116,9 @@ Public Class ReportPreviewTests
     Public Sub PreviewExportsTheListAsTextPdfAndTiff()
         Dim splash = FillSplash(3)
         splash.DataGridView1.Rows.Add("ķēniņš, ūdru, čiekuri, žīguri, ļaudis, ģimene", "ĒĀĪŅŠĶ € √ ² ¹")
+        ' VB reads “ and ” as its own quote mark, so they come in by code.
+        Dim latvianName = "SIA „Žubīte" & ChrW(&H201D) & " – Čakste Ūdre Ļoti Ģirts — " & ChrW(&H201C)
+        splash.DataGridView1.Rows.Add(latvianName, "")
         Dim folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
         Directory.CreateDirectory(folder)
         Dim files As New Queue(Of String)({"list.TXT", "list.PDF", "list.tif"}.Select(Function(n) Path.Combine(folder, n)))
@@ -158,6 +163,7 @@ Public Class ReportPreviewTests
         Assert.Contains("Datubāzes atrašanās vieta", PdfTexts(pdf))
         Assert.Contains("ķēniņš, ūdru, čiekuri, žīguri, ļaudis, ģimene", PdfTexts(pdf))
         Assert.Contains("ĒĀĪŅŠĶ € √ ² ¹", PdfTexts(pdf))
+        Assert.Contains(latvianName, PdfTexts(pdf))
 
         ' The TIF button hands the pages to 002's TiffExportService. Mono's libgdiplus can't set
         ' property items on an in-memory bitmap, so there the export fails in TiffTagWriter, the

@@ -89,11 +89,13 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
         Public Property Version As PdfVersion
         Public Property NeverEmbedFonts As String = ""
 
-        ''' <summary>The characters beyond ASCII of the program's report texts.</summary>
+        ''' <summary>The characters beyond ASCII of the program's report texts, the rest of the Latvian alphabet, its quotes and dashes.</summary>
         Private Shared ReadOnly GlyphNames As New Dictionary(Of Char, String) From {
             {"ā"c, "amacron"}, {"ī"c, "imacron"}, {"ē"c, "emacron"}, {"ņ"c, "ncommaaccent"}, {"ļ"c, "lcommaaccent"}, {"š"c, "scaron"}, {"ķ"c, "kcommaaccent"},
             {"ū"c, "umacron"}, {"ģ"c, "gcommaaccent"}, {"č"c, "ccaron"}, {"ž"c, "zcaron"}, {"Ē"c, "Emacron"}, {"Ā"c, "Amacron"}, {"Ī"c, "Imacron"},
-            {"Ņ"c, "Ncommaaccent"}, {"Š"c, "Scaron"}, {"Ķ"c, "Kcommaaccent"}, {"€"c, "Euro"}, {"√"c, "radical"}, {"²"c, "twosuperior"}, {"¹"c, "onesuperior"}}
+            {"Ņ"c, "Ncommaaccent"}, {"Š"c, "Scaron"}, {"Ķ"c, "Kcommaaccent"}, {"€"c, "Euro"}, {"√"c, "radical"}, {"²"c, "twosuperior"}, {"¹"c, "onesuperior"},
+            {"Ž"c, "Zcaron"}, {"Č"c, "Ccaron"}, {"Ū"c, "Umacron"}, {"Ļ"c, "Lcommaaccent"}, {"Ģ"c, "Gcommaaccent"}, {"„"c, "quotedblbase"}, {ChrW(&H201D), "quotedblright"},
+            {ChrW(&H201C), "quotedblleft"}, {"–"c, "endash"}, {"—"c, "emdash"}}
 
         Public Overrides Sub Export(document As SectionDocument, filePath As String)
             Dim codes As New Dictionary(Of Char, Integer)
