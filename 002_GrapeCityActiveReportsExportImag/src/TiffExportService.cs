@@ -101,10 +101,10 @@ namespace GrapeCity.ActiveReports.Export.Image.Win
 					}
 					catch (Exception)
 					{
-						// A page that fails to draw is skipped with no frame. The bitmap created
-						// for it is not disposed here, and isFirstPage stays true until a page
-						// draws.
-						continue;
+						// A page that fails to draw stops the export. The bitmap created for it is
+						// disposed before the error is passed to the caller.
+						bmp.Dispose();
+						throw;
 					}
 				}
 

@@ -157,6 +157,21 @@ namespace GrapeCity.ActiveReports.Export.Image.Win.Tests
 		}
 
 		/// <summary>
+		/// A page that fails to draw, here one that the given document does not hold, stops the
+		/// export with its error instead of being left out of the file.
+		/// </summary>
+		[Fact]
+		public void PageThatFailsToDrawStopsTheExport()
+		{
+			SectionDocument otherReport = TwoPageReport(PageOrientation.Portrait);
+			MemoryStream output = new MemoryStream();
+
+			Assert.Throws<InvalidOperationException>(() =>
+				new TiffExportService().Export(new ExportSettings(), otherReport.Pages.Cast<IFilteredPage>(), new SectionDocument(), "", output));
+			Assert.Equal(0, output.Length);
+		}
+
+		/// <summary>
 		/// Draws the report's pages and saves them as one multi-frame TIFF. On Mono, libgdiplus
 		/// refuses Image.SetPropertyItem on the in-memory first frame (TiffTagWriter), so the export
 		/// ends there before anything is written; where it runs through, the file has both pages.
