@@ -1,5 +1,5 @@
 ''' <summary>
-''' The layouts of the VAT returns' prints (issue 15), on the forms of the older declarations'
+''' The layouts of the VAT returns' prints, on the forms of the older declarations'
 ''' prints (PvnVecasAtskaites) under each report's own control names: the returns of 2018-2022
 ''' (DataSectionReport3), 2022+ (LabelReport2) and 2013-2017 (DataSectionReport), and the PVN1 annex
 ''' parts I, II and III of each.

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports GrapeCity.ActiveReports.SectionReportModel
 
 ''' <summary>
-''' The layouts of the older VAT declarations' prints (issue 16). The three declaration prints
+''' The layouts of the older VAT declarations' prints. The three declaration prints
 ''' (LabelReport, LabelGridReport, LabelLayoutReport) share one form, and the five PVN1 annex prints
 ''' (DataReport, DataSectionReport4/5/6, SummaryReport) another, each under its own control names:
 ''' a control placed here goes into the report's member of the same name where the report declares

@@ -1,7 +1,7 @@
 Imports TenTec.Windows.iGridLib
 
 ''' <summary>
-''' What the forms of the older VAT declarations (issue 16) share, exactly as their prints read them:
+''' What the forms of the older VAT declarations share, exactly as their prints read them:
 ''' the year (ComboBox1) and the period (ComboBox2: months, then quarters and half-years, as the
 ''' prints read SelectedIndex), the rows in IGrid1, and a button a print, which runs the report on
 ''' the form's entries and shows it in PrePrintForm. The user enters the values; the form keeps no

@@ -1,7 +1,7 @@
 Imports TenTec.Windows.iGridLib
 
 ''' <summary>
-''' Issue 13: the payroll screen (frmalguatskaites, opened from frmMain's Algas menu), its calculation
+''' The payroll screen (frmalguatskaites, opened from frmMain's Algas menu), its calculation
 ''' from the employees' settings, their timesheets and AlguLikmes, and the eight payroll prints.
 ''' </summary>
 Public Class AlgasTests

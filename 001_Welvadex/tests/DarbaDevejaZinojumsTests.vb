@@ -1,7 +1,7 @@
 Imports TenTec.Windows.iGridLib
 
 ''' <summary>
-''' Issue 14: the monthly employer report (frmalguatskaitesVSAOI, opened from frmMain's Algas menu),
+''' The monthly employer report (frmalguatskaitesVSAOI, opened from frmMain's Algas menu),
 ''' computed from pay lists that the payroll screen calculates and from timesheets that their editor
 ''' saves, split by VSAOI rate group, edited, printed in each period's layout and exported for the EDS.
 ''' </summary>

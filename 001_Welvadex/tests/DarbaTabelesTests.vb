@@ -2,7 +2,7 @@ Imports GrapeCity.ActiveReports.Document.Section
 Imports GrapeCity.ActiveReports.SectionReportModel
 
 ''' <summary>
-''' Issue 12: the timesheet list (frmalgastabele, opened from frmMain's Algas menu), its editor
+''' The timesheet list (frmalgastabele, opened from frmMain's Algas menu), its editor
 ''' frmalgastabelej1 and the two timesheet prints, driven through their own handlers on a fresh
 ''' company database whose employees are clients of Tips 3.
 ''' </summary>

@@ -148,7 +148,7 @@ Public Class DokumentuTests
         Assert.Equal({"1 1 čeks", "2 1 čeks", "3 2 "}, Tabula("SELECT * FROM Hronopaligs ORDER BY HronoID").Select(Function(r) r("HronoID") & " " & r("Dokumentaveids") & " " & r("Kasepielikums")))
     End Sub
 
-    ''' <summary>Issue 21: the order's texts whose style names no font size print at 10 pt.</summary>
+    ''' <summary>The order's texts whose style names no font size print at 10 pt.</summary>
     <Fact>
     Public Sub OrderaTekstiBezFontaIzmeraIr10pt()
         Klients("SIA Koks")

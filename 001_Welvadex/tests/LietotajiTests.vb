@@ -1,4 +1,4 @@
-''' <summary>Issue 7: the users of the company database, through frmDBUsers' and frmDBUserDetails' handlers.</summary>
+''' <summary>The users of the company database, through frmDBUsers' and frmDBUserDetails' handlers.</summary>
 Public Class LietotajiTests
 
     Private Shared Function Pievienot(Epasts As String, Vards As String, Uzvards As String, Loma As Integer, Parole As String) As List(Of String)

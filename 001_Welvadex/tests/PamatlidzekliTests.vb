@@ -1,7 +1,7 @@
 Imports GrapeCity.ActiveReports.Document.Section
 
 ''' <summary>
-''' Issue 10, fixed assets: groups (frmplgrupa), cards (frmplsaraksts, frmpl), depreciation (frmplnol)
+''' Fixed assets: groups (frmplgrupa), cards (frmplsaraksts, frmpl), depreciation (frmplnol)
 ''' and the asset reports (frmplgrupa, frmplsaraksts, frmplatskaites), each through its own handlers.
 ''' </summary>
 Public Class PamatlidzekliTests
@@ -260,7 +260,7 @@ Public Class PamatlidzekliTests
         Assert.All({"10", "Ēkas", "1", "6000.00", "150.00", "5850.00", "20", "Iekārtas", "2", "1700.00", "100.00", "1600.00", "3", "7700.00", "250.00", "7450.00"}, Sub(t) Assert.Contains(t, Teksti))
     End Sub
 
-    ''' <summary>Issue 21: arpl2 and arpl3 for all the cards print one card each, its entries above its details.</summary>
+    ''' <summary>arpl2 and arpl3 for all the cards print one card each, its entries above its details.</summary>
     <Fact>
     Public Sub UzskaitesKartiteKatramPamatlidzeklim()
         TrisKartites()
@@ -274,7 +274,7 @@ Public Class PamatlidzekliTests
     End Sub
 
     ''' <summary>
-    ''' Issue 25: Mono prints every page on the paper of the PrintDocument's default page settings,
+    ''' Mono prints every page on the paper of the PrintDocument's default page settings,
     ''' which the card (arpl2) turns to landscape and the group list (arplgrupa) leaves portrait.
     ''' </summary>
     <Fact>

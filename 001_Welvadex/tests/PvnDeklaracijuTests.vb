@@ -1,7 +1,7 @@
 Imports TenTec.Windows.iGridLib
 
 ''' <summary>
-''' Issue 15: the VAT returns 2013+ (VatEntryForm), 2018–2022 (VatInputForm) and 2022+ (Frmpvn09),
+''' The VAT returns 2013+ (VatEntryForm), 2018–2022 (VatInputForm) and 2022+ (Frmpvn09),
 ''' each driven through its own buttons on documents posted as the document screens post them: the
 ''' calculation of a period, the annex rows, the print of each tab and the export for the EDS.
 ''' </summary>

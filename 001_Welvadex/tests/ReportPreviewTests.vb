@@ -6,7 +6,7 @@ Imports GrapeCity.ActiveReports.Document.Section
 Imports GrapeCity.ActiveReports.Export.Image.Tiff.Section
 
 ''' <summary>
-''' Issue 4: a report of the program (arsplash, the company list of frmSplash) runs on rows that the
+''' A report of the program (arsplash, the company list of frmSplash) runs on rows that the
 ''' test puts into frmSplash's grid; frmSplash's print button shows it in PrePrintForm, whose export
 ''' buttons write the files.
 ''' </summary>
@@ -57,7 +57,7 @@ Public Class ReportPreviewTests
     End Function
 
     ''' <summary>
-    ''' Issue 21: Mono's PrintDocument draws on the Graphics of a libgdiplus PostScript context (made
+    ''' Mono's PrintDocument draws on the Graphics of a libgdiplus PostScript context (made
     ''' here as it makes it), where PrintExtension.Print lost every text drawn into a rectangle in pixels.
     ''' </summary>
     <Fact>
@@ -101,8 +101,8 @@ Public Class ReportPreviewTests
         {"quotedblleft", ChrW(&H201C)}, {"endash", "–"c}, {"emdash", "—"c}}
 
     ''' <summary>
-    ''' The texts that a PDF's content streams show, decoded through the font's Differences. Issue 25:
-    ''' a viewer's substitute Helvetica draws only glyphs with standard names, so a uniXXXX name fails here.
+    ''' The texts that a PDF's content streams show, decoded through the font's Differences. A
+    ''' viewer's substitute Helvetica draws only glyphs with standard names, so a uniXXXX name fails here.
     ''' </summary>
     Private Shared Function PdfTexts(path As String) As List(Of String)
         Dim pdf = Encoding.GetEncoding(28591).GetString(File.ReadAllBytes(path))

@@ -1,6 +1,6 @@
 Imports System.Diagnostics
 
-''' <summary>Issues 2 and 3: the start, the error log, the company database and the login.</summary>
+''' <summary>The start, the error log, the company database and the login.</summary>
 Public Class SakumsTests
 
     <Fact>

@@ -2,7 +2,7 @@ Imports GrapeCity.ActiveReports.Document.Section
 Imports TenTec.Windows.iGridLib
 
 ''' <summary>
-''' Issue 16: the older VAT declarations and annexes. Each form's print runs its report on the values
+''' The older VAT declarations and annexes. Each form's print runs its report on the values
 ''' entered (or calculated by the VAT return 2018–2022) and the pages carry them, split into character
 ''' boxes where the report does so; a period with no rows prints an empty annex.
 ''' </summary>
