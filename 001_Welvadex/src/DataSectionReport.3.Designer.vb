@@ -1,4 +1,0 @@
-Partial Public Class DataSectionReport
-    Inherits GrapeCity.ActiveReports.SectionReport
-
-End Class

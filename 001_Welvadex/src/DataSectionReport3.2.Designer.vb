@@ -1,4 +1,0 @@
-Partial Public Class DataSectionReport3
-    Inherits GrapeCity.ActiveReports.SectionReport
-
-End Class

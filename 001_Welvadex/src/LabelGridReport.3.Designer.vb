@@ -1,4 +1,0 @@
-Partial Public Class LabelGridReport
-  Inherits GrapeCity.ActiveReports.SectionReport
-
-End Class

@@ -1,5 +1,0 @@
-Partial Public Class LabelLayoutReport
-	Inherits GrapeCity.ActiveReports.SectionReport
-
-
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class LabelReport
-    Inherits GrapeCity.ActiveReports.SectionReport
-
-End Class

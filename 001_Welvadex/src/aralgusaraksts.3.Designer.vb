@@ -1,4 +1,0 @@
-Partial Public Class aralgusaraksts
-    Inherits GrapeCity.ActiveReports.SectionReport
-
-End Class
