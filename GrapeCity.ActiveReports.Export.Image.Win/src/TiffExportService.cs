@@ -191,7 +191,7 @@ namespace GrapeCity.ActiveReports.Export.Image.Win
 				}
 			}
 
-			// The value is null when no page drew, so nothing is written to the stream.
+			// The value is null when there is no page, so nothing is written to the stream.
 			if (tiffImage != null)
 			{
 				tiffImage.SaveAdd(TiffExportService.CreateEncoderParameters(EncoderValue.Flush, exportSettings.CompressionScheme));
