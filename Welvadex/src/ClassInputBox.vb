@@ -7,7 +7,7 @@ Module ClassInputBox
     Public Function ComboInputBox(title As String, promptText As String, ByRef cbindex As Integer, Lists() As String) As DialogResult
         Dim cpResults As DialogResult = Windows.Forms.DialogResult.Cancel
         Try
-            Dim form As New Form()
+            Using tahoma As New System.Drawing.Font("Tahoma", 10), form As New Form()
             Dim label As New Label()
             Dim comboBox As New ComboBox()
             Dim buttonOk As New Button()
@@ -38,7 +38,7 @@ Module ClassInputBox
             buttonOk.Anchor = AnchorStyles.Bottom Or AnchorStyles.Right
             buttonCancel.Anchor = AnchorStyles.Bottom Or AnchorStyles.Right
 
-            form.Font = New System.Drawing.Font("Tahoma", 10)
+            form.Font = tahoma
             label.Font = form.Font
             comboBox.Font = form.Font
             buttonOk.Font = form.Font
@@ -59,6 +59,7 @@ Module ClassInputBox
 
             cpResults = form.ShowDialog()
             cbindex = comboBox.SelectedIndex
+            End Using
 
         Catch ex As Exception
         Finally
