@@ -311,6 +311,8 @@ Kluda:
 Kluda:
 6040:   Call Kluda("Module1", "Function GetTekstsnoTabulasKlientaNotikums; Tips - " & Tips, Erl, Err.Number, Err.Source, Err.Description)
 6050:   Err.Clear()
+        If cmd IsNot Nothing Then cmd.Dispose()
+        If cnn IsNot Nothing Then cnn.Dispose()
     End Function
 
     Friend Function GetAtslega(ByRef pirm As String) As String
@@ -337,7 +339,7 @@ Kluda:
 
     Friend Function ValKurss(ByVal Datums As Date, ByVal Valutaskods As String) As Decimal
         If Valutaskods = "LVL" Then
-            ValKurss = 1
+            If BilancesValuta = "EUR" Then ValKurss = 1 / 0.702804D Else ValKurss = 1
         ElseIf Valutaskods = "EUR" Then
             If BilancesValuta = "EUR" Then
                 ValKurss = 1
@@ -385,6 +387,8 @@ Kluda:
 Kluda:
 10000:  Call Kluda("Module1", "Function Storno", Erl, Err.Number, Err.Source, Err.Description)
 10050:  Err.Clear()
+        If cmd IsNot Nothing Then cmd.Dispose()
+        If cnn IsNot Nothing Then cnn.Dispose()
 10060:  MessageBox.Show("Stornēšana nav izdevies !", "Welvadex", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Function
 
@@ -754,6 +758,8 @@ Kluda:
 80:     MySFD.ShowDialog()
 90:     If MySFD.FileName = "" Then
 100:        MessageBox.Show("Failu nosaukums nav ievadīts. Mēģiniet vēlreiz eksportēt!", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            cmd.Dispose()
+            cnn.Dispose()
 110:        Exit Function
         End If
 200:
@@ -762,6 +768,8 @@ Kluda:
                 "Vai tiešām to (varbūt Jums svarīgo) failu izdzēst, lai vietā ieliktu jaunu Excel failu ar eksportētiem datiem." & vbCrLf & _
                 "Iepriekšēja failu nevar atjaunot!" & vbCrLf & "Iesaku atbildēt NĒ, lai vēl mēģināt ievadīt jaunu faila nosaukumu.", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 230:        If Cipars = 7 Then
+                cmd.Dispose()
+                cnn.Dispose()
 240:            Exit Function
             End If
 260:        Kill(MySFD.FileName)
