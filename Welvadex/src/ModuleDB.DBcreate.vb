@@ -61,6 +61,7 @@ Partial Module ModuleDB
 1270:     End Using
 1271:   End Using
 
+        DBcreate = True
 6000:   Exit Function
 
 ' The partly built file is deleted after logging, so a retry with the same path is not blocked by
@@ -98,6 +99,7 @@ Err_Renamed:
 ' Logs the error with the file and source names, clears the error and reports failure.
 Err_Renamed:
 
+    If ddaEngine IsNot Nothing Then ddaEngine.Dispose()
 9050:   Kluda("ModuleDB", "Function DB_Pakot:" & Fails & ", avots:" & Avots, Erl(), Err.Number, Err.Source, Err.Description)
 
 
@@ -232,7 +234,7 @@ Err_Renamed:
 1040:      If CInt(cmd.ExecuteScalar) > 0 Then
           ' UPDATE
 2100:         cmd.CommandText = " UPDATE KvitsIzlietojums  SET " _
-              & " IesniedzejVeids = @IesniedzejaVeids, " _
+              & " IesniedzejaVeids = @IesniedzejaVeids, " _
               & " KvisuVeids = @KvisuVeids, " _
               & " Grupa = @Grupa, " _
               & " DatumsReg = '" & DatumsReg.ToString("yyyy\-MM\-dd") & "T15:00:00', " _
