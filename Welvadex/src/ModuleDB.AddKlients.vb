@@ -97,8 +97,8 @@ ErrorHandler:
               Err.Source, Err.Description)
 
 9060:
-        ' On error tmp keeps ACdetalaID if the update branch had already set it; otherwise it is
-        ' -1.
+        ' On error -1 is returned.
+        tmp = -1
         Err.Clear()
         Return tmp
 
@@ -106,8 +106,8 @@ ErrorHandler:
 
     ''' <summary>
     ''' Upserts a customer by KlientsID. Returns KlientsID on update, or the new identity on insert.
-    ''' The result is the implicit function variable, which is 0 until assigned, so an error before
-    ''' assignment returns 0. AvotsName is used only in the error log.
+    ''' The result is the implicit function variable, which is 0 until assigned; any logged error
+    ''' returns 0. AvotsName is used only in the error log.
     ''' </summary>
     Public Function AddKlients(ByVal AvotsName As String, ByVal KlientsID As Integer, ByVal Tips As Integer, ByVal Tips1 As Integer, ByVal Uzvards As String, ByVal Vards As String, ByVal ValstsID As String, ByVal PastsID As String, ByVal Pilseta As String,
                                         ByVal Iela As String, ByVal NMR As String, ByVal PVN As String, ByVal Banka As String, ByVal BankasID As String, ByVal Konts As String, ByVal KorBanka As String, ByVal KorBankasID As String, ByVal Dokuments As String) As Integer
@@ -192,6 +192,9 @@ ErrorHandler:
 
 9060:
         Err.Clear()
+        If Cmd IsNot Nothing Then Cmd.Dispose()
+        If Cnn IsNot Nothing Then Cnn.Dispose()
+        AddKlients = 0
         Return AddKlients
     End Function
 
@@ -440,13 +443,17 @@ ErrorHandler:
 2230:
                 cmd.ExecuteNonQuery()
 2231:
-                ' This runs after the update branch as well as after the insert. The result is
-                ' numeric only when @@IDENTITY yields a number; otherwise -1 is returned even
-                ' though the update ran.
-                cmd.CommandText = "SELECT @@IDENTITY"
-                ' ExecuteScalar runs twice here, and the value assigned is from the second call.
-                If IsNumeric(cmd.ExecuteScalar) Then
-                    tmp = cmd.ExecuteScalar
+                ' After an update the ID of a row with the pair is read; after an insert, the new
+                ' identity. A non-numeric result gives -1.
+                If konts > 0 Then
+                    cmd.Parameters.AddWithValue("@KlientsID", KlientsID)
+                    cmd.CommandText = "SELECT KlientaNotikumsID FROM KlientaNotikums WHERE KlientsID = @KlientsID AND KlientaNotikumaTips = @KlientaNotikumaTips"
+                Else
+                    cmd.CommandText = "SELECT @@IDENTITY"
+                End If
+                Dim idValue As Object = cmd.ExecuteScalar
+                If IsNumeric(idValue) Then
+                    tmp = idValue
                 Else
                     tmp = -1
                 End If
