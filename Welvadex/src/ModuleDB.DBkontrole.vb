@@ -434,6 +434,8 @@ Err_:
         Kluda("ModuleDB", "Function_AddSistemZurnals;" & " SistemZurnalsID:" & AddSistemZurnals, Erl, Err.Number, Err.Source, Err.Description)
 9060:
         Err.Clear()
+        If cmm IsNot Nothing Then cmm.Dispose()
+        If cnn IsNot Nothing Then cnn.Dispose()
 
     End Function
 
