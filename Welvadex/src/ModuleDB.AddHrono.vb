@@ -293,8 +293,9 @@ ErrorHandler:
         Exit Function
 ErrorHandler:
 10000:
-        ' Logs the line ID and error details. Unlike the other routines, this handler does not
-        ' reset the result itself.
+        ' Logs the line ID and error details. Like the other routines, this handler resets the
+        ' result to -1.
+        AddHronoGram = -1
         Kluda("Module1", "Function_addHronoGram - HronoGramID: " & HronoGramID & " - ", Erl, Err.Number, Err.Source, Err.Description)
 10060:
         Err.Clear()
