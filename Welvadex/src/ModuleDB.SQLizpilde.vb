@@ -76,6 +76,8 @@ Atkl:
 170:    Using cnA As New VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite), cn As New VistaDBCommand("", cnA)
 1010:
 1020:       cnA.Open()
+        Using tr As VistaDBTransaction = cnA.BeginTransaction()
+        cn.Transaction = tr
 1030:       cn.CommandText = "DELETE FROM Hronopaligs WHERE HronoID = " & HronoID
 1040:       cn.ExecuteNonQuery()
 1090:       sql = "INSERT INTO Hronopaligs (" _
@@ -146,6 +148,8 @@ Atkl:
 2200:       cn.ExecuteNonQuery()
 2232:       cn.CommandText = "SELECT @@IDENTITY"
 2240:       AddHronopaligs = cn.ExecuteScalar
+        tr.Commit()
+        End Using
 2250:   End Using
 
 2260:   Return AddHronopaligs

@@ -62,6 +62,10 @@ Namespace VistaDB.Provider
             Db.Open()
         End Sub
 
+        Public Function BeginTransaction() As VistaDBTransaction
+            Return New VistaDBTransaction With {.Tx = Db.BeginTransaction()}
+        End Function
+
         Public Sub Close()
             If Db Is Nothing Then Return
             Db.Dispose()
@@ -71,6 +75,20 @@ Namespace VistaDB.Provider
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
             If disposing Then Close()
             MyBase.Dispose(disposing)
+        End Sub
+    End Class
+
+    ''' <summary>Disposed without Commit, the transaction rolls back.</summary>
+    Public Class VistaDBTransaction
+        Implements IDisposable
+        Friend Tx As SqliteTransaction
+
+        Public Sub Commit()
+            Tx.Commit()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Tx.Dispose()
         End Sub
     End Class
 
@@ -117,6 +135,7 @@ Namespace VistaDB.Provider
 
         Public Property CommandText As String
         Public Property Connection As VistaDBConnection
+        Public Property Transaction As VistaDBTransaction
         Public ReadOnly Property Parameters As New VistaDBParameterCollection
 
         Public Function ExecuteNonQuery() As Integer
@@ -160,6 +179,7 @@ Namespace VistaDB.Provider
                 If declared.Success Then statement = "SELECT " & declared.Groups(2).Value
                 For Each s As String In Sql.Translate(statement, Connection.Db)
                     Using c As New SqliteCommand(s, Connection.Db)
+                        If Transaction IsNot Nothing Then c.Transaction = Transaction.Tx
                         For Each v As KeyValuePair(Of String, Object) In values
                             If Regex.IsMatch(s, Regex.Escape(v.Key) & "(?!\w)", RegexOptions.IgnoreCase) Then c.Parameters.AddWithValue(v.Key, v.Value)
                         Next
