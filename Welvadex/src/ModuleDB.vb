@@ -1766,6 +1766,7 @@ Partial Module ModuleDB
 9070:       End Using
 9080:   End Using
 
+9090:   DBupdate = True
 9100:   Exit Function
 ' Any failing command, in the guard or in any step, lands here, and no later step runs in this
 ' call.
