@@ -121,7 +121,7 @@ Kļūda:
         Dim varzona As String = ""
         'Save the file dialog
 30:
-        Dim saveFileDialog1 As New SaveFileDialog
+        Using saveFileDialog1 As New SaveFileDialog
 100:    saveFileDialog1.AddExtension = True
 110:    saveFileDialog1.DefaultExt = teksts
 120:    saveFileDialog1.Filter = "Fails (*." & teksts & ")|*." & teksts
@@ -130,6 +130,7 @@ Kļūda:
 131:    Application.DoEvents()
 
 140:    varzona = saveFileDialog1.FileName
+        End Using
 
 9000:   Return varzona
 ' On failure the result is whatever was captured before the error, usually an empty string, which
