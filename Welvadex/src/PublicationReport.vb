@@ -71,6 +71,7 @@ Xatom:
 Xatom:
 9020:     Kluda(Me.Name, "FetchData", Erl(), CStr(Err.Number), Err.Source, Err.Description)
 9030:     Err.Clear()
+9040:     eArgs.EOF = True
 
 
     End Sub
