@@ -62,6 +62,7 @@ Paraugs:
 Paraugs:
 9020:		Kluda(Me.Name, "FetchData", Erl(), Err.Number, Err.Source, Err.Description)
 9030:		Err.Clear()
+		eArgs.EOF = True
 	End Sub
 
 End Class
