@@ -6,8 +6,10 @@ Module TextInputBoxes
     ''' </summary>
     Public Function InputBoxx(title As String, promptText As String, ByRef value As String) As DialogResult
         Dim cpResults As DialogResult = Windows.Forms.DialogResult.Cancel
+        Dim form As Form = Nothing
+        Dim dialogFont As System.Drawing.Font = Nothing
         Try
-            Dim form As New Form()
+            form = New Form()
             Dim label As New Label()
             Dim textBox As New TextBox()
             Dim buttonOk As New Button()
@@ -32,7 +34,8 @@ Module TextInputBoxes
             buttonOk.Anchor = AnchorStyles.Bottom Or AnchorStyles.Right
             buttonCancel.Anchor = AnchorStyles.Bottom Or AnchorStyles.Right
 
-            form.Font = New System.Drawing.Font("Tahoma", 10)
+            dialogFont = New System.Drawing.Font("Tahoma", 10)
+            form.Font = dialogFont
             label.Font = form.Font
             textBox.Font = form.Font
             buttonOk.Font = form.Font
@@ -54,7 +57,8 @@ Module TextInputBoxes
             value = textBox.Text
         Catch ex As Exception
         Finally
-
+            If form IsNot Nothing Then form.Dispose()
+            If dialogFont IsNot Nothing Then dialogFont.Dispose()
         End Try
         Return cpResults
     End Function
