@@ -452,6 +452,8 @@ ErrorHandler:
 
 751:    PvnSummaryGrid.Rows.AutoHeight()
 
+752:    Me.Cursor = Cursors.Default
+
 9560:   Exit Sub
 ErrorHandler:
 9580:   Me.Cursor = Cursors.Default
