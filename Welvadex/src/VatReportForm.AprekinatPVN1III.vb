@@ -108,9 +108,11 @@ Partial Friend Class VatInputForm
                         sqlDat = " AND DokDatums >= '" & Gads & "-07-01T00:00:00' "
                         sqlDat = sqlDat & " AND DokDatums <= '" & Gads & "-12-31T23:59:59' "
                     ' Reached when nothing is selected (index -1) or for an index above 17. The
-                    ' message does not stop the procedure, and sqlDat stays unset.
+                    ' message is followed by restoring the cursor and leaving the procedure.
                     Case Else
                         MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
 
                 End Select
 
