@@ -74,6 +74,8 @@ Partial Class VatInputForm
 320:
                     Case Else
 330:                        MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
 340:
                 End Select
 350:
@@ -177,6 +179,7 @@ ERRHAND:
 420:
             Case Else
 430:                MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                Exit Function
 440:
         End Select
 450:
