@@ -22,14 +22,14 @@ ERRORS:
     End Sub
 
     ''' <summary>
-    ''' Cells in columns 0, 1, 3 and 6, and cells whose back colour matches the horizontal grid line
+    ''' Cells in columns 0, 1, 3 and 5, and cells whose back colour matches the horizontal grid line
     ''' colour, are committed unchanged.
     ''' </summary>
     Private Sub IGrid1_BeforeCommitEdit1(sender As Object, e As iGBeforeCommitEditEventArgs) Handles IGridPVN.BeforeCommitEdit
 
 10:     On Error GoTo errs
 
-20:     If e.ColIndex = 0 Or e.ColIndex = 1 Or e.ColIndex = 3 Or e.ColIndex = 6 Or IGridPVN.Cells(e.RowIndex, e.ColIndex).BackColor.Equals(IGridPVN.GridLines.Horizontal.Color) Then
+20:     If e.ColIndex = 0 Or e.ColIndex = 1 Or e.ColIndex = 3 Or e.ColIndex = 5 Or IGridPVN.Cells(e.RowIndex, e.ColIndex).BackColor.Equals(IGridPVN.GridLines.Horizontal.Color) Then
 30:         Exit Sub
         End If
 40:     If Not IsNumeric(e.NewText) Then
