@@ -12,7 +12,7 @@ Partial Class VatInputForm
     ''' </summary>
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
 10:     On Error GoTo InError
-11:     If CInt(ComboBox1.Text) < 2013 Then
+11:     If CInt(ComboBox1.Text) < 2018 Then
 12:         MessageBox.Show("Šis eksporta variants ir spēkā sākot ar 2018.gada 1.janvāri! Eksports netiks veikts!", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
 13:         Exit Sub
         End If
@@ -43,7 +43,7 @@ Partial Class VatInputForm
             If CStr(IGridPVN1I.Cells(i, "DarVeids").Value) = "T" Or CStr(IGridPVN1I.Cells(i, "DarVeids").Value) = "N" Or CStr(IGridPVN1I.Cells(i, "DarVeids").Value) = "K" Then
                 'nepārbauda vairs kontrāgenta numuru, jo tas ir jau objekta īpašumos
             Else
-54:             If (CStr(IGridPVN1I.Cells(i, "2").Value)).Length < 3 Then
+54:             If Len(CStr(IGridPVN1I.Cells(i, "2").Value)) < 3 Then
 55:                 MessageBox.Show("PVN1 I.daļas sarakstā darījuma partnerim nav norādīts PVN numurs!", "d", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 56:                 IGridPVN1I.SetCurCell(i, "2")
 57:                 IGridPVN1I.Cells(i, "2").EnsureVisible()
@@ -178,17 +178,20 @@ Partial Class VatInputForm
 
 2174:           xwr.WriteElementString("TaksPusgads", CStr(Me.ComboBox2.SelectedIndex - 15))
 2175:
-            ' This branch also covers SelectedIndex -1, when no period is chosen. It only shows a
-            ' message, and the file is written on without any period element.
+            ' This branch also covers SelectedIndex -1, when no period is chosen. It shows a
+            ' message, then closes and removes the started file and stops the export.
             Case Else
 2176:           MessageBox.Show("Kļūda case izvēlē !!!!")
+                xwr.Close()
+                My.Computer.FileSystem.DeleteFile(s)
+                Exit Sub
 2177:   End Select
 
 2190:   xwr.WriteElementString("NmrKods", Strings.Right(xmlTekstaParbaude(GetAtslega("NMR")), 11))
 2210:   xwr.WriteElementString("SummaParm", xmlCiparuParbaude(Val(TextBox3.Text)))
 2220:   xwr.WriteElementString("ParmaksUzKontu", IIf(CheckBox2.Checked, "1", "0"))
 2229:   If CheckBox2.Checked Then
-2230:       xwr.WriteElementString("ParmaksUzKontuSumma", xmlCiparuParbaude(Val(TextBox1.Text)))
+2230:       xwr.WriteElementString("ParmaksUzKontuSumma", xmlCiparuParbaude(CDec(TextBox1.Text)))
 2240:       xwr.WriteElementString("IbanNumurs", Strings.Left(xmlTekstaParbaude(TextBox2.Text.Trim), 21))
 2241:   End If
 
@@ -296,7 +299,7 @@ Partial Class VatInputForm
 5532:       xwr.WriteElementString("VertibaBezPvn", xmlCiparuParbaude(CDec(VatGrid.Cells(i, "Summa").Value)))
 5533:       xwr.WriteElementString("PvnVertiba", xmlCiparuParbaude(CDec(VatGrid.Cells(i, "PVN").Value)))
 5534:       cn = "12345V"
-5535:       If cn.IndexOf(CStr(VatGrid.Cells(i, "6").Value)) <> -1 Then
+5535:       If cn.IndexOf(Convert.ToString(VatGrid.Cells(i, "6").Value)) <> -1 Then
                 ' Kinds 1 to 5 take the country from the first two characters of the partner
                 ' number. The part III pre-check lets only T and X rows through without a number
                 ' of 3 or more characters, so these rows reach Substring with enough length.
@@ -313,7 +316,7 @@ Partial Class VatInputForm
 5538:           xwr.WriteElementString("DpNosaukums", xmlTekstaParbaude(CStr(VatGrid.Cells(i, "1").Value)))
 5539:       End If
 5540:       cn = "12345"
-5541:       If cn.IndexOf(CStr(VatGrid.Cells(i, "6").Value)) <> -1 Then
+5541:       If cn.IndexOf(Convert.ToString(VatGrid.Cells(i, "6").Value)) <> -1 Then
 5542:           xwr.WriteElementString("DarVeids", xmlTekstaParbaude(CStr(VatGrid.Cells(i, "3").Value)))
 5543:           xwr.WriteElementString("DokNumurs", xmlTekstaParbaude(CStr(VatGrid.Cells(i, "7").Value)))
 5544:           xwr.WriteElementString("DokDatums", CDate(VatGrid.Cells(i, "8").Value).ToString("yyyy\-MM\-dd"))
@@ -349,6 +352,10 @@ Partial Class VatInputForm
 ' message is then replaced by this one.
 InError:
 9201:
+        If xwr IsNot Nothing Then
+            xwr.Close()
+            My.Computer.FileSystem.DeleteFile(s)
+        End If
 9210:   MessageBox.Show("Eksports nav izdevies!", "Neizdevusī operācija", MessageBoxButtons.OK, MessageBoxIcon.Error)
 9230:   Kluda("frmpvn08", "ToolStripButton3_Click", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
