@@ -123,10 +123,12 @@ Partial Friend Class Frmpvn09
 120:                        VairumsT3 = " AND DokDatums >= '" & Gads & "-07-01T00:00:00' "
 121:                        VairumsT3 &= " AND DokDatums < '" & Gads & "-12-31T23:59:59' "
 122:
-                    ' VairumsT3 stays empty here, so the query below still runs, without any
-                    ' date condition.
+                    ' VairumsT3 stays empty here, so the report stops instead of running the
+                    ' query without any date condition.
                     Case Else
 123:                        MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                        Cursor = Cursors.Default
+                        Exit Sub
 124:
                 End Select
 131:                VairumsS = "SELECT Hrono.HronoID, DokDatums, Uzvards, Vards, DokKlientsID, Pvn, DokSerija, DokNumurs, DokTips, DokNosaukums, IIF(PVNRezims IN (350,481,482,483,484,485,486,487,488,489),PVNRezims,0) AS RPazime, IIF(PVNRezims IN (310,320,330,350),Summa,0) AS Summ, IIF(PVNRezims IN (410,420,430,450,470,481,482,483,484,485,486,487,488,489),Summa,0) AS PVNSumma FROM Hrono, HronoGram, Klients WHERE Hrono.HronoID = HronoGram.HronoID AND Kontets = 1 " & VairumsT3 & "AND DokKlientsID = KlientsID AND PVNRezims IN (310,320,330,350,410,420,430,450,470,481,482,483,484,485,486,487,488,489)"
@@ -403,6 +405,7 @@ ErrorHandler:
 740:        SummaryGrid.Cols("8").AutoWidth()
 750:        SummaryGrid.Cols("9").AutoWidth()
 751:        SummaryGrid.Rows.AutoHeight()
+            Cursor = Cursors.Default
 9560:       Exit Sub
 ' Same reporting as part I, with the procedure name passed to Kluda.
 ErrorHandler:
