@@ -78,11 +78,11 @@ Partial Friend Class Frmpvn09
 200:                PersonalGrid.Rows.Clear()
 210:                Label3.Text = ""
 220:                Do While rdr.Read
-                    ' sPVNStaTipaKods is not cleared between rows. When Rezim matches none of
-                    ' these codes, the row keeps the previous row's code, or "" on the first
-                    ' row. That happens when a document has only 210 or 220 lines and Rezim is
-                    ' 0. When a document has several of these codes, Max keeps the highest
-                    ' one: 110 and 142 give 142, which gives "48.2".
+                    ' sPVNStaTipaKods is cleared for every row. When Rezim matches none of
+                    ' these codes, the row gets "". That happens when a document has only 210
+                    ' or 220 lines and Rezim is 0. When a document has several of these codes,
+                    ' Max keeps the highest one: 110 and 142 give 142, which gives "48.2".
+                    sPVNStaTipaKods = ""
                     If CInt(rdr.Item("Rezim")) = 110 Then
                         sPVNStaTipaKods = "41"
                     End If
