@@ -13,7 +13,7 @@ Partial Friend Class Frmpvn09
         ' Holds the list of type codes tested with IndexOf when writing PVN1 part III.
         Dim cn As String
 10:     On Error GoTo Kludas_Apstrade
-11:     If CInt(ComboBox1.Text) < 2013 Then
+11:     If CInt(ComboBox1.Text) < 2018 Then
 12:         MessageBox.Show("Šis eksporta variants ir spēkā sākot ar 2018.gada 1.janvāri! Eksports netiks veikts!", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
 13:         Exit Sub
         End If
@@ -396,6 +396,10 @@ Terp:
 ' the last numbered line reached, so errors on unnumbered lines show the number of the line
 ' above them.
 Kludas_Apstrade:
+        If documents IsNot Nothing Then
+            documents.Close()
+            If My.Computer.FileSystem.FileExists(FailaNosaukums) Then My.Computer.FileSystem.DeleteFile(FailaNosaukums)
+        End If
 9210:   MessageBox.Show("Eksports nav izdevies!", "Neizdevusī operācija", MessageBoxButtons.OK, MessageBoxIcon.Error)
 9230:   Kluda("frmpvn09", "ToolStripButton3_Click", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
