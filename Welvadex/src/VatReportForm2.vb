@@ -123,13 +123,14 @@ Partial Friend Class Frmpvn09
 ErrorHandler:
 9030:   kluda("frmpvn09", "AprekinatPVN", Erl.ToString, Err.Number, Err.Source, Err.Description)
 9040:   Err.Clear()
+9050:   IGridPVN.Enabled = True
     End Sub
 
     ''' <summary>
     ''' Sums Summa of posted records (Kontets = 1) whose PVNRezims code is mapped from the return
     ''' row. The query always starts on the 1st of Datums1's month and ends at 23:59:59 on the last
-    ''' day of Datums2's month, using DateSerial with day 0. The result stays -1 if anything fails
-    ''' before a value is assigned.
+    ''' day of Datums2's month, using DateSerial with day 0. If anything fails, the error is logged
+    ''' and raised again to the caller.
     ''' </summary>
     Private Function PVNAtskrindsumma(ByVal rinda As Integer, ByVal Datums1 As Date, ByVal Datums2 As Date) As Decimal
         ' A row with no mapping keeps 0 and so queries PVNRezims = 0. Rows 5201-5209 and 6201-6209
@@ -220,8 +221,9 @@ ErrorHandler:
 9000:   Exit Function
 ' Logged with the row and dates so the failing query can be traced.
 ErrorHandler:
+        Dim KludasNr As Integer = Err.Number, KludasAvots As String = Err.Source, KludasApraksts As String = Err.Description
 9030:   kluda(Me.Name, "Function PVNAtskrindsumma; rinda;datums1;datums2 - " & rinda & " " & Datums1 & " " & Datums2, Erl.ToString, Err.Number, Err.Source, Err.Description)
-9040:   Err.Clear()
+9040:   Err.Raise(KludasNr, KludasAvots, KludasApraksts)
     End Function
 
     ''' <summary>
