@@ -75,10 +75,11 @@ Partial Friend Class VatEntryForm
 100:                    strDatumiVisam = " AND DokDatums >= '" & strGads & "-07-01T00:00:00' "
 110:                    strDatumiVisam = strDatumiVisam & " AND DokDatums <= '" & strGads & "-12-31T23:59:59' "
 111:
-                    ' Any other index shows the message and execution continues with
-                    ' strDatumiVisam empty.
+                    ' Any other index shows the message and the report is not run.
                     Case Else
 112:                    MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & CStr(ComboBox2.SelectedIndex))
+                        Cursor = Cursors.Default
+                        Exit Sub
 113:
                 End Select
 
