@@ -205,7 +205,7 @@ Partial Friend Class VatEntryForm
                     ' Ja kopsumma ir lielāka par robežvērtību,
                     ' pievieno rindu, un atzīmē visas redzamās pirmkodā
                     ' rindas atzīmētas kā V tas nozīmē - Vieno rindu
-2630:               If Kopsumma >= Robezvertiba Then
+2630:               If Kopsumma >= Robezvertiba AndAlso Kopsumma <> 0 Then
 
                         ' Atzīmē visas bažīgās rindas relizēt vienu rindu
 2631:                   For J = I To PersonalLinesGrid.Rows.Count - 1
@@ -239,6 +239,7 @@ Partial Friend Class VatEntryForm
                     End If
                 Next
             End If
+        End If
 
 4470:       Kopsumma = 0
             ' The lump pass runs whether or not merging was on. Every remaining row below the
@@ -279,7 +280,6 @@ Partial Friend Class VatEntryForm
                 End If
 
             End If
-        End If
         ' Beidzas Groups Operācijai
 
 6080:   PersonalLinesGrid.Cols("1").AutoWidth()
@@ -372,8 +372,7 @@ ErrorHandler:
 380:            SQL_Beigas_Grupesana = "Select PVN, Uzvards, Vards, SUM(Summa) AS Summa From (" + SQL_Beigas_Apkopojums + ") GROUP BY PVN, Uzvards, Vards ORDER BY Uzvards, Vards, Pvn"
                 ' The Pvn text is split into a two-character country code and the rest. With fewer
                 ' than two characters neither cell is filled, and with exactly two only the
-                ' country code is. CStr on a null Pvn throws, which ends the fill through the
-                ' error handler.
+                ' country code is. A null Pvn reads as empty text, so neither cell is filled.
                 Dim Summa As Decimal
 
 620:            komSazina.CommandText = SQL_Beigas_Grupesana
@@ -384,12 +383,12 @@ ErrorHandler:
 730:                PVN2_rindinas_pievienosana()
 
 740:                IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "Klients").Value = DR("Uzvards") & " " & DR("Vards")
-749:                If CStr(DR("PVN")).Length >= 2 Then
-750:                    IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "ValstsKods").Value = CStr(DR("PVN")).Substring(0, 2)
+749:                If DR("PVN").ToString().Length >= 2 Then
+750:                    IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "ValstsKods").Value = DR("PVN").ToString().Substring(0, 2)
                     End If
 
-752:                If CStr(DR("PVN")).Length > 2 Then
-760:                    IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "PVNNr").Value = CStr(DR("PVN")).Substring(2)
+752:                If DR("PVN").ToString().Length > 2 Then
+760:                    IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "PVNNr").Value = DR("PVN").ToString().Substring(2)
                     End If
 
 780:                Summa = DR("Summa")
