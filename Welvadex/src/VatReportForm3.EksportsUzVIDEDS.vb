@@ -75,9 +75,8 @@ Partial Class VatEntryForm
 
         ' Holds the set of type codes tested against column "6" of each personal-use row with
         ' IndexOf. "12345V" decides whether partner country, number and name are written. "12345"
-        ' decides whether type, document number and date are written. This is a substring test, so
-        ' an empty cell matches, because IndexOf of an empty string returns 0. A value such as
-        ' "23" also matches, while "T" or "X" does not.
+        ' decides whether type, document number and date are written. The cell must hold exactly
+        ' one character, and that character must be in the set, so "T" or "X" does not match.
         Dim cTorgTemp As String
 62:     ' saliekam pie 1.daļas sakara--------------------------------------------------------------
 63:     For iii = 0 To PersonalLinesGrid.Rows.Count - 1
@@ -99,7 +98,7 @@ Partial Class VatEntryForm
 75:     'Kontroles pirms faila izveides-----------------------------------------------------------
         '1.daļas pārbaude
 76:     For iii = 0 To IGridPVN2.Rows.Count - 1
-77:         If CStr(IGridPVN2.Cells(iii, "PvnNr").Value).Length < 3 Then
+77:         If Len(CStr(IGridPVN2.Cells(iii, "PvnNr").Value)) < 3 Then
 78:             MessageBox.Show("Sarakstā darījuma partnerim nav norādīts korekts PVN numurs!", "d",
                 MessageBoxButtons.OK, MessageBoxIcon.Warning)
 79:             IGridPVN2.SetCurCell(iii, "PvnNr")
@@ -111,7 +110,7 @@ Partial Class VatEntryForm
         Next
         ' Tagad izmaiņas 20090207
 85:     For iii = 0 To IGridPVN2.Rows.Count - 1
-86:         If CStr(IGridPVN2.Cells(iii, "ValstsKods").Value).Length < 2 Then
+86:         If Len(CStr(IGridPVN2.Cells(iii, "ValstsKods").Value)) < 2 Then
 87:             MessageBox.Show("Sarakstā darījuma partnerim nav norādīts korekts valsts kods!", "d",
                 MessageBoxButtons.OK, MessageBoxIcon.Warning)
 88:             IGridPVN2.SetCurCell(iii, "ValstsKods")
@@ -192,6 +191,9 @@ Partial Class VatEntryForm
 2175:
                 Case Else
 2176:               MessageBox.Show("Kļūda case izvēlē !!!!")
+                    .Close()
+                    My.Computer.FileSystem.DeleteFile(vid)
+                    Exit Sub
 2177:
             End Select
 
@@ -325,7 +327,7 @@ Partial Class VatEntryForm
 5532:           .WriteElementString("VertibaBezPvn", xmlCiparuParbaude(CDec(PersonalLinesGrid.Cells(iii, 3).Value)))
 5533:           .WriteElementString("PvnVertiba", xmlCiparuParbaude(CDec(PersonalLinesGrid.Cells(iii, 4).Value)))
 5534:           cTorgTemp = "12345V"
-5535:           If cTorgTemp.IndexOf(CStr(PersonalLinesGrid.Cells(iii, "6").Value)) <> -1 Then
+5535:           If Len(CStr(PersonalLinesGrid.Cells(iii, "6").Value)) = 1 AndAlso cTorgTemp.IndexOf(CStr(PersonalLinesGrid.Cells(iii, "6").Value)) <> -1 Then
 5536:               If CStr(PersonalLinesGrid.Cells(iii, "2").Value).Length > 2 Then
 5537:                   .WriteElementString("DpValsts", xmlTekstaParbaude(CStr(PersonalLinesGrid.Cells(iii, "2").Value)).Substring(0, 2))
 5538:                   .WriteElementString("DpNumurs", Mid(xmlTekstaParbaude(CStr(PersonalLinesGrid.Cells(iii, "2").Value)), 3))
@@ -340,7 +342,7 @@ Partial Class VatEntryForm
 5544:
                 End If
 5545:           cTorgTemp = "12345"
-5546:           If cTorgTemp.IndexOf(CStr(PersonalLinesGrid.Cells(iii, "6").Value)) <> -1 Then
+5546:           If Len(CStr(PersonalLinesGrid.Cells(iii, "6").Value)) = 1 AndAlso cTorgTemp.IndexOf(CStr(PersonalLinesGrid.Cells(iii, "6").Value)) <> -1 Then
 5547:               .WriteElementString("DarVeids", xmlTekstaParbaude(CStr(PersonalLinesGrid.Cells(iii, "3").Value)))
 5548:               .WriteElementString("DokNumurs", xmlTekstaParbaude(CStr(PersonalLinesGrid.Cells(iii, "7").Value)))
 5549:               .WriteElementString("DokDatums", CDate(PersonalLinesGrid.Cells(iii, "8").Value).ToString("yyyy\-MM\-dd"))
