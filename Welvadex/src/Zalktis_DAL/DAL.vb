@@ -244,7 +244,7 @@ ErrorHandler:
         '---
         Return count
 ErrorHandler:
-9030:   Kluda("cls_Zalktis.DAL", "CRUD(4);Avots=" & Avots & ";sql=" & sql & ";" & parameterNames.ToString & ";" & parameterVals.ToString, Erl.ToString, Err.Number.ToString, Err.Source, Err.Description)
+9030:   Kluda("cls_Zalktis.DAL", "CRUD(4);Avots=" & Avots & ";sql=" & sql & ";" & Convert.ToString(parameterNames) & ";" & Convert.ToString(parameterVals), Erl.ToString, Err.Number.ToString, Err.Source, Err.Description)
 9040:   Err.Clear()
         ' Nothing converts to 0 for an Integer, so a failed command and a command that changed no
         ' rows both return 0.
@@ -264,7 +264,7 @@ ErrorHandler:
         End Using
         '---
 ErrorHandler:
-9030:   Kluda("cls_Zalktis.DAL", "CRUDMSAzure; Avots=" & Avots & ";sql=" & sql & ";" & parameterNames.ToString & ";" & parameterVals.ToString, Erl.ToString, Err.Number.ToString, Err.Source, Err.Description & "papildus:" & sql & ";" & parameterNames.ToString & ";" & parameterVals.ToString)
+9030:   Kluda("cls_Zalktis.DAL", "CRUDMSAzure; Avots=" & Avots & ";sql=" & sql & ";" & Convert.ToString(parameterNames) & ";" & Convert.ToString(parameterVals), Erl.ToString, Err.Number.ToString, Err.Source, Err.Description & "papildus:" & sql & ";" & Convert.ToString(parameterNames) & ";" & Convert.ToString(parameterVals))
 9040:   Err.Clear()
         Return Nothing
     End Function
@@ -286,7 +286,7 @@ ErrorHandler:
         End Using
         '---
 ErrorHandler:
-9030:   Kluda("cls_Zalktis.DAL", "CRUDVistaDB; Avots=" & Avots & ";sql=" & sql & ";" & parameterNames.ToString & ";" & parameterVals.ToString, Erl.ToString, Err.Number.ToString, Err.Source, Err.Description & "papildus:" & sql & ";" & parameterNames.ToString & ";" & parameterVals.ToString)
+9030:   Kluda("cls_Zalktis.DAL", "CRUDVistaDB; Avots=" & Avots & ";sql=" & sql & ";" & Convert.ToString(parameterNames) & ";" & Convert.ToString(parameterVals), Erl.ToString, Err.Number.ToString, Err.Source, Err.Description & "papildus:" & sql & ";" & Convert.ToString(parameterNames) & ";" & Convert.ToString(parameterVals))
 9040:   Err.Clear()
         Return Nothing
     End Function
