@@ -36,6 +36,7 @@ Partial Public Class aralgusaraksts
 59:      If dread.Read() = False Then
 60:          MsgBox("Tam algu sarakstam nav neviena ieraksta !" & vbCrLf & "Netiek rādīts algu saraksta izdruka !")
 61:          Me.Dispose()
+             Exit Sub
 62:      End If
 
 100:     Label18.Text = "Darba devēja nosaukums: " & GetAtslega("Company")
@@ -128,6 +129,9 @@ Kluda:
 60:         eArgs.EOF = True
 70:         Exit Sub
         End If
+        For i As Integer = 2 To 33
+            Me.Fields(CStr(i)).Value = Nothing
+        Next
 100:    Me.Fields("1").Value = _initState
         ' The counter is Static inside an instance method, so it lives as long as the report
         ' instance. It numbers rows 1, 2, 3 and does not restart if the same instance runs again.
