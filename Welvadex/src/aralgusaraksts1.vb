@@ -41,6 +41,7 @@ Public Class aralgusaraksts1
 59:     If dread.Read() = False Then
 60:         MsgBox("Tam algu sarakstam nav neviena ieraksta !" & vbCrLf & "Netiek rādīts algu saraksta izdruka !")
 61:         Me.Dispose()
+            Exit Sub
 62:
         End If
 
