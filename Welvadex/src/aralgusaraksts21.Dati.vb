@@ -45,6 +45,7 @@ Partial Public Class aralgusaraksts21
 Errorhandler:
 9030:   Kluda(Name, "DataInitialize", Erl, Err.Number, Err.Source, Err.Description)
 9040:   Err.Clear()
+        _connection.Close()
     End Sub
 
     ''' <summary>
@@ -66,16 +67,19 @@ Errorhandler:
 70:         Exit Sub
         End If
 
-110:    Fields("2").Value = CStr(dread("PK"))
-130:    Fields("4").Value = CStr(dread("VU"))
-140:    Fields("5").Value = CDate(dread("DMG"))
-150:    Fields("6").Value = CStr(dread("ZK"))
+110:    Fields("2").Value = dread("PK").ToString()
+130:    Fields("4").Value = dread("VU").ToString()
+140:    Fields("5").Value = If(IsDBNull(dread("DMG")), Nothing, CObj(CDate(dread("DMG"))))
+150:    Fields("6").Value = dread("ZK").ToString()
 
 9000:   Exit Sub
 Errorhandler:
 
 9030:   Kluda(Name, "FetchData", Erl, Err.Number, Err.Source, Err.Description)
 9040:   Err.Clear()
+        eArgs.EOF = True
+        If dread IsNot Nothing Then dread.Close()
+        _connection.Close()
     End Sub
 
 
