@@ -95,6 +95,10 @@ err_:
     Private Sub aralgusaraksts21_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles MyBase.FetchData
 10:     On Error GoTo err_
 30:     eArgs.EOF = False
+        If dread Is Nothing Then
+            eArgs.EOF = True
+            Exit Sub
+        End If
 50:     If dread.Read = False Then
 60:         eArgs.EOF = True
             ' These cleanup steps run only on the call that finds no more rows, so the connection
@@ -106,10 +110,10 @@ err_:
 70:         Exit Sub
         End If
 
-110:    Me.Fields("2").Value = CType(dread.Item("PK"), String)
-130:    Me.Fields("4").Value = CType(dread.Item("VU"), String)
+110:    Me.Fields("2").Value = Convert.ToString(dread.Item("PK"))
+130:    Me.Fields("4").Value = Convert.ToString(dread.Item("VU"))
 140:    Me.Fields("5").Value = CType(dread.Item("DMG"), Date)
-150:    Me.Fields("6").Value = CType(dread.Item("ZK"), String)
+150:    Me.Fields("6").Value = Convert.ToString(dread.Item("ZK"))
 9000:   Exit Sub
 ' This logs under the name "aralgusaraksts21_FetchData", which differs from the class name, so
 ' search for that string when reading the error log.
