@@ -56,9 +56,16 @@ Partial Public Class aralgusaraksts5
 
 9000:   Exit Sub
 ' Erl gives the numeric label of the failing statement, which is why every statement carries one.
-' After the error is cleared, EOF stays False, so the report asks for the next record.
+' After the error is cleared, the reader, command and connection are closed and EOF is set, so the report ends.
 Kluda:
 9030:   Kluda(Name, "aralgusaraksts5_FetchData", Erl, Err.Number, Err.Source, Err.Description)
 9040:   Err.Clear()
+9050:   If dread IsNot Nothing Then dread.Close()
+9060:   If cmd IsNot Nothing Then cmd.Dispose()
+9070:   If _connection IsNot Nothing Then
+9080:       _connection.Close()
+9090:       _connection.Dispose()
+        End If
+9100:   eArgs.EOF = True
     End Sub
 End Class
