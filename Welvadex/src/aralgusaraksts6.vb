@@ -1072,6 +1072,7 @@ Kluda:
 Kluda:
 9030:   Kluda(Me.Name, "aralgusaraksts3_FetchData", Erl, Err.Number, Err.Source, Err.Description)
 9040:   Err.Clear()
+        If dread Is Nothing OrElse dread.IsClosed Then eArgs.EOF = True
 
     End Sub
 
@@ -1081,7 +1082,8 @@ Kluda:
     ''' </summary>
     Private Sub aralgusaraksts3_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         'close readers and cmd and cnn
-        dread.Close() : cnn.Close() : cmd.Dispose() : cnn.Dispose()
+        If dread IsNot Nothing Then dread.Close()
+        cnn.Close() : cmd.Dispose() : cnn.Dispose()
     End Sub
 
 End Class
