@@ -21,6 +21,7 @@ Partial Public Class ardarbatabele
         Label191.Text = "Reģ.nr." & GetAtslega("NMR")
 
         _connection.Open()
+        Try
 
 
         ' Darbinieks joins first and last name into one display column. Rows come back in
@@ -60,6 +61,11 @@ Partial Public Class ardarbatabele
                 End If
             End If
         Next i
+        Catch
+            If dread IsNot Nothing Then dread.Close()
+            _connection.Close()
+            Throw
+        End Try
         ' Add fields to the report.
         Fields.Add("Darbinieks")
         ' Day fields always run from D1 to D31, so shorter months still have all 31 fields.
