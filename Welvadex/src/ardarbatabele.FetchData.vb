@@ -68,10 +68,11 @@ Partial Public Class ardarbatabele
 510:    Fields("DI").Value = kopadiena
 9000:   Exit Sub
 
-' Erl reports the numbered line that failed, so the line numbers must stay. EOF is still False
-' here, so after logging, the report asks for the next row.
+' Erl reports the numbered line that failed, so the line numbers must stay. EOF is set True
+' here, so after logging, the report ends instead of printing a partly filled row.
 Kluda:
 9030:   Kluda(Me.Name, NameOf(aralgasar1_FetchData), Erl(), CStr(Err.Number), Err.Source, Err.Description)
+9035:   eArgs.EOF = True
 9040:   Err.Clear()
     End Sub
 
