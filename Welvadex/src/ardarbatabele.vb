@@ -16,6 +16,8 @@ Partial Public Class ardarbatabele
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            cmd.Dispose()
+            _connection.Dispose()
         End If
         MyBase.Dispose(disposing)
     End Sub
