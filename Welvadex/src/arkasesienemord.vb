@@ -94,6 +94,12 @@ Public Class arkasesienemord
 GalVeja:
 9020:
         Kluda(Name, "DataInitialize", Erl, Err.Number, Err.Source, Err.Description)
+        If lasitajs5 IsNot Nothing Then lasitajs5.Close()
+        If komanda5 IsNot Nothing Then komanda5.Dispose()
+        If savienojums5 IsNot Nothing Then
+            savienojums5.Close()
+            savienojums5.Dispose()
+        End If
 9030:
         Err.Clear()
     End Sub
