@@ -1144,6 +1144,9 @@ Public Class arkasesizdevord
 ErrorHandler:
 9020:    Kluda(Me.Name, "DataInitialize", Erl, Err.Number, Err.Source, Err.Description)
 9030:    Err.Clear()
+         If CntrDR IsNot Nothing Then CntrDR.Close()
+         cmd.Dispose()
+         cnn.Dispose()
     End Sub
 
     ''' <summary>
@@ -1195,10 +1198,11 @@ ErrorHandler:
 8080:   Exit Sub
 
 
-' This logs the failing line through Erl and clears the error, and EOF stays False for this call.
+' This logs the failing line through Erl and clears the error, and ends the data.
 ErrorHandler:
 9020:    Kluda(Me.Name, "FetchData", Erl, Err.Number, Err.Source, Err.Description)
 9030:    Err.Clear()
+9040:    eArgs.EOF = True
     End Sub
 
 End Class
