@@ -71,5 +71,6 @@ Error_:
 Error_Handler:
 9020: Kluda("arnorekinuzurnals", "ar_FetchData", Erl, Err.Number, Err.Source, Err.Description)
 9030: Err.Clear()
+9040: eArgs.EOF = True
   End Sub
 End Class
