@@ -212,10 +212,14 @@ Partial Public Class arpl2
         Label40.Text = "summā (" & BilancesValuta & ")"
 
 9000:   Exit Sub
-' Logs the error and leaves the arrays as far as they were filled. The currency labels set above
-' are then skipped.
+' Logs the error, closes the reader and connection, and leaves no rows for the report to fetch.
+' The currency labels set above are then skipped.
 Err_Renamed:
 9030:   Kluda(Me.Name, "arpl2_DataInitialize", Erl(), Err.Number, Err.Source, Err.Description)
+        If cn IsNot Nothing AndAlso Not cn.IsClosed Then cn.Close()
+        cmd.Dispose()
+        cnnDB.Dispose()
+        ReDim PLsarakstsID(0)
     End Sub
 
     ''' <summary>
