@@ -5,8 +5,8 @@
 ''' </summary>
 Public Class arpl4
     ''' <summary>
-    ''' The connection is opened in DataInitialize and is closed only in FetchData, once Read
-    ''' returns False.
+    ''' The connection is opened in DataInitialize and is closed in FetchData once Read returns
+    ''' False or a row fails, or in DataInitialize if the reader was not created.
     ''' </summary>
     Dim cnn As New VistaDB.Provider.VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite)
     Dim cmd As New VistaDB.Provider.VistaDBCommand("", cnn)
@@ -202,6 +202,7 @@ Public Class arpl4
 ' logged position is lost.
 ErrorHandler:
 9030:   Kluda(Me.Name, "arpl4_DataInitialize", Erl, Err.Number, Err.Source, Err.Description)
+9040:   If dread Is Nothing Then cnn.Close()
     End Sub
 
     'cilme 1.08.2017.
@@ -244,5 +245,9 @@ ErrorHandler:
 ErrorHandler:
 9030:   Kluda(Me.Name, "arpl4_FetchData", Erl, Err.Number, Err.Source, Err.Description)
 9040:   eArgs.EOF = True
+9050:   If dread IsNot Nothing Then dread.Close()
+9060:   cnn.Close()
+9070:   cmd.Dispose()
+9080:   cnn.Dispose()
     End Sub
 End Class
