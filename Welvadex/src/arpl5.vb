@@ -189,6 +189,13 @@ Public Class arpl5
 ' records.
 Labelit9000:
 9030:   Kluda(Me.Name, "arpl5_DataInitialize", Erl, Err.Number, Err.Source, Err.Description)
+9040:   If dread IsNot Nothing Then
+9050:       dread.Close()
+9060:       dread = Nothing
+9070:   End If
+9080:   cnn.Close()
+9090:   cmd.Dispose()
+9100:   cnn.Dispose()
 
     End Sub
 
@@ -227,6 +234,12 @@ Labelit9000:
 Labelit9000:
 9030:   Kluda(Me.Name, "arpl5_FetchData", Erl, Err.Number, Err.Source, Err.Description)
 9040:   eArgs.EOF = True
+9050:   If dread IsNot Nothing Then
+9060:       dread.Close()
+9070:       cnn.Close()
+9080:       cmd.Dispose()
+9090:       cnn.Dispose()
+9100:   End If
         Exit Sub
     End Sub
 
