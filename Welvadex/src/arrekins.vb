@@ -1679,14 +1679,14 @@ Public Class arrekins
 641:                rstSQL = cmd.ExecuteReader
 
 650:                If rstSQL.Read Then
-670:                    Label37.Text = CStr(rstSQL("Uzvards")) & " " & CStr(rstSQL("Vards"))
-680:                    Label40.Text = CStr(rstSQL("Iela")) & ", " & CStr(rstSQL("Pilseta")) & ", " & CStr(rstSQL("PastsID"))
-690:                    Label38.Text = rstSQL("NMR")
-700:                    Label39.Text = rstSQL("PVN")
+670:                    Label37.Text = rstSQL("Uzvards").ToString() & " " & rstSQL("Vards").ToString()
+680:                    Label40.Text = rstSQL("Iela").ToString() & ", " & rstSQL("Pilseta").ToString() & ", " & rstSQL("PastsID").ToString()
+690:                    Label38.Text = rstSQL("NMR").ToString()
+700:                    Label39.Text = rstSQL("PVN").ToString()
 
-710:                    Label34.Text = rstSQL("Banka")
-720:                    Label35.Text = rstSQL("BankasID")
-730:                    Label36.Text = rstSQL("Konts")
+710:                    Label34.Text = rstSQL("Banka").ToString()
+720:                    Label35.Text = rstSQL("BankasID").ToString()
+730:                    Label36.Text = rstSQL("Konts").ToString()
 750:
                     End If
 760:                rstSQL.Close()
@@ -1705,7 +1705,7 @@ Public Class arrekins
 810:    Label68.Text = "Pievienotās vērtības nodoklis " & If(CInt(frmrekins.IGrid2.Cells(1, 0).Value) = -1, "-", CStr(frmrekins.IGrid2.Cells(1, 0).Value)) & " %"
 
 820:    Label69.Text = IIf(Val(frmrekins.IGrid2.Cells(1, 0).Value) = -1, "-", frmrekins.IGrid2.Cells(1, 1).Text)
-830:    Label69.Text = frmrekins.IGrid2.Cells(1, 1).Text
+830:    If Val(frmrekins.IGrid2.Cells(1, 0).Value) <> -1 Then Label69.Text = frmrekins.IGrid2.Cells(1, 1).Text
 
 840:    Label71.Text = frmrekins.IGrid2.Cells(2, 1).Text
 
