@@ -5,6 +5,7 @@ Partial Class frmAlgaVSAOIStatussJauns
     Private JaunaStatusaIevade As Boolean = False
     Private AlgaVSAOIStatussID As Integer
     Private PersonalID As Integer
+    Private IrSaglabats As Boolean = False
 
     Public Sub Saglabat()
 10:     On Error GoTo ErrorHandler
@@ -21,7 +22,8 @@ Partial Class frmAlgaVSAOIStatussJauns
             datumsLidz = #1/1/9999#
         End If
         Dim statussID As Integer = State.ItemData
-140:    AddAlgaVSAOISTatuss(AlgaVSAOIStatussID, PersonalID, datumsNo, datumsLidz, statussID)
+140:    If AddAlgaVSAOISTatuss(AlgaVSAOIStatussID, PersonalID, datumsNo, datumsLidz, statussID) = -1 Then Exit Sub
+        IrSaglabats = True
 150:    Frmdarbinieks.paradit()
 200:    Me.Close()
 9999:   Exit Sub
@@ -121,7 +123,7 @@ ErrorHandler:
             Exit Sub
         End If
 520:    Saglabat()
-530:    Me.Close()
+530:    If IrSaglabats Then Me.Close()
 9999:   Exit Sub
 ErrorHandler:
 10020:  Kluda(Me.Name, "ToolStripMenuItem1_Click", Erl, Err.Number, Err.Source, Err.Description) 'Apstrādā kļūdas
