@@ -116,6 +116,7 @@ Public Class frmDBUsers
             ' The choice list is ordered to match the role numbers 0, 1 and 2 used in
             ' Sarakstuaizpilde.
             Atbilde = ClassInputBox.ComboInputBox("Lomas labojums", "Lūdzu ievadiet labojumu, ja tas ir nepieciešams", LomaNr, {"Slēgts", "Administrators", "Parasts lietotājs"})
+            If Atbilde <> Windows.Forms.DialogResult.OK Then Exit Sub
             ' Length is checked after trimming, so " Jo " becomes "Jo" with 2 characters and is
             ' rejected.
             Vards = Vards.Trim
@@ -191,6 +192,7 @@ Public Class frmDBUsers
                 Exit Sub
             End If
             EMailAdrese = CStr(IGrid1.Cells(IGrid1.CurRow.Index, "EMail").Value)
+            Dim IzvLietID As Integer = CInt(IGrid1.Cells(IGrid1.CurRow.Index, "LietotajsID").Value)
             Atbilde = TextInputBoxes.InputBoxx("Email adreses nomaiņa", Environment.NewLine & "Vai tiešām jums nepieciešams email adresi nomainīt?" & Environment.NewLine &
                 "Iesaku to darīt tikai divos gadījumos, ja vairs nepastāv vecā e-pasta adrese" &
                 Environment.NewLine & "vai lai izlabotu kļūdu e-pasta adresē", EMailAdrese)
@@ -205,8 +207,8 @@ Public Class frmDBUsers
                 End If
                 ' A False result leaves the address unchanged. The message names a duplicate
                 ' address as the likely cause.
-                If Login.UpdateEMail(CInt(IGrid1.Cells(IGrid1.CurRow.Index, "LietotajsID").Value), EMailAdrese) = True Then
-                    Login.AddUserEventList(CInt(IGrid1.Cells(IGrid1.CurRow.Index, "LietotajsID").Value), 4, "Nomainīta E-Pasta adrese")
+                If Login.UpdateEMail(IzvLietID, EMailAdrese) = True Then
+                    Login.AddUserEventList(IzvLietID, 4, "Nomainīta E-Pasta adrese")
                     DMsg.ShowMessage(WelvadexVersija, "Dati atjaunoti!", DMsg.MsgButtons.OK, DMsg.MsgIcons.Information, "")
                     Sarakstuaizpilde()
                 Else
@@ -230,6 +232,7 @@ Public Class frmDBUsers
                 DMsg.ShowMessage(WelvadexVersija, Environment.NewLine & "Nav izvēlēts konkrēts lietotājs labošanai!", DMsg.MsgButtons.OK, DMsg.MsgIcons.Manual, "")
                 Exit Sub
             End If
+            Dim IzvLietID As Integer = CInt(IGrid1.Cells(IGrid1.CurRow.Index, "LietotajsID").Value)
             Atbilde = TextInputBoxes.InputBoxx("Paroles nomaiņa", Environment.NewLine & "Ievadiet jaunu paroli lietotājam " & CStr(IGrid1.Cells(IGrid1.CurRow.Index, "Vards").Value) & CStr(IGrid1.Cells(IGrid1.CurRow.Index, "Uzvards").Value) & "!" &
                 Environment.NewLine & "Parolē nedrīkst ievadīt tukšu simbolu. " &
                 Environment.NewLine & "Paroles garumam ir jābūt vismaz ar 5-20 burtiem, cipariem vai simboliem", nPsw)
@@ -244,8 +247,8 @@ Public Class frmDBUsers
                 Else
                     ' The new password is sent only after CheckPassword accepts it. An event is
                     ' then logged for that account.
-                    Login.UpdatePSW(CInt(IGrid1.Cells(IGrid1.CurRow.Index, "LietotajsID").Value), nPsw)
-                    Login.AddUserEventList(CInt(IGrid1.Cells(IGrid1.CurRow.Index, "LietotajsID").Value), 4, "Nomainīta parole!")
+                    Login.UpdatePSW(IzvLietID, nPsw)
+                    Login.AddUserEventList(IzvLietID, 4, "Nomainīta parole!")
                     DMsg.ShowMessage(WelvadexVersija, "Dati atjaunoti!", DMsg.MsgButtons.OK, DMsg.MsgIcons.Information, "")
                     Sarakstuaizpilde()
                 End If
