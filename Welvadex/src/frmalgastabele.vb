@@ -137,6 +137,10 @@ Kluda:
 ' The error report names this handler "Form_Activate", not its own method name.
 Kluda:
 9380:   Kluda(Me.Name, "Form_Activate", Erl(), Err.Number, Err.Source, Err.Description)
+        If rst IsNot Nothing Then rst.Close()
+        cmd.Dispose()
+        cnn.Close()
+        cnn.Dispose()
     End Sub
     '=========================================================================
     Private Sub frmalgastabele_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
