@@ -628,6 +628,10 @@ Partial Friend Class frmalguatskaitesVSAOI
 ' the wait cursor is reset before the error is reported.
 ErrorHandler:
 9201:       FileClose()
+            If writer IsNot Nothing AndAlso writer.WriteState <> WriteState.Closed Then
+                writer.Close()
+                System.IO.File.Delete(FailaNosaukums)
+            End If
 
 9220:       System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 9230:       Kluda(Me.Name, "Eksport_To_VIDEDS_2009_2016", Erl(), Err.Number, Err.Source, Err.Description)
