@@ -483,6 +483,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 ' with the same name is then refused by the existence check above.
 ErrorHandler:
 9201:	FileClose()
+		If writer IsNot Nothing Then writer.Close()
 
 9220:	System.Windows.Forms.Cursor.Current = Cursors.Default
 9230:	Kluda(Me.Name, "Eksport_To_VIDEDS_2020_xxxx", Erl, Err.Number, Err.Source, Err.Description)
