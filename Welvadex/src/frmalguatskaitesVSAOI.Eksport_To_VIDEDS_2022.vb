@@ -348,6 +348,7 @@ Partial Friend Class frmalguatskaitesVSAOI
 ' the label before them. The cursor is reset before the error is reported.
 ErrorHandler:
 9201:   FileClose()
+        If objWriter IsNot Nothing Then objWriter.Close()
 9220:   Cursor.Current = Cursors.Default
 9230:   Call Kluda(Me.Name, "Eksport_To_VIDEDS_2022", Erl, Err.Number, Err.Source, Err.Description)
     End Sub
