@@ -76,5 +76,8 @@ ErrorHandler:
 ErrorHandler:
 9020:    Cursor.Current = Cursors.Default
 9030:    Kluda(Me.Name, "AtriDrukatToolStripMenuitem_Click", Erl(), Err.Number, Err.Source, Err.Description)
+9040:    If r IsNot Nothing Then r.Document.Dispose() : r.Dispose()
+9041:    If r1 IsNot Nothing Then r1.Document.Dispose() : r1.Dispose()
+9042:    If r2 IsNot Nothing Then r2.Document.Dispose() : r2.Dispose()
     End Sub
 End Class
