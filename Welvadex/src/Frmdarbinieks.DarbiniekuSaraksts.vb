@@ -27,6 +27,7 @@ Kludas:
 7000:    Exit Sub
 Kludas:
 7030:    Kluda(Me.Name, "List1_Click", Erl(), Err.Number, Err.Source, Err.Description)
+7040:    List1.Enabled = True
     End Sub
 
     Private Sub IzietToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles IzietToolStripMenuItem.Click
