@@ -220,6 +220,12 @@ ErrorHandler:
 9999:   Exit Sub
 ErrorHandler:
 10020:  Kluda(Me.Name, "Form_Load", Erl, Err.Number, Err.Source, Err.Description)
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+        If dc IsNot Nothing Then dc.Dispose()
+        If cn IsNot Nothing Then
+            cn.Close()
+            cn.Dispose()
+        End If
 
     End Sub
 
