@@ -125,7 +125,16 @@ ErrorHandler:
     ''' Refilling on every activation also picks up groups changed while another form had focus.
     ''' </summary>
     Private Sub frmplgrupa_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        Dim ID As Integer = -1
+        If Not IsNothing(IGrid1.CurRow) Then ID = CInt(IGrid1.Cells(IGrid1.CurRow.Index, 0).Value)
         TabulasAizpilde()
+        If ID = -1 Then Exit Sub
+        For r As Integer = 0 To IGrid1.Rows.Count - 1
+            If CInt(IGrid1.Cells(r, 0).Value) = ID Then
+                IGrid1.CurRow = IGrid1.Rows(r)
+                Exit For
+            End If
+        Next
     End Sub
 
     ''' <summary>
@@ -195,7 +204,12 @@ ErrorHandler:
 
 9999:   Exit Function
 ErrorHandler:
+        If Erl > 60 And Erl < 390 Then IGrid1.EndUpdate()
 10020:  Kluda(Me.Name, "Function TabulasAizpilde", Erl, Err.Number, Err.Source, Err.Description)
+        If drWelvadex IsNot Nothing Then drWelvadex.Close()
+        comWelvadex.Dispose()
+        cnnWelvadex.Close()
+        cnnWelvadex.Dispose()
     End Function
 
     Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
