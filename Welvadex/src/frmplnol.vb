@@ -137,7 +137,7 @@ eErrorHandler:
     ''' Tax depreciation is charged once per calendar year on the remaining value. NoAcumulet is set
     ''' to 1, not incremented, so several missed years still charge one year. Example:
     ''' (1000-200)x25:100 = 200, capped at SakVert minus Noliet with no liquidation value. When
-    ''' there is no code-11 entry and SanDatums is not Nothing, the start is the last day of the
+    ''' there is no code-11 entry and SanDatums is not null, the start is the last day of the
     ''' year before the picked one, so the first run charges one year. A run in a year that already
     ''' has a code-11 entry writes nothing.
     ''' </summary>
@@ -179,7 +179,7 @@ eErrorHandler:
 310:            dr = cm.ExecuteReader
 400:            Do While dr.Read()
 410:                If IsNothing(dr.Item("NolDatums")) Or System.DBNull.Value.Equals(dr.Item("NolDatums")) Then
-420:                    If IsNothing(dr.Item("SanDatums")) Then
+420:                    If IsNothing(dr.Item("SanDatums")) Or System.DBNull.Value.Equals(dr.Item("SanDatums")) Then
 430:                        DatumsLidz = Me.DateTimePicker1.Value
 440:                    Else
 450:                        DatumsLidz = New Date(Me.DateTimePicker1.Value.Year - 1, 12, 31)
