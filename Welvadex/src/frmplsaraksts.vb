@@ -200,6 +200,10 @@ Kluda:
 174:        cn.Dispose()
 180:        Call TabuluAizpilde()
 200:
+        Else
+            cmd.Dispose()
+            cn.Close()
+            cn.Dispose()
         End If
 9999:   Exit Sub
 Kluda:
