@@ -170,10 +170,11 @@ Kluda:
 420:    Me.Fields("33").Value = CDec(dread("Izmaksa"))
 9000: Exit Sub
 ' The error is logged and cleared while EOF stays False, so the report moves on and keeps whatever
-' fields were already set for this row.
+' fields were already set for this row; with no open reader the report ends.
 Kluda:
 9030: Kluda(Me.Name, "aralgasar1_FetchData", Erl(), Err.Number, Err.Source, Err.Description)
 9040: Err.Clear()
+      If dread Is Nothing OrElse dread.IsClosed Then eArgs.EOF = True
     End Sub
 
     ''' <summary>
@@ -181,7 +182,7 @@ Kluda:
     ''' reader is closed before its connection.
     ''' </summary>
     Private Sub aralgasar1_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
-        dread.Close()
+        If dread IsNot Nothing Then dread.Close()
         _connection.Close()
         cmd.Dispose()
         _connection.Dispose()

@@ -171,10 +171,12 @@ Me_DataInitialize_Error:
 
 9000:   Exit Sub
 
-' The error is logged and cleared. EOF stays False, so the row is still printed.
+' The error is logged and cleared. EOF stays False, so the row is still printed; with no open
+' reader the report ends.
 Me_FetchData_Error:
 9030:   Kluda(MyClass.Name, "aralgasar1_FetchData", Erl(), Err.Number, Err.Source, Err.Description)
 9040:   Err.Clear()
+        If dread Is Nothing OrElse dread.IsClosed Then eArgs.EOF = True
 
     End Sub
 
@@ -183,7 +185,7 @@ Me_FetchData_Error:
     ''' </summary>
     Private Sub aralgasar1_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
 
-        dread.Close()
+        If dread IsNot Nothing Then dread.Close()
         cnn.Close()
         cmd.Dispose()
         cnn.Dispose()
