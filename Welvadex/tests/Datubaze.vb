@@ -25,11 +25,11 @@ Public Class Datubaze
     <Fact>
     Public Sub DBcreateUnDBupdateNovedUzJaunakoVersiju()
         Using Dialogs As New Dialogi()
-            DBcreate(Fails)
+            Assert.True(DBcreate(Fails))
             Assert.True(IO.File.Exists(Fails))
             Assert.Equal("0", GetAtslega("versija"))
             Assert.Empty(Versijas())
-            DBupdate()
+            Assert.True(DBupdate())
             Assert.Empty(Dialogs.Teksti)
         End Using
         Assert.Equal("145", GetAtslega("versija"))
