@@ -158,6 +158,8 @@ Err_:
 9050:   Kluda("ModuleDB", "Function_AddAlgassaraksts; AvotsName:" & AvotsName & ";AlgassarakstsID:" & AlgassarakstsID, _
         CStr(Erl()), CStr(Err.Number), Err.Source, Err.Description)
 9060:   Err.Clear()
+        If cmm2 IsNot Nothing Then cmm2.Dispose()
+        If cnn2 IsNot Nothing Then cnn2.Dispose()
         ' Returns -1 instead of rethrowing.
         GoTo Beigas
     End Function
