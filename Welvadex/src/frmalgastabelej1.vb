@@ -121,6 +121,8 @@ Kluda:
 35:     For i As Integer = 2 To 31 : Dienas &= ", D" & i : Next
 40:     Using Cnn As New VistaDB.Provider.VistaDBConnection(cnnArTekosoDB_MultiUserReadWrite), Cmd As New VistaDB.Provider.VistaDBCommand("UPDATE Darbatabelessaraksts SET Numurs = @Numurs, AprMenesis = @AprMenesis, Izversts = 1 WHERE DarbatabelessarakstsID = @TabulaID", Cnn)
 50:         Cnn.Open()
+            Using Tr As VistaDB.Provider.VistaDBTransaction = Cnn.BeginTransaction()
+            Cmd.Transaction = Tr
 60:         Cmd.Parameters.AddWithValue("@Numurs", Text1.Text)
 70:         Cmd.Parameters.AddWithValue("@AprMenesis", DateTimePicker1.Value)
 80:         Cmd.Parameters.AddWithValue("@TabulaID", TabulaID)
@@ -139,6 +141,8 @@ Kluda:
                 Next
 210:            Cmd.ExecuteNonQuery()
             Next
+            Tr.Commit()
+            End Using
         End Using
 9000:   Exit Sub
 Kluda:
