@@ -72,9 +72,9 @@ Public Class arkasesienemord
 440:
             lasitajs5.Read()
 450:
-            Label30.Text = lasitajs5("Nmr")
+            Label30.Text = lasitajs5("Nmr").ToString()
 460:
-            Label31.Text = lasitajs5("PVN")
+            Label31.Text = lasitajs5("PVN").ToString()
 470:
         End If
 480:

@@ -1122,9 +1122,9 @@ Public Class arkasesizdevord
 420:    CntrDR = cmd.ExecuteReader
 430:    If CntrDR.HasRows Then
 440:     CntrDR.Read()
-450:      Label30.Text = CntrDR("Nmr")
-460:      Label31.Text = CntrDR("PVN")
-461:      Label42.Text = CntrDR("Dokuments")
+450:      Label30.Text = CntrDR("Nmr").ToString()
+460:      Label31.Text = CntrDR("PVN").ToString()
+461:      Label42.Text = CntrDR("Dokuments").ToString()
 470:   End If
 480:   CntrDR.Close()
 490:    cmd.Dispose()
