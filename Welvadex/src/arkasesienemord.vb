@@ -143,6 +143,8 @@ GalVeja:
         Kluda(Name, "FetchData", Erl, Err.Number, Err.Source, Err.Description)
 9030:
         Err.Clear()
+9040:
+        eArgs.EOF = True
     End Sub
 
 

@@ -208,10 +208,11 @@ Partial Public Class arpl3
 8020:   End Using
 
 9000:   Exit Sub
-' Line labels let Erl report where the error occurred. After logging, the arrays keep whatever
-' rows were loaded up to that point.
+' Line labels let Erl report where the error occurred. After logging, no rows are left for the
+' report to fetch.
 ERRORS:
 9030:   Kluda(Name, "arpl2_DataInitialize", Erl, Err.Number, Err.Source, Err.Description)
+        ReDim PLsarakstsID(0)
 
     End Sub
     ''' <summary>
