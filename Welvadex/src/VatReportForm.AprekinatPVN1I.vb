@@ -127,6 +127,8 @@ Partial Class VatInputForm
 
                     Case Else
 123:                    MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
 
                 End Select
 
@@ -218,7 +220,7 @@ Partial Class VatInputForm
                                 End If
                             Next
 
-3030:                       If Vert2 >= CDec(Text1.Text) Then
+3030:                       If Vert2 >= CDec(Text1.Text) AndAlso Vert2 <> 0 Then
 3031:                           For j = i To IGridPVN1I.Rows.Count - 1
 
 3032:                               If Not DarVeidiKuriemNeapkalkulesummas.Contains(CStr(IGridPVN1I.Cells(j, "DarVeids").Value)) Then
@@ -405,6 +407,8 @@ ErrorHandler:
 
                     Case Else
 112:                    MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
 
                 End Select
 

@@ -301,7 +301,7 @@ Partial Friend Class VatInputForm
 2620:
                         Next
 
-2630:                   If nn >= aa Then
+2630:                   If nn >= aa AndAlso nn <> 0 Then
 2631:                       For m = n To VatGrid.Rows.Count - 1
 2632:                           If CStr(VatGrid.Cells(m, "3").Value) = "41.1" Then
 2633:                               Continue For

@@ -93,12 +93,12 @@ Partial Class VatInputForm
 
 730:                    PVN2_rindinas_pievienosana()
 740:                    IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "Klients").Value = CStr(rdrPVN.Item("Uzvards")) & " " & CStr(rdrPVN.Item("Vards"))
-749:                    If CStr(rdrPVN.Item("PVN")).Length >= 2 Then
-750:                        IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "ValstsKods").Value = CStr(rdrPVN.Item("PVN")).Substring(0, 2)
+749:                    If rdrPVN.Item("PVN").ToString().Length >= 2 Then
+750:                        IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "ValstsKods").Value = rdrPVN.Item("PVN").ToString().Substring(0, 2)
 751:
                 End If
-752:                    If CStr(rdrPVN.Item("PVN")).Length > 2 Then
-760:                        IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "PVNNr").Value = CStr(rdrPVN.Item("PVN")).Substring(2)
+752:                    If rdrPVN.Item("PVN").ToString().Length > 2 Then
+760:                        IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "PVNNr").Value = rdrPVN.Item("PVN").ToString().Substring(2)
 762:
                 End If
 780:                    Summa = rdrPVN.Item("Summa")

@@ -62,7 +62,7 @@ Partial Class VatInputForm
 148:            TabControl1.SelectedIndex = 2
 149:            Exit Sub
             End If
-154:        If (CStr(PvnSummaryGrid.Cells(i, "2").Value)).Length < 3 Then
+154:        If Len(CStr(PvnSummaryGrid.Cells(i, "2").Value)) < 3 Then
 155:            MessageBox.Show("PVN1 II.daļas sarakstā darījuma partnerim nav norādīts PVN numurs!", "Zalktis", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 156:            PvnSummaryGrid.SetCurCell(i, "2")
 157:            PvnSummaryGrid.Cells(i, "2").EnsureVisible()
@@ -83,7 +83,7 @@ Partial Class VatInputForm
 170:                TabControl1.SelectedIndex = 3
 171:                Exit Sub
                 End If
-172:            If (CStr(VatGrid.Cells(i, "2").Value)).Length < 3 Then
+172:            If Len(CStr(VatGrid.Cells(i, "2").Value)) < 3 Then
 173:                MessageBox.Show("PVN1 III.daļas sarakstā darījuma partnerim nav norādīts PVN numurs!", "d", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 174:                VatGrid.SetCurCell(i, "2")
 175:                VatGrid.Cells(i, "2").EnsureVisible()
@@ -97,7 +97,7 @@ Partial Class VatInputForm
 185:    For i As Integer = 0 To IGridPVN2.Rows.Count - 1
 
 
-186:        If (CStr(IGridPVN2.Cells(i, "PvnNr").Value)).Length < 3 Then
+186:        If Len(CStr(IGridPVN2.Cells(i, "PvnNr").Value)) < 3 Then
 187:            MessageBox.Show("Sarakstā darījuma partnerim nav norādīts korekts PVN numurs!", "d", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 188:            IGridPVN2.SetCurCell(i, "PvnNr")
 189:            IGridPVN2.Cells(i, "PvnNr").EnsureVisible()
@@ -110,7 +110,7 @@ Partial Class VatInputForm
 285:    For i As Integer = 0 To IGridPVN2.Rows.Count - 1
 
 
-286:        If (CStr(IGridPVN2.Cells(i, "ValstsKods").Value)).Length < 2 Then
+286:        If Len(CStr(IGridPVN2.Cells(i, "ValstsKods").Value)) < 2 Then
 287:            MessageBox.Show("Sarakstā darījuma partnerim nav norādīts korekts valsts kods!", "d", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 288:            IGridPVN2.SetCurCell(i, "ValstsKods")
 289:            IGridPVN2.Cells(i, "ValstsKods").EnsureVisible()
@@ -256,7 +256,7 @@ Partial Class VatInputForm
                 If CStr(IGridPVN1I.Cells(i, "DarVeids").Value) = "N" Or CStr(IGridPVN1I.Cells(i, "DarVeids").Value) = "K" Then
 5232:               xwr.WriteElementString("DpValsts", "LV")
 5233:           Else
-5234:               If (CStr(IGridPVN1I.Cells(i, "2").Value)).Length = 0 Then
+5234:               If Len(CStr(IGridPVN1I.Cells(i, "2").Value)) = 0 Then
 5235:                   xwr.WriteElementString("DpValsts", "LV")
 5236:               Else
 5237:                   xwr.WriteElementString("DpValsts", xmlTekstaParbaude(CStr(IGridPVN1I.Cells(i, "2").Value)).Substring(0, 2))

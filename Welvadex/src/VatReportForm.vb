@@ -155,14 +155,15 @@ Partial Class VatInputForm
 ErrorExit:
 9030: Kluda("frmpvn08", "AprekinatPVN", Erl, Err.Number, Err.Source, Err.Description)
 9040: Err.Clear()
+9050: IGridPVN.Enabled = True
   End Sub
 
 
 
   ''' <summary>
   ''' Returns the sum of posted (Kontets = 1) entries whose PVN mode maps from the return row, dated
-  ''' within the whole months from Datums1's month to Datums2's month. The result starts at -1 and
-  ''' stays -1 on any error. When no entry matches, SUM yields NULL, which counts as 0. Rows
+  ''' within the whole months from Datums1's month to Datums2's month. Any error is logged and
+  ''' raised again to the caller. When no entry matches, SUM yields NULL, which counts as 0. Rows
   ''' 5201-5209 and 6201-6209 map to the same modes 481-489. An unlisted row leaves
   ''' the mode at 0. The upper bound is the last day of Datums2's month, from DateSerial(year, month
   ''' + 1, 0); for February 2024 that is day 29.
@@ -248,10 +249,11 @@ ErrorExit:
 380: PVNAtskrindsumma = Summa_Rez_1
 
 9000: Exit Function
-' The logged text carries the row and both dates. The return value stays -1.
+' The logged text carries the row and both dates.
 ErrorExit:
+      Dim KludasNr As Integer = Err.Number, KludasAvots As String = Err.Source, KludasApraksts As String = Err.Description
 9030: Kluda(Me.Name, "Function PVNAtskrindsumma; rinda;datums1;datums2 - " & rinda & " " & Datums1 & " " & Datums2, Erl, Err.Number, Err.Source, Err.Description)
-9040: Err.Clear()
+9040: Err.Raise(KludasNr, KludasAvots, KludasApraksts)
     Exit Function
   End Function
 

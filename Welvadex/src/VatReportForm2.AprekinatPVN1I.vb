@@ -206,7 +206,7 @@ Partial Friend Class Frmpvn09
 3010:
 3020:
                     Next j
-3030:                   If Summa3 >= CDec(Text1.Text) Then
+3030:                   If Summa3 >= CDec(Text1.Text) AndAlso Summa3 <> 0 Then
 3031:                       For j = i To IGridPVN1I.Rows.Count - 1
 3032:                           If izlaist.Contains(CStr(IGridPVN1I.Cells(j, "DarVeids").Value)) Then
 3039:                               Continue For
@@ -362,9 +362,12 @@ ErrorHandler:
 100:                        VairumsT1 = " AND DokDatums >= '" & Gads & "-07-01T00:00:00' "
 110:                        VairumsT1 &= " AND DokDatums <= '" & Gads & "-12-31T23:59:59' "
 111:
-                    ' VairumsT1 stays empty, and the query then runs over all dates.
+                    ' VairumsT1 stays empty, so the report stops instead of running the query
+                    ' over all dates.
                     Case Else
 112:                        MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                        Cursor = Cursors.Default
+                        Exit Sub
 113:
                 End Select
 131:                VairumsS = "SELECT Hrono.HronoID, DokDatums, Uzvards, Vards, Pvn, DokSerija, DokNumurs, DokTips, DokNosaukums, " & _

@@ -65,10 +65,12 @@ Partial Friend Class Frmpvn09
                     Case 17
                         sWhere = " AND DokDatums >= '" & sGads & "-07-01T00:00:00' "
                         sWhere &= " AND DokDatums <= '" & sGads & "-12-31T23:59:59' "
-                    ' The message does not stop the method. sWhere stays empty, and the
-                    ' queries below run with no date condition.
+                    ' sWhere stays empty, so the method stops after the message instead of
+                    ' running the queries below with no date condition.
                     Case Else
                         MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
                 End Select
 
 131:                sSql = "SELECT Hrono.HronoID, DokDatums, Uzvards, Vards, DokKlientsID, Pvn, DokSerija, DokNumurs, DokTips, DokNosaukums, PVNRezims, IIF(PVNRezims IN (110, 120, 131, 142), Summa, 0) AS Summ, IIF(PVNRezims IN (110, 120, 131, 142), PVNRezims, 0) AS Rezims, IIF(PVNRezims IN (210, 220), Summa, 0) AS PVNSumma FROM Hrono, HronoGram, Klients WHERE Hrono.HronoID = HronoGram.HronoID AND Kontets = 1 " & sWhere & "AND DokKlientsID = KlientsID AND PVNRezims IN (110,120, 131, 142, 210,220)"
@@ -215,7 +217,7 @@ Partial Friend Class Frmpvn09
 2610:
 izlaizs:
 2620:                   Next
-2630:                   If dblSummaKopaKl >= CDec(TextBox4.Text) Then
+2630:                   If dblSummaKopaKl >= CDec(TextBox4.Text) AndAlso dblSummaKopaKl <> 0 Then
 2631:                       For y = x To PersonalGrid.Rows.Count - 1
 2632:                           If CStr(PersonalGrid.Cells(y, "3").Value) = "41.1" Then
                                 ' This pass must use the same filters as the summing pass

@@ -80,9 +80,11 @@ Partial Friend Class Frmpvn09
 300:                    SqlSakotneLidz1 = " AND DokDatums >= '" & Gads & "-07-01T00:00:00' "
 310:                    SqlSakotneLidz1 = SqlSakotneLidz1 & " AND DokDatums <= '" & Gads & "-12-31T23:59:59' "
                     ' Also reached when nothing is selected (index -1). The date filter stays
-                    ' empty, so the query is built with no date bounds.
+                    ' empty, so the method stops instead of building a query with no date bounds.
                     Case Else ' Citādāk
 330:                    MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
                 End Select
 
 360:            SqlPVNVisi = "SELECT Pvn, Uzvards, Vards, DokDatums, DokNosaukums, DokNumurs, Summa FROM Hrono, Hronogram, Klients WHERE Hrono.HronoID = Hronogram.HronoID AND DokKlientsID = KlientsID AND Kontets = 1 " & SqlSakotneLidz1 & "AND PVNRezims IN (132, 140) "
@@ -99,11 +101,11 @@ Partial Friend Class Frmpvn09
 740:                IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "Klients").Value = CStr(drr("Uzvards")) & " " & CStr(drr("Vards"))
 
                     'PVN Numurs:
-749:                If CStr(drr("PVN")).Length >= 2 Then
-750:                    IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "ValstsKods").Value = CStr(drr("PVN")).Substring(0, 2)
+749:                If drr("PVN").ToString().Length >= 2 Then
+750:                    IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "ValstsKods").Value = drr("PVN").ToString().Substring(0, 2)
                     End If
-752:                If CStr(drr("PVN")).Length > 2 Then
-760:                    IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "PVNNr").Value = CStr(drr("PVN")).Substring(2) 'Šis meklēs reģistrācijas numuru un atdalīs to no PVN koda.
+752:                If drr("PVN").ToString().Length > 2 Then
+760:                    IGridPVN2.Cells(IGridPVN2.Rows.Count - 1, "PVNNr").Value = drr("PVN").ToString().Substring(2) 'Šis meklēs reģistrācijas numuru un atdalīs to no PVN koda.
                     End If
 
                     ' Summa
@@ -182,9 +184,10 @@ Error_Handler:
 400:            SqlSakotneLidz1 = " AND Datums > #07/01/" & Gads & " 00:00:00 AM# "
 410:            SqlSakotneLidz1 = SqlSakotneLidz1 & " AND Datums < #12/31/" & Gads & " 23:59:59 PM# "
 
-            ' As in AprekinatPVN2, the filter stays empty and the returned SQL has no date bounds.
+            ' As in AprekinatPVN2, the filter stays empty, so no SQL is returned.
             Case Else ' Citādāk
 430:            MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                Exit Function
         End Select
 
 

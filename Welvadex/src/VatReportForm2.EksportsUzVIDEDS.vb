@@ -36,7 +36,7 @@ Partial Friend Class Frmpvn09
                 GoTo Terp
             End If
 
-54:         If CStr(IGridPVN1I.Cells(i, "2").Value).Length < 3 Then
+54:         If Len(CStr(IGridPVN1I.Cells(i, "2").Value)) < 3 Then
                 'Ja nav ievadīts darījuma partnera PVN numurs. Izvada par to paziņojumu un parāda lapu
 55:             MessageBox.Show("PVN1 I.daļas sarakstā darījuma partnerim nav norādīts PVN numurs!", "d", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 'Parāda norādi, kurā rindā nav ievadīts darījuma PVN Nr. Un pārslēdz tabu.
@@ -61,7 +61,7 @@ Terp:
 149:            Exit Sub
 
             End If
-154:        If CStr(SummaryGrid.Cells(i, "2").Value).Length < 3 Then
+154:        If Len(CStr(SummaryGrid.Cells(i, "2").Value)) < 3 Then
                 'Ja nav ievadīts darījuma partnera PVN numurs. Izvada par to paziņojumu un parāda lapu
 155:            MessageBox.Show("PVN1 II.daļas sarakstā darījuma partnerim nav norādīts PVN numurs!", "Zalktis", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 'Parāda norādi, kurā rindā nav ievadīts darījuma PVN Nr. Un pārslēdz tabu.
@@ -89,7 +89,7 @@ Terp:
                     Exit Sub
                 End If
                 '====================================================================================================
-172:            If CStr(PersonalGrid.Cells(i, "2").Value).Length < 3 Then
+172:            If Len(CStr(PersonalGrid.Cells(i, "2").Value)) < 3 Then
                     'Ja nav ievadīts darījuma partnera PVN numurs. Izvada par to paziņojumu un parāda lapu
 173:                MessageBox.Show("PVN1 III.daļas sarakstā darījuma partnerim nav norādīts PVN numurs!", "d", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 174:                PersonalGrid.SetCurCell(i, "2")
@@ -102,7 +102,7 @@ Terp:
         'Pārbaudām PVN 2 datus  PVN2 Saraksts
         '====================================================================================================
 185:    For i = 0 To IGridPVN2.Rows.Count - 1
-186:        If CStr(IGridPVN2.Cells(i, "PvnNr").Value).Length < 3 Then
+186:        If Len(CStr(IGridPVN2.Cells(i, "PvnNr").Value)) < 3 Then
 187:            MessageBox.Show("Sarakstā darījuma partnerim nav norādīts korekts PVN numurs!", "d", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 188:            IGridPVN2.SetCurCell(i, "PvnNr")
 189:            IGridPVN2.Cells(i, "PvnNr").EnsureVisible()
@@ -113,7 +113,7 @@ Terp:
         'Pārbaudām PVN 2 datus  PVN2 Saraksts
         '====================================================================================================
 285:    For i = 0 To IGridPVN2.Rows.Count - 1
-286:        If CStr(IGridPVN2.Cells(i, "ValstsKods").Value).Length < 2 Then
+286:        If Len(CStr(IGridPVN2.Cells(i, "ValstsKods").Value)) < 2 Then
 287:            MessageBox.Show("Sarakstā darījuma partnerim nav norādīts korekts valsts kods!", "d", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 288:            IGridPVN2.SetCurCell(i, "ValstsKods")
 289:            IGridPVN2.Cells(i, "ValstsKods").EnsureVisible()
@@ -187,10 +187,12 @@ Terp:
             Case 16 To 17
                 'Taksācijas pusgads
 2174:           documents.WriteElementString("TaksPusgads", ComboBox2.SelectedIndex - 15)
-            ' This message does not stop the export. The file is still written and closed,
-            ' just without any period element.
+            ' With no period element the file is closed and removed, and the export stops.
             Case Else
 2176:           MessageBox.Show("Kļūda case izvēlē !!!!")
+                documents.Close()
+                My.Computer.FileSystem.DeleteFile(FailaNosaukums)
+                Exit Sub
         End Select
 
 2190:   documents.WriteElementString("NmrKods", Strings.Right(xmlTekstaParbaude(GetAtslega("NMR")), 11))
@@ -204,7 +206,7 @@ Terp:
             'Atzīme kas rāda vai PVN pārmaksu iesniedzējs vēlas, lai tiek pārskaitīta uz viņa kontu vai atstāts atlikumā.
 2220:       documents.WriteElementString("ParmaksUzKontu", IIf(CheckBox2.Checked = True, "true", "false"))
 2229:       If CheckBox2.Checked = True Then
-2230:           documents.WriteElementString("ParmaksUzKontuSumma", xmlCiparuParbaude(Val(TextBox1.Text)))
+2230:           documents.WriteElementString("ParmaksUzKontuSumma", xmlCiparuParbaude(CDec(TextBox1.Text)))
                 'Rekvizīti jārāda tikai tad, ja ir ķeksis izvēlēts
 2240:           documents.WriteElementString("IbanNumurs", Strings.Left(xmlTekstaParbaude(TextBox2.Text.Trim), 21))
             End If
@@ -272,7 +274,7 @@ Terp:
                 'Ja ir grupa darījuma partnerim valsts nav jāraksta
             ElseIf CStr(IGridPVN1I.Cells(i, "DarVeids").Value) = "N" Or CStr(IGridPVN1I.Cells(i, "DarVeids").Value) = "K" Then
 5232:           documents.WriteElementString("DpValsts", "LV")
-            ElseIf CStr(IGridPVN1I.Cells(i, "2").Value).Length = 0 Then
+            ElseIf Len(CStr(IGridPVN1I.Cells(i, "2").Value)) = 0 Then
 5235:           documents.WriteElementString("DpValsts", "LV")
             Else
                 'Valsts kods no PVN numura pirmajām divām zīmēm
@@ -319,7 +321,7 @@ Terp:
 
             'Darījuma partnera dati
 5534:       cn = "12345V"
-5535:       If cn.IndexOf(CStr(PersonalGrid.Cells(i, "6").Value)) <> -1 Then
+5535:       If cn.IndexOf(Convert.ToString(PersonalGrid.Cells(i, "6").Value)) <> -1 Then
                 ' For type V the country is always LV. For types 1 to 5 it is the first two
                 ' characters of the VAT number (LV40003 gives LV).
                 If CStr(PersonalGrid.Cells(i, "6").Value) = "V" Then
@@ -336,7 +338,7 @@ Terp:
 
             'Dokumenta dati
 5540:       cn = "12345"
-5541:       If cn.IndexOf(CStr(PersonalGrid.Cells(i, "6").Value)) <> -1 Then
+5541:       If cn.IndexOf(Convert.ToString(PersonalGrid.Cells(i, "6").Value)) <> -1 Then
 5542:           documents.WriteElementString("DarVeids", xmlTekstaParbaude(CStr(PersonalGrid.Cells(i, "3").Value)))
 5543:           documents.WriteElementString("DokNumurs", xmlTekstaParbaude(CStr(PersonalGrid.Cells(i, "7").Value)))
 5544:           documents.WriteElementString("DokDatums", CDate(PersonalGrid.Cells(i, "8").Value).ToString("yyyy\-MM\-dd"))

@@ -83,9 +83,11 @@ Partial Friend Class VatEntryForm
                         SQL_WHERE_DATUMI = " AND DokDatums >= '" + Gads + "-" + "07-01T00:00:00' "
                         SQL_WHERE_DATUMI += " AND DokDatums <= '" + Gads + "-" + "12-31T23:59:59' "
                     Case Else
-                        ' After the message, execution continues with SQL_WHERE_DATUMI empty, so
-                        ' the queries below run with no date bound.
+                        ' SQL_WHERE_DATUMI stays empty, so the method stops after the message
+                        ' instead of running the queries below with no date bound.
                         MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                        Cursor = Cursors.Default
+                        Exit Sub
                 End Select
 
                 'aprēķina apgrozījumu, kas pilnībā vai daļēji ir nodokļa objekts
@@ -358,6 +360,8 @@ ErrorHandler:
 310:                    SQL_WHERE_DATUMI += " AND DokDatums <= '" + Gads + "-" + "12-31T23:59:59' "
                     Case Else
 330:                    MessageBox.Show("Kļūda case izvēlē, selectindex vērtība: " & ComboBox2.SelectedIndex)
+                        Cursor = Cursors.Default
+                        Exit Sub
                 End Select
 
                 ' SQL_Beigas selects the lines, SQL_Beigas_Apkopojums wraps them in an ordered

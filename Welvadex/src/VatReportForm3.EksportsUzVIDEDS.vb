@@ -62,7 +62,7 @@ Partial Class VatEntryForm
         'Kontroles pirms faila izveides
 52:     For iii = 0 To ServicesGrid.Rows.Count - 1
 53:         If IsNothing(ServicesGrid.Cells(iii, "2").Value) Then ServicesGrid.Cells(iii, "2").Value = ""
-54:         If CStr(ServicesGrid.Cells(iii, "2").Value).Length < 3 Then
+54:         If Len(CStr(ServicesGrid.Cells(iii, "2").Value)) < 3 Then
 55:             MessageBox.Show("PVN1 II.daļas sarakstā darījuma partnerim nav norādīts PVN numurs!", "d", _
                 MessageBoxButtons.OK, MessageBoxIcon.Warning)
 56:             ServicesGrid.SetCurCell(iii, "2")
@@ -202,7 +202,7 @@ Partial Class VatEntryForm
 
 2220:       .WriteElementString("ParmaksUzKontu", IIf(CheckBox2.Checked, "1", "0"))
 2229:       If CheckBox2.Checked Then
-2230:           .WriteElementString("ParmaksUzKontuSumma", xmlCiparuParbaude(Val(TextBox1.Text)))
+2230:           .WriteElementString("ParmaksUzKontuSumma", xmlCiparuParbaude(CDec(TextBox1.Text)))
 2240:           .WriteElementString("IbanNumurs", Strings.Left(xmlTekstaParbaude(TextBox2.Text.Trim), 21)) ' maksimālais cipars pēc dizaina
 
 2241:
@@ -272,7 +272,7 @@ Partial Class VatEntryForm
 5190:           .WriteElementString("VertibaBezPvn", xmlCiparuParbaude(CDec(IGridPVN1I.Cells(iii, "Summa").Value))) 'Type S where NmrKolonna='Summa'
 5200:           .WriteElementString("PvnVertiba", xmlCiparuParbaude(CDec(IGridPVN1I.Cells(iii, "PVN").Value))) 'Type S where NmrKolonna='PVN'
 5210:           If CStr(IGridPVN1I.Cells(iii, "DarVeids").Value) <> "T" Then
-5221:               .WriteElementString("DpValsts", If(CStr(IGridPVN1I.Cells(iii, "2").Value).Length = 0, "LV", _
+5221:               .WriteElementString("DpValsts", If(Len(CStr(IGridPVN1I.Cells(iii, "2").Value)) = 0, "LV", _
                                                         xmlTekstaParbaude(CStr(IGridPVN1I.Cells(iii, "2").Value)).Substring(0, 2))) 'Type R where NmrKolonna='DpNumurs'
 
 5222:               .WriteElementString("DpNosaukums", xmlTekstaParbaude(CStr(IGridPVN1I.Cells(iii, "1").Value)))
@@ -328,7 +328,7 @@ Partial Class VatEntryForm
 5533:           .WriteElementString("PvnVertiba", xmlCiparuParbaude(CDec(PersonalLinesGrid.Cells(iii, 4).Value)))
 5534:           cTorgTemp = "12345V"
 5535:           If Len(CStr(PersonalLinesGrid.Cells(iii, "6").Value)) = 1 AndAlso cTorgTemp.IndexOf(CStr(PersonalLinesGrid.Cells(iii, "6").Value)) <> -1 Then
-5536:               If CStr(PersonalLinesGrid.Cells(iii, "2").Value).Length > 2 Then
+5536:               If Len(CStr(PersonalLinesGrid.Cells(iii, "2").Value)) > 2 Then
 5537:                   .WriteElementString("DpValsts", xmlTekstaParbaude(CStr(PersonalLinesGrid.Cells(iii, "2").Value)).Substring(0, 2))
 5538:                   .WriteElementString("DpNumurs", Mid(xmlTekstaParbaude(CStr(PersonalLinesGrid.Cells(iii, "2").Value)), 3))
 

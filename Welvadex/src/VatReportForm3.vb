@@ -125,17 +125,17 @@ Partial Friend Class VatEntryForm
 Error_Renamed:
 9030:   Kluda(Me.Name, "AprekinatPVN", CStr(Erl()), CStr(Err.Number), Err.Source, Err.Description)
 9040:   Err.Clear()
+9050:   IGridPVN.Enabled = True
     End Sub
 
     ''' <summary>
     ''' Sums Summa for the regime mapped to row rinda. Only the year and month of each date are
-    ''' used; the day parts are ignored. The result stays -1 if any step raises an error.
+    ''' used; the day parts are ignored. Any error is logged and raised again to the caller.
     ''' </summary>
     Private Function PVNAtskrindsumma(ByVal rinda As Integer, ByVal Datums1 As Date, ByVal Datums2 As Date) As Decimal
         '
         Dim PVNRezims As Integer
-        ' The result is assigned only after the query succeeds, so an error leaves the -1 set at
-        ' the start.
+        ' The result is assigned only after the query succeeds.
         Dim sumDecimal As Decimal
 
         '
@@ -200,10 +200,10 @@ Error_Renamed:
         End Using
 380:    PVNAtskrindsumma = sumDecimal
 9000:   Exit Function
-' On an error the function returns -1 rather than 0.
 Error_Renamed:
+        Dim KludasNr As Integer = Err.Number, KludasAvots As String = Err.Source, KludasApraksts As String = Err.Description
 9030:   Kluda(Me.Name, "Function PVNAtskrindsumma; rinda;datums1;datums2 - " & rinda & " " & Datums1 & " " & Datums2, CStr(Erl()), CStr(Err.Number), Err.Source, Err.Description)
-9040:   Err.Clear()
+9040:   Err.Raise(KludasNr, KludasAvots, KludasApraksts)
 
     End Function
 
