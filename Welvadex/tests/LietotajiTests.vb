@@ -32,8 +32,12 @@ Public Class LietotajiTests
             Saraksts.Show()
             Assert.Equal(3, Saraksts.IGrid1.Rows.Count)
 
-            ' Role: Jānis becomes an administrator; e-mail: Līga gets a new one.
+            ' Cancel in the role list ends the edit; then Jānis becomes an administrator, and Līga gets a new e-mail.
             Izvelet(Saraksts, "janis@example.com")
+            Using d As New Dialogi("Jānis", "Bērziņš", "Cancel")
+                Nospiest(Saraksts, "Button2_Click")
+                Assert.Equal(3, d.Teksti.Count)
+            End Using
             Using New Dialogi("Jānis", "Bērziņš", "Administrators", "Yes", "OK")
                 Nospiest(Saraksts, "Button2_Click")
             End Using

@@ -113,6 +113,9 @@ Public Class PvnDeklaracijuTests
         Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
         Assert.Equal(0D, Summa(frm.IGridPVN, "62", 4))
         Assert.Equal(0, frm.IGridPVN2.Rows.Count)
+        ' A VAT amount typed into column 6 is kept as a number rounded to cents.
+        Ierakstit(frm.IGridPVN, frm.IGridPVN.Rows("54").Index, 6, "10.605")
+        Assert.Equal(10.61D, Summa(frm.IGridPVN, "54", 6))
     End Sub
 
     <Fact>
@@ -165,6 +168,10 @@ Public Class PvnDeklaracijuTests
         Aprekinat(frm.ComboBox2, 13, frm.ToolStripButton4)
         Assert.Equal(200D, Summa(frm.IGridPVN, "41", 2))
         Assert.Equal(0, frm.ServicesGrid.Rows.Count)
+        ' A sale below the threshold goes into the "T" row of small deals.
+        Dokuments(#6/2/2015#, Klients("SIA Mazā", "LV40003000002"), "6", 110, 100D, 210, 21D)
+        Aprekinat(frm.ComboBox2, 5, frm.ToolStripButton4)
+        Assert.Equal({"T 100"}, frm.PersonalLinesGrid.Rows.Cast(Of iGRow).Select(Function(r) CStr(r.Cells("6").Value) & " " & CDec(r.Cells("Summa").Value)))
     End Sub
 
     ''' <summary>A period runs from its first day to its last: a leap February, the quarters and the half-years.</summary>
