@@ -142,6 +142,19 @@ Public Class AlgasTests
         End Using
     End Sub
 
+    ''' <summary>The wage-tax statements of an employee with no pay in the year show nil sums.</summary>
+    <Fact>
+    Public Sub PazinojumiBezAlgasRadaNulles()
+        Using d As New Dialogi()
+            Darbinieks("Liepa", "Inese", "030390-34567")
+            Dim frm = Februaris()
+            frm.IGrid4.CurRow = frm.IGrid4.Rows.Cast(Of iGRow).Single(Function(r) CStr(r.Cells(1).Value) = "Liepa Inese")
+            Assert.Contains("|Bruto ieņēmumi|01|0.00|", Druka(frm.Command7))
+            Assert.Contains("|Ienākums, no kura aprēķināts nodoklis|09|0.00|", Druka(frm.Command8))
+            Assert.Empty(d.Teksti)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub NoslegtaPeriodaSarakstuAtsaka()
         Using d As New Dialogi()
