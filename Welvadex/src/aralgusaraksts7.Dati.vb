@@ -222,20 +222,20 @@ Partial Public Class aralgusaraksts7
 1100:   If rdr1.HasRows Then
 1110:       rdr1.Read()
 
-1120:       Label52.Text = SummasTeksts(rdr1("Bruto"))
-1130:       Label55.Text = SummasTeksts(rdr1("NeapliekIen"))
-1140:       Label58.Text = SummasTeksts(rdr1("Neapliekmin"))
-1150:       Label61.Text = SummasTeksts(rdr1("Neapliekapg"))
-1160:       Label69.Text = SummasTeksts(rdr1("Neapliekinval"))
-1170:       Label70.Text = SummasTeksts(rdr1("Neapliekpolrep"))
-1180:       Label71.Text = SummasTeksts(rdr1("Neaplieknacpretkd"))
-1190:       Label79.Text = SummasTeksts(rdr1("Socnem"))
-1200:       Label80.Text = SummasTeksts(rdr1("Neapliekiempensijuf"))
-1210:       Label81.Text = SummasTeksts(rdr1("Attaisnotieizdev"))
+1120:       Label52.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("Bruto")))
+1130:       Label55.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("NeapliekIen")))
+1140:       Label58.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("Neapliekmin")))
+1150:       Label61.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("Neapliekapg")))
+1160:       Label69.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("Neapliekinval")))
+1170:       Label70.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("Neapliekpolrep")))
+1180:       Label71.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("Neaplieknacpretkd")))
+1190:       Label79.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("Socnem")))
+1200:       Label80.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("Neapliekiempensijuf")))
+1210:       Label81.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("Attaisnotieizdev")))
 
-1220:       Label84.Text = SummasTeksts(rdr1("PirmsIINod"))
-1230:       Label87.Text = SummasTeksts(rdr1("IIN"))
-1240:       Label90.Text = SummasTeksts(rdr1("IIN"))
+1220:       Label84.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("PirmsIINod")))
+1230:       Label87.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("IIN")))
+1240:       Label90.Text = String.Format("{0:0.00}", ConvertToDecimal(rdr1("IIN")))
 
 
         End If
@@ -271,11 +271,6 @@ ErrorHandler:
         If Not cnnUzskaite Is Nothing Then cnnUzskaite.Dispose()
 
     End Sub
-
-    Private Function SummasTeksts(ByVal vertiba As Object) As String
-        If TypeOf vertiba Is DBNull Then vertiba = 0D
-        Return String.Format("{0:0.00}", CDec(vertiba))
-    End Function
 
     ''' <summary>
     ''' Every call sets EOF, so the report is fed no data rows. Everything it prints is put into

@@ -140,19 +140,19 @@ Partial Public Class aralgusaraksts71
 1101:   drSQL2 = oCmd2.ExecuteReader
 1110:   If drSQL2.HasRows Then
 1111:       drSQL2.Read()
-1120:       Label52.Text = String.Format("{0:0.00;-0.00; }", SummaDec(drSQL2("Bruto")))
-1130:       Label55.Text = String.Format("{0:0.00;-0.00; }", SummaDec(drSQL2("Neapliekien")))
-1140:       Label58.Text = String.Format("{0:0.00;-0.00; }", SummaDec(drSQL2("Neapliekmin")))
-1150:       Label61.Text = String.Format("{0:0.00;-0.00; }", SummaDec(drSQL2("Neapliekapg")))
-1160:       Label70.Text = String.Format("{0:0.00;-0.00; }", SummaDec(drSQL2("Neapliekinval")) + SummaDec(drSQL2("Neapliekpolrep")) + SummaDec(drSQL2("Neaplieknacpretkd")))
-1170:       Label79.Text = String.Format("{0:0.00;-0.00; }", SummaDec(drSQL2("Socnem")))
-1180:       Label69.Text = IIf(SummaDec(drSQL2("Neapliekinval")) > 0, "090", IIf(SummaDec(drSQL2("Neapliekpolrep")) > 0, "09", IIf(SummaDec(drSQL2("Neaplieknacpretkd")) > 0, "09", "")))
-1190:       Label80.Text = String.Format("{0:0.00;-0.00; }", SummaDec(drSQL2("Neapliekiempensijuf")))
+1120:       Label52.Text = String.Format("{0:0.00;-0.00; }", ConvertToDecimal(drSQL2("Bruto")))
+1130:       Label55.Text = String.Format("{0:0.00;-0.00; }", ConvertToDecimal(drSQL2("Neapliekien")))
+1140:       Label58.Text = String.Format("{0:0.00;-0.00; }", ConvertToDecimal(drSQL2("Neapliekmin")))
+1150:       Label61.Text = String.Format("{0:0.00;-0.00; }", ConvertToDecimal(drSQL2("Neapliekapg")))
+1160:       Label70.Text = String.Format("{0:0.00;-0.00; }", ConvertToDecimal(drSQL2("Neapliekinval")) + ConvertToDecimal(drSQL2("Neapliekpolrep")) + ConvertToDecimal(drSQL2("Neaplieknacpretkd")))
+1170:       Label79.Text = String.Format("{0:0.00;-0.00; }", ConvertToDecimal(drSQL2("Socnem")))
+1180:       Label69.Text = IIf(ConvertToDecimal(drSQL2("Neapliekinval")) > 0, "090", IIf(ConvertToDecimal(drSQL2("Neapliekpolrep")) > 0, "09", IIf(ConvertToDecimal(drSQL2("Neaplieknacpretkd")) > 0, "09", "")))
+1190:       Label80.Text = String.Format("{0:0.00;-0.00; }", ConvertToDecimal(drSQL2("Neapliekiempensijuf")))
 1200:       Label90.Text = ""
 1210:       Label108.Text = ""
-1220:       Label81.Text = String.Format("{0:0.00;-0.00; }", SummaDec(drSQL2("Attaisnotieizdev")))
-1230:       Label84.Text = String.Format("{0:0.00}", SummaDec(drSQL2("PirmsIIN")))
-1240:       Label87.Text = String.Format("{0:0.00}", SummaDec(drSQL2("IIN")))
+1220:       Label81.Text = String.Format("{0:0.00;-0.00; }", ConvertToDecimal(drSQL2("Attaisnotieizdev")))
+1230:       Label84.Text = String.Format("{0:0.00}", ConvertToDecimal(drSQL2("PirmsIIN")))
+1240:       Label87.Text = String.Format("{0:0.00}", ConvertToDecimal(drSQL2("IIN")))
 2000:   End If
 
 2010:   drSQL2.Close()
@@ -174,11 +174,6 @@ Err_aralgusaraksts71_DataInitialize:
 9030:   Kluda("aralgusaraksts71", "DataInitialize", Erl, Err.Number, Err.Source, Err.Description)
 9040:   Err.Clear()
     End Sub
-
-    Private Function SummaDec(ByVal v As Object) As Decimal
-        If IsDBNull(v) Then Return 0
-        Return CDec(v)
-    End Function
 
     ''' <summary>
     ''' Setting EOF on the first fetch means the report reads no data rows. Its content is only what
