@@ -767,7 +767,7 @@ Kluda:
 220:        Cipars = MessageBox.Show("Tāds Excel fails " & MySFD.FileName & " jau eksistē." & vbCrLf & _
                 "Vai tiešām to (varbūt Jums svarīgo) failu izdzēst, lai vietā ieliktu jaunu Excel failu ar eksportētiem datiem." & vbCrLf & _
                 "Iepriekšēja failu nevar atjaunot!" & vbCrLf & "Iesaku atbildēt NĒ, lai vēl mēģināt ievadīt jaunu faila nosaukumu.", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-230:        If Cipars = 7 Then
+230:        If Cipars = DialogResult.No Then
                 cmd.Dispose()
                 cnn.Dispose()
 240:            Exit Function
@@ -853,7 +853,7 @@ Kluda:
 220:        izvele = MessageBox.Show("Tāds Excel fails " & MySFD.FileName & " jau eksistē." & vbCrLf & _
                 "Vai tiešām to (varbūt Jums svarīgo) failu izdzēst, lai vietā ieliktu jaunu Excel failu ar eksportētiem datiem." & vbCrLf & _
                 "Iepriekšēja failu nevar atjaunot!" & vbCrLf & "Iesaku atbildēt NĒ, lai vēl mēģināt ievadīt jaunu faila nosaukumu.", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-230:        If izvele = 7 Then
+230:        If izvele = DialogResult.No Then
 240:            Exit Function
             End If
 260:        Kill(MySFD.FileName)
