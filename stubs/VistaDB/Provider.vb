@@ -78,7 +78,10 @@ Namespace VistaDB.Provider
         End Sub
     End Class
 
-    ''' <summary>Disposed without Commit, the transaction rolls back.</summary>
+    ''' <summary>
+    ''' Covers every command of its connection, as SQLite's transactions do, so a command's Transaction
+    ''' is only kept; disposed without Commit, it rolls back.
+    ''' </summary>
     Public Class VistaDBTransaction
         Implements IDisposable
         Friend Tx As SqliteTransaction
@@ -179,7 +182,6 @@ Namespace VistaDB.Provider
                 If declared.Success Then statement = "SELECT " & declared.Groups(2).Value
                 For Each s As String In Sql.Translate(statement, Connection.Db)
                     Using c As New SqliteCommand(s, Connection.Db)
-                        If Transaction IsNot Nothing Then c.Transaction = Transaction.Tx
                         For Each v As KeyValuePair(Of String, Object) In values
                             If Regex.IsMatch(s, Regex.Escape(v.Key) & "(?!\w)", RegexOptions.IgnoreCase) Then c.Parameters.AddWithValue(v.Key, v.Value)
                         Next
