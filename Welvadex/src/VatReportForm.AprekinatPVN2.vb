@@ -148,33 +148,33 @@ ERRHAND:
             ' Uses the same last-day rule as AprekinatPVN2: DateSerial(year, month + 1,
             ' 0).Day.
             Case 0 To 11
-200:                tmpSQL = " AND Datums > #" & (ComboBox2.SelectedIndex + 1).ToString("00") & "/01/"
+200:                tmpSQL = " AND Datums >= #" & (ComboBox2.SelectedIndex + 1).ToString("00") & "/01/"
 210:                tmpSQL = tmpSQL & Gads & " 00:00:00 AM# "
 220:                tmpSQL = tmpSQL & " AND Datums < #" & (ComboBox2.SelectedIndex + 1).ToString("00") & "/" & DateSerial(VB.Val(ComboBox1.Text), ComboBox2.SelectedIndex + 1 + 1, 0).Day.ToString("00") & "/"
 230:                tmpSQL = tmpSQL & Gads & " 23:59:59 PM# "
 240:
             Case 12
-250:                tmpSQL = " AND Datums > #01/01/" & Gads & " 00:00:00 AM# "
+250:                tmpSQL = " AND Datums >= #01/01/" & Gads & " 00:00:00 AM# "
 260:                tmpSQL = tmpSQL & " AND Datums < #03/31/" & Gads & " 23:59:59 PM# "
 270:
             Case 13
-280:                tmpSQL = " AND Datums > #04/01/" & Gads & " 00:00:00 AM# "
+280:                tmpSQL = " AND Datums >= #04/01/" & Gads & " 00:00:00 AM# "
 290:                tmpSQL = tmpSQL & " AND Datums < #06/30/" & Gads & " 23:59:59 PM# "
 300:
             Case 14
-310:                tmpSQL = " AND Datums > #07/01/" & Gads & " 00:00:00 AM# "
+310:                tmpSQL = " AND Datums >= #07/01/" & Gads & " 00:00:00 AM# "
 320:                tmpSQL = tmpSQL & " AND Datums < #09/30/" & Gads & " 23:59:59 PM# "
 330:
             Case 15
-340:                tmpSQL = " AND Datums > #10/01/" & Gads & " 00:00:00 AM# "
+340:                tmpSQL = " AND Datums >= #10/01/" & Gads & " 00:00:00 AM# "
 350:                tmpSQL = tmpSQL & " AND Datums < #12/31/" & Gads & " 23:59:59 PM# "
 360:
             Case 16
-370:                tmpSQL = " AND Datums > #01/01/" & Gads & " 00:00:00 AM# "
+370:                tmpSQL = " AND Datums >= #01/01/" & Gads & " 00:00:00 AM# "
 380:                tmpSQL = tmpSQL & " AND Datums < #06/30/" & Gads & " 23:59:59 PM# "
 390:
             Case 17
-400:                tmpSQL = " AND Datums > #07/01/" & Gads & " 00:00:00 AM# "
+400:                tmpSQL = " AND Datums >= #07/01/" & Gads & " 00:00:00 AM# "
 410:                tmpSQL = tmpSQL & " AND Datums < #12/31/" & Gads & " 23:59:59 PM# "
 420:
             Case Else

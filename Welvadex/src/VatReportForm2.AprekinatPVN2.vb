@@ -157,7 +157,7 @@ Error_Handler:
             ' Dates here use #month/day/year# literals, e.g. index 1 in 2024 gives #02/01/2024
             ' ...# and #02/29/2024 ...#.
             Case 0 To 11
-200:            SqlSakotneLidz1 = " AND Datums > #" & (ComboBox2.SelectedIndex + 1).ToString("00") & "/01/"
+200:            SqlSakotneLidz1 = " AND Datums >= #" & (ComboBox2.SelectedIndex + 1).ToString("00") & "/01/"
 210:            SqlSakotneLidz1 = SqlSakotneLidz1 & Gads & " 00:00:00 AM# "
 220:            SqlSakotneLidz1 = SqlSakotneLidz1 & " AND Datums < #" & (ComboBox2.SelectedIndex + 1).ToString("00") & "/" & (DateSerial(Val(ComboBox1.Text), (ComboBox2.SelectedIndex + 1) + 1, 0)).Day.ToString("00") & "/"
 230:            SqlSakotneLidz1 = SqlSakotneLidz1 & Gads & " 23:59:59 PM# "
@@ -165,23 +165,23 @@ Error_Handler:
             ' Quarter and half-year bounds are fixed calendar dates, so no month-end lookup is
             ' needed.
             Case 12 'pirmais ceturksnis
-250:            SqlSakotneLidz1 = " AND Datums > #01/01/" & Gads & " 00:00:00 AM# "
+250:            SqlSakotneLidz1 = " AND Datums >= #01/01/" & Gads & " 00:00:00 AM# "
 260:            SqlSakotneLidz1 = SqlSakotneLidz1 & " AND Datums < #03/31/" & Gads & " 23:59:59 PM# "
             Case 13 ' 2.ceturksnis
-280:            SqlSakotneLidz1 = " AND Datums > #04/01/" & Gads & " 00:00:00 AM# "
+280:            SqlSakotneLidz1 = " AND Datums >= #04/01/" & Gads & " 00:00:00 AM# "
 290:            SqlSakotneLidz1 = SqlSakotneLidz1 & " AND Datums < #06/30/" & Gads & " 23:59:59 PM# "
 
             Case 14 ' 3.ceturksnis
-310:            SqlSakotneLidz1 = " AND Datums > #07/01/" & Gads & " 00:00:00 AM# "
+310:            SqlSakotneLidz1 = " AND Datums >= #07/01/" & Gads & " 00:00:00 AM# "
 320:            SqlSakotneLidz1 = SqlSakotneLidz1 & " AND Datums < #09/30/" & Gads & " 23:59:59 PM# "
             Case 15 ' 4.ceturksnis
-340:            SqlSakotneLidz1 = " AND Datums > #10/01/" & Gads & " 00:00:00 AM# "
+340:            SqlSakotneLidz1 = " AND Datums >= #10/01/" & Gads & " 00:00:00 AM# "
 350:            SqlSakotneLidz1 = SqlSakotneLidz1 & " AND Datums < #12/31/" & Gads & " 23:59:59 PM# "
             Case 16 'Pirmie 6 mēneši
-370:            SqlSakotneLidz1 = " AND Datums > #01/01/" & Gads & " 00:00:00 AM# "
+370:            SqlSakotneLidz1 = " AND Datums >= #01/01/" & Gads & " 00:00:00 AM# "
 380:            SqlSakotneLidz1 = SqlSakotneLidz1 & " AND Datums < #06/30/" & Gads & " 23:59:59 PM# "
             Case 17 'Pēdējie 6 mēneši
-400:            SqlSakotneLidz1 = " AND Datums > #07/01/" & Gads & " 00:00:00 AM# "
+400:            SqlSakotneLidz1 = " AND Datums >= #07/01/" & Gads & " 00:00:00 AM# "
 410:            SqlSakotneLidz1 = SqlSakotneLidz1 & " AND Datums < #12/31/" & Gads & " 23:59:59 PM# "
 
             ' As in AprekinatPVN2, the filter stays empty, so no SQL is returned.
