@@ -69,7 +69,6 @@ Partial Public Class arpl2
 511:    SQL = SQL & " AND PLdati.PLsarakstsID = PLsaraksts.PLsarakstsID "
 520:    SQL = SQL & " AND PLsaraksts.PLgrupaID = PLgrupa.PLgrupaID "
 530:    SQL = SQL & frmplatskaites.Atlasebezdatuma()
-540:    SQL = SQL & " Order BY PLinvnr, PLsaraksts.PLsarakstsID, PLdatidatums"
 
 549:    cnnDB.Open()
 550:    cmd.CommandText = SQL

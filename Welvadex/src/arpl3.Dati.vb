@@ -69,7 +69,6 @@ Partial Public Class arpl3
 511:            sSQL += " AND PLdati.PLsarakstsID = PLsaraksts.PLsarakstsID "
 520:            sSQL += " AND PLsaraksts.PLgrupaID = PLgrupa.PLgrupaID "
 530:            sSQL += frmplatskaites.Atlasebezdatuma
-540:            sSQL += " Order BY PLinvnr, PLsaraksts.PLsarakstsID, PLdatidatums"
 
 
 549:            cnn0.Open()
