@@ -131,6 +131,9 @@ Me_DataInitialize_Error:
 60:         eArgs.EOF = True
 70:         Exit Sub
         End If
+        For i As Integer = 2 To 35
+            Fields(CStr(i)).Value = Nothing
+        Next
 
 110:    Fields("2").Value = CStr(dread("Darbinieks"))
 120:    Fields("3").Value = CStr(dread("NMR"))
@@ -171,8 +174,8 @@ Me_DataInitialize_Error:
 
 9000:   Exit Sub
 
-' The error is logged and cleared. EOF stays False, so the row is still printed; with no open
-' reader the report ends.
+' The error is logged and cleared. EOF stays False, so the row is still printed, with the fields
+' it did not reach left empty; with no open reader the report ends.
 Me_FetchData_Error:
 9030:   Kluda(MyClass.Name, "aralgasar1_FetchData", Erl(), Err.Number, Err.Source, Err.Description)
 9040:   Err.Clear()
