@@ -752,6 +752,7 @@ Kluda:
 43:     Dim MySFD As New SaveFileDialog
 44:     MySFD.CheckPathExists = True
 45:     MySFD.InitialDirectory = "C:"
+46:     MySFD.DefaultExt = "xls"
 50:     MySFD.FileName = ""
 60:     MySFD.Title = "Jauna Excela faila veidošana ar eksportējamiem datiem!"
 70:     MessageBox.Show("Jaunam Excel failam rakstīt nosaukumu bez punkta un garumzīmēm!", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -840,6 +841,7 @@ Kluda:
 43:     Dim MySFD As New SaveFileDialog
 44:     MySFD.CheckPathExists = True
 45:     MySFD.InitialDirectory = "C:"
+46:     MySFD.DefaultExt = "xls"
 50:     MySFD.FileName = ""
 60:     MySFD.Title = "Jauna Excela faila veidošana ar eksportējamiem datiem!"
 70:     MessageBox.Show("Jaunam Excel failam rakstīt nosaukumu bez punkta un garumzīmēm!", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

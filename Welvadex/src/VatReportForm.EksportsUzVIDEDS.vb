@@ -188,7 +188,7 @@ Partial Class VatInputForm
 2177:   End Select
 
 2190:   xwr.WriteElementString("NmrKods", Strings.Right(xmlTekstaParbaude(GetAtslega("NMR")), 11))
-2210:   xwr.WriteElementString("SummaParm", xmlCiparuParbaude(Val(TextBox3.Text)))
+2210:   xwr.WriteElementString("SummaParm", xmlCiparuParbaude(Val(Replace(TextBox3.Text, ",", "."))))
 2220:   xwr.WriteElementString("ParmaksUzKontu", IIf(CheckBox2.Checked, "1", "0"))
 2229:   If CheckBox2.Checked Then
 2230:       xwr.WriteElementString("ParmaksUzKontuSumma", xmlCiparuParbaude(CDec(TextBox1.Text)))

@@ -201,7 +201,7 @@ Terp:
         ' From 2021 on all three are left out. The numeric check on TextBox1 at the start
         ' still runs for every year.
         If CInt(ComboBox1.Text) < 2021 Then
-2210:       documents.WriteElementString("SummaParm", xmlCiparuParbaude(Val(TextBox3.Text)))
+2210:       documents.WriteElementString("SummaParm", xmlCiparuParbaude(Val(Replace(TextBox3.Text, ",", "."))))
 
             'Atzīme kas rāda vai PVN pārmaksu iesniedzējs vēlas, lai tiek pārskaitīta uz viņa kontu vai atstāts atlikumā.
 2220:       documents.WriteElementString("ParmaksUzKontu", IIf(CheckBox2.Checked = True, "true", "false"))

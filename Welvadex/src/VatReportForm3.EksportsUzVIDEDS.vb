@@ -198,7 +198,7 @@ Partial Class VatEntryForm
             End Select
 
 2190:       .WriteElementString("NmrKods", Strings.Right(xmlTekstaParbaude(GetAtslega("NMR")), 11))
-2210:       .WriteElementString("SummaParm", xmlCiparuParbaude(Val(TextBox3.Text)))
+2210:       .WriteElementString("SummaParm", xmlCiparuParbaude(Val(Replace(TextBox3.Text, ",", "."))))
 
 2220:       .WriteElementString("ParmaksUzKontu", IIf(CheckBox2.Checked, "1", "0"))
 2229:       If CheckBox2.Checked Then

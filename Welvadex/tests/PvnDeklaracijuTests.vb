@@ -262,7 +262,9 @@ Public Class PvnDeklaracijuTests
         Assert.Equal(4, frm.TabControl1.SelectedIndex)
 
         frm.IGridPVN2.Cells(0, "ValstsKods").Value = "DE"
+        frm.TextBox3.Text = "12,50"
         Dim Dok = Eksportet(frm.ToolStripButton3)
+        Assert.Equal("12.50", Elements(Dok, "SummaParm"))
         Assert.Equal("DokPVNv5", Dok.Root.Name.LocalName)
         Assert.Equal("2021", Elements(Dok, "ParskGads"))
         Assert.Equal("3", Elements(Dok, "ParskMen"))
@@ -291,7 +293,9 @@ Public Class PvnDeklaracijuTests
         Dim frm As VatEntryForm = Paradit(Global.Welvadex.My.MyProject.Forms.VatEntryForm)
         frm.ComboBox1.Text = "2015"
         Aprekinat(frm.ComboBox2, 16, frm.ToolStripButton4)
+        frm.TextBox3.Text = "12,50"
         Dim Dok = Eksportet(frm.ToolStripButton3)
+        Assert.Equal("12.50", Elements(Dok, "SummaParm"))
         Assert.Equal("DokPVNv4", Dok.Root.Name.LocalName)
         Assert.Equal("2015", Elements(Dok, "ParskGads"))
         Assert.Equal("1", Elements(Dok, "TaksPusgads"))

@@ -106,6 +106,31 @@ Public Class SakumsTests
     End Sub
 
     <Fact>
+    Public Sub EksportsUzXlsRakstaFailuUnJautaPirmsEsosaParrakstisanas()
+        TestaDatubaze.Jauna()
+        Dim Fails As String = IO.Path.Combine(IO.Path.GetTempPath(), "eksports-" & Guid.NewGuid().ToString("N"))
+        Try
+            Using Galvenais As New frmMain
+                Dim Eksports = Galvenais.mnuDatubaze.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Eksportēt vaicājumu uz XLS")
+                Using Dialogs As New Dialogi("OK", "OK", Fails, "OK")
+                    Eksports.PerformClick()
+                    Assert.Contains("Pabeigta eksportēšana uz XLS !", Dialogs.Teksti.Last)
+                End Using
+                Assert.Equal(9, IO.File.ReadAllBytes(Fails & ".xls")(0))
+                IO.File.WriteAllText(Fails & ".xls", "svarīgs")
+                ' The name is typed without its extension, as the program asks.
+                Using Dialogs As New Dialogi("OK", "OK", Fails, "Yes", "No")
+                    Eksports.PerformClick()
+                    Assert.Contains("jau eksistē", Dialogs.Teksti.Last)
+                End Using
+            End Using
+            Assert.Equal("svarīgs", IO.File.ReadAllText(Fails & ".xls"))
+        Finally
+            IO.File.Delete(Fails & ".xls")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PirmaisAdministratorsNederigaAdreseVaiParoleTiekPaskaidrota()
         TestaDatubaze.Jauna()
         Using Galvenais As New frmMain, Dialogs As New Dialogi("nav-adrese", "OK", "admin@example.com", "Anna", "Admina", "abc", "OK")
